@@ -1,0 +1,1127 @@
+Partial Public Class dfrmDbmanage
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(dfrmDbmanage))
+        Me.cmdClearCards = New System.Windows.Forms.Button
+        Me.cmdClearConsumers = New System.Windows.Forms.Button
+        Me.cmdClearPrivilege = New System.Windows.Forms.Button
+        Me.cmdCardRecords = New System.Windows.Forms.Button
+        Me.cmdClearControlSegs = New System.Windows.Forms.Button
+        Me.cmdClearControllers = New System.Windows.Forms.Button
+        Me.cmdClearDoors = New System.Windows.Forms.Button
+        Me.cmdClearReaders = New System.Windows.Forms.Button
+        Me.cmdClearCommReceiveBackup = New System.Windows.Forms.Button
+        Me.cmdCompactDatabase = New System.Windows.Forms.Button
+        Me.chkCard = New System.Windows.Forms.CheckBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.chkPersonnel = New System.Windows.Forms.CheckBox
+        Me.chkAccessPrivilege = New System.Windows.Forms.CheckBox
+        Me.chkCardRecords = New System.Windows.Forms.CheckBox
+        Me.chkAttendanceData = New System.Windows.Forms.CheckBox
+        Me.chkAttendanceStat = New System.Windows.Forms.CheckBox
+        Me.chkController = New System.Windows.Forms.CheckBox
+        Me.chkTimeProfile = New System.Windows.Forms.CheckBox
+        Me.chkDoor = New System.Windows.Forms.CheckBox
+        Me.chkReader = New System.Windows.Forms.CheckBox
+        Me.chkSendBuffer = New System.Windows.Forms.CheckBox
+        Me.chkReceiveBuffer = New System.Windows.Forms.CheckBox
+        Me.chkSignIn = New System.Windows.Forms.CheckBox
+        Me.chkLeaveBusinessTrip = New System.Windows.Forms.CheckBox
+        Me.chkLog = New System.Windows.Forms.CheckBox
+        Me.chkDepartment = New System.Windows.Forms.CheckBox
+        Me.chkTaskList = New System.Windows.Forms.CheckBox
+        Me.chkOpenDoorPassword = New System.Windows.Forms.CheckBox
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.grpSet = New System.Windows.Forms.GroupBox
+        Me.btnRestoreDefault = New System.Windows.Forms.Button
+        Me.chkAttendanceParam = New System.Windows.Forms.CheckBox
+        Me.chkAttReportPrintOption = New System.Windows.Forms.CheckBox
+        Me.chkLeave = New System.Windows.Forms.CheckBox
+        Me.chkHolidayType = New System.Windows.Forms.CheckBox
+        Me.chkCommParam = New System.Windows.Forms.CheckBox
+        Me.chkExtensiveFunction = New System.Windows.Forms.CheckBox
+        Me.chkOperator = New System.Windows.Forms.CheckBox
+        Me.btnClose = New System.Windows.Forms.Button
+        Me.btnImport = New System.Windows.Forms.Button
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.grpSet.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'cmdClearCards
+        '
+        Me.cmdClearCards.AccessibleDescription = resources.GetString("cmdClearCards.AccessibleDescription")
+        Me.cmdClearCards.AccessibleName = resources.GetString("cmdClearCards.AccessibleName")
+        Me.cmdClearCards.Anchor = CType(resources.GetObject("cmdClearCards.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearCards.BackgroundImage = CType(resources.GetObject("cmdClearCards.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearCards.Dock = CType(resources.GetObject("cmdClearCards.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearCards.Enabled = CType(resources.GetObject("cmdClearCards.Enabled"), Boolean)
+        Me.cmdClearCards.FlatStyle = CType(resources.GetObject("cmdClearCards.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearCards.Font = CType(resources.GetObject("cmdClearCards.Font"), System.Drawing.Font)
+        Me.cmdClearCards.Image = CType(resources.GetObject("cmdClearCards.Image"), System.Drawing.Image)
+        Me.cmdClearCards.ImageAlign = CType(resources.GetObject("cmdClearCards.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearCards.ImageIndex = CType(resources.GetObject("cmdClearCards.ImageIndex"), Integer)
+        Me.cmdClearCards.ImeMode = CType(resources.GetObject("cmdClearCards.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearCards.Location = CType(resources.GetObject("cmdClearCards.Location"), System.Drawing.Point)
+        Me.cmdClearCards.Name = "cmdClearCards"
+        Me.cmdClearCards.RightToLeft = CType(resources.GetObject("cmdClearCards.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearCards.Size = CType(resources.GetObject("cmdClearCards.Size"), System.Drawing.Size)
+        Me.cmdClearCards.TabIndex = CType(resources.GetObject("cmdClearCards.TabIndex"), Integer)
+        Me.cmdClearCards.Text = resources.GetString("cmdClearCards.Text")
+        Me.cmdClearCards.TextAlign = CType(resources.GetObject("cmdClearCards.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearCards.Visible = CType(resources.GetObject("cmdClearCards.Visible"), Boolean)
+        '
+        'cmdClearConsumers
+        '
+        Me.cmdClearConsumers.AccessibleDescription = resources.GetString("cmdClearConsumers.AccessibleDescription")
+        Me.cmdClearConsumers.AccessibleName = resources.GetString("cmdClearConsumers.AccessibleName")
+        Me.cmdClearConsumers.Anchor = CType(resources.GetObject("cmdClearConsumers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearConsumers.BackgroundImage = CType(resources.GetObject("cmdClearConsumers.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearConsumers.Dock = CType(resources.GetObject("cmdClearConsumers.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearConsumers.Enabled = CType(resources.GetObject("cmdClearConsumers.Enabled"), Boolean)
+        Me.cmdClearConsumers.FlatStyle = CType(resources.GetObject("cmdClearConsumers.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearConsumers.Font = CType(resources.GetObject("cmdClearConsumers.Font"), System.Drawing.Font)
+        Me.cmdClearConsumers.Image = CType(resources.GetObject("cmdClearConsumers.Image"), System.Drawing.Image)
+        Me.cmdClearConsumers.ImageAlign = CType(resources.GetObject("cmdClearConsumers.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearConsumers.ImageIndex = CType(resources.GetObject("cmdClearConsumers.ImageIndex"), Integer)
+        Me.cmdClearConsumers.ImeMode = CType(resources.GetObject("cmdClearConsumers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearConsumers.Location = CType(resources.GetObject("cmdClearConsumers.Location"), System.Drawing.Point)
+        Me.cmdClearConsumers.Name = "cmdClearConsumers"
+        Me.cmdClearConsumers.RightToLeft = CType(resources.GetObject("cmdClearConsumers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearConsumers.Size = CType(resources.GetObject("cmdClearConsumers.Size"), System.Drawing.Size)
+        Me.cmdClearConsumers.TabIndex = CType(resources.GetObject("cmdClearConsumers.TabIndex"), Integer)
+        Me.cmdClearConsumers.Text = resources.GetString("cmdClearConsumers.Text")
+        Me.cmdClearConsumers.TextAlign = CType(resources.GetObject("cmdClearConsumers.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearConsumers.Visible = CType(resources.GetObject("cmdClearConsumers.Visible"), Boolean)
+        '
+        'cmdClearPrivilege
+        '
+        Me.cmdClearPrivilege.AccessibleDescription = resources.GetString("cmdClearPrivilege.AccessibleDescription")
+        Me.cmdClearPrivilege.AccessibleName = resources.GetString("cmdClearPrivilege.AccessibleName")
+        Me.cmdClearPrivilege.Anchor = CType(resources.GetObject("cmdClearPrivilege.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearPrivilege.BackgroundImage = CType(resources.GetObject("cmdClearPrivilege.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearPrivilege.Dock = CType(resources.GetObject("cmdClearPrivilege.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearPrivilege.Enabled = CType(resources.GetObject("cmdClearPrivilege.Enabled"), Boolean)
+        Me.cmdClearPrivilege.FlatStyle = CType(resources.GetObject("cmdClearPrivilege.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearPrivilege.Font = CType(resources.GetObject("cmdClearPrivilege.Font"), System.Drawing.Font)
+        Me.cmdClearPrivilege.Image = CType(resources.GetObject("cmdClearPrivilege.Image"), System.Drawing.Image)
+        Me.cmdClearPrivilege.ImageAlign = CType(resources.GetObject("cmdClearPrivilege.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearPrivilege.ImageIndex = CType(resources.GetObject("cmdClearPrivilege.ImageIndex"), Integer)
+        Me.cmdClearPrivilege.ImeMode = CType(resources.GetObject("cmdClearPrivilege.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearPrivilege.Location = CType(resources.GetObject("cmdClearPrivilege.Location"), System.Drawing.Point)
+        Me.cmdClearPrivilege.Name = "cmdClearPrivilege"
+        Me.cmdClearPrivilege.RightToLeft = CType(resources.GetObject("cmdClearPrivilege.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearPrivilege.Size = CType(resources.GetObject("cmdClearPrivilege.Size"), System.Drawing.Size)
+        Me.cmdClearPrivilege.TabIndex = CType(resources.GetObject("cmdClearPrivilege.TabIndex"), Integer)
+        Me.cmdClearPrivilege.Text = resources.GetString("cmdClearPrivilege.Text")
+        Me.cmdClearPrivilege.TextAlign = CType(resources.GetObject("cmdClearPrivilege.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearPrivilege.Visible = CType(resources.GetObject("cmdClearPrivilege.Visible"), Boolean)
+        '
+        'cmdCardRecords
+        '
+        Me.cmdCardRecords.AccessibleDescription = resources.GetString("cmdCardRecords.AccessibleDescription")
+        Me.cmdCardRecords.AccessibleName = resources.GetString("cmdCardRecords.AccessibleName")
+        Me.cmdCardRecords.Anchor = CType(resources.GetObject("cmdCardRecords.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdCardRecords.BackgroundImage = CType(resources.GetObject("cmdCardRecords.BackgroundImage"), System.Drawing.Image)
+        Me.cmdCardRecords.Dock = CType(resources.GetObject("cmdCardRecords.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdCardRecords.Enabled = CType(resources.GetObject("cmdCardRecords.Enabled"), Boolean)
+        Me.cmdCardRecords.FlatStyle = CType(resources.GetObject("cmdCardRecords.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdCardRecords.Font = CType(resources.GetObject("cmdCardRecords.Font"), System.Drawing.Font)
+        Me.cmdCardRecords.Image = CType(resources.GetObject("cmdCardRecords.Image"), System.Drawing.Image)
+        Me.cmdCardRecords.ImageAlign = CType(resources.GetObject("cmdCardRecords.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCardRecords.ImageIndex = CType(resources.GetObject("cmdCardRecords.ImageIndex"), Integer)
+        Me.cmdCardRecords.ImeMode = CType(resources.GetObject("cmdCardRecords.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdCardRecords.Location = CType(resources.GetObject("cmdCardRecords.Location"), System.Drawing.Point)
+        Me.cmdCardRecords.Name = "cmdCardRecords"
+        Me.cmdCardRecords.RightToLeft = CType(resources.GetObject("cmdCardRecords.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdCardRecords.Size = CType(resources.GetObject("cmdCardRecords.Size"), System.Drawing.Size)
+        Me.cmdCardRecords.TabIndex = CType(resources.GetObject("cmdCardRecords.TabIndex"), Integer)
+        Me.cmdCardRecords.Text = resources.GetString("cmdCardRecords.Text")
+        Me.cmdCardRecords.TextAlign = CType(resources.GetObject("cmdCardRecords.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCardRecords.Visible = CType(resources.GetObject("cmdCardRecords.Visible"), Boolean)
+        '
+        'cmdClearControlSegs
+        '
+        Me.cmdClearControlSegs.AccessibleDescription = resources.GetString("cmdClearControlSegs.AccessibleDescription")
+        Me.cmdClearControlSegs.AccessibleName = resources.GetString("cmdClearControlSegs.AccessibleName")
+        Me.cmdClearControlSegs.Anchor = CType(resources.GetObject("cmdClearControlSegs.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearControlSegs.BackgroundImage = CType(resources.GetObject("cmdClearControlSegs.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearControlSegs.Dock = CType(resources.GetObject("cmdClearControlSegs.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearControlSegs.Enabled = CType(resources.GetObject("cmdClearControlSegs.Enabled"), Boolean)
+        Me.cmdClearControlSegs.FlatStyle = CType(resources.GetObject("cmdClearControlSegs.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearControlSegs.Font = CType(resources.GetObject("cmdClearControlSegs.Font"), System.Drawing.Font)
+        Me.cmdClearControlSegs.Image = CType(resources.GetObject("cmdClearControlSegs.Image"), System.Drawing.Image)
+        Me.cmdClearControlSegs.ImageAlign = CType(resources.GetObject("cmdClearControlSegs.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearControlSegs.ImageIndex = CType(resources.GetObject("cmdClearControlSegs.ImageIndex"), Integer)
+        Me.cmdClearControlSegs.ImeMode = CType(resources.GetObject("cmdClearControlSegs.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearControlSegs.Location = CType(resources.GetObject("cmdClearControlSegs.Location"), System.Drawing.Point)
+        Me.cmdClearControlSegs.Name = "cmdClearControlSegs"
+        Me.cmdClearControlSegs.RightToLeft = CType(resources.GetObject("cmdClearControlSegs.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearControlSegs.Size = CType(resources.GetObject("cmdClearControlSegs.Size"), System.Drawing.Size)
+        Me.cmdClearControlSegs.TabIndex = CType(resources.GetObject("cmdClearControlSegs.TabIndex"), Integer)
+        Me.cmdClearControlSegs.Text = resources.GetString("cmdClearControlSegs.Text")
+        Me.cmdClearControlSegs.TextAlign = CType(resources.GetObject("cmdClearControlSegs.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearControlSegs.Visible = CType(resources.GetObject("cmdClearControlSegs.Visible"), Boolean)
+        '
+        'cmdClearControllers
+        '
+        Me.cmdClearControllers.AccessibleDescription = resources.GetString("cmdClearControllers.AccessibleDescription")
+        Me.cmdClearControllers.AccessibleName = resources.GetString("cmdClearControllers.AccessibleName")
+        Me.cmdClearControllers.Anchor = CType(resources.GetObject("cmdClearControllers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearControllers.BackgroundImage = CType(resources.GetObject("cmdClearControllers.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearControllers.Dock = CType(resources.GetObject("cmdClearControllers.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearControllers.Enabled = CType(resources.GetObject("cmdClearControllers.Enabled"), Boolean)
+        Me.cmdClearControllers.FlatStyle = CType(resources.GetObject("cmdClearControllers.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearControllers.Font = CType(resources.GetObject("cmdClearControllers.Font"), System.Drawing.Font)
+        Me.cmdClearControllers.Image = CType(resources.GetObject("cmdClearControllers.Image"), System.Drawing.Image)
+        Me.cmdClearControllers.ImageAlign = CType(resources.GetObject("cmdClearControllers.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearControllers.ImageIndex = CType(resources.GetObject("cmdClearControllers.ImageIndex"), Integer)
+        Me.cmdClearControllers.ImeMode = CType(resources.GetObject("cmdClearControllers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearControllers.Location = CType(resources.GetObject("cmdClearControllers.Location"), System.Drawing.Point)
+        Me.cmdClearControllers.Name = "cmdClearControllers"
+        Me.cmdClearControllers.RightToLeft = CType(resources.GetObject("cmdClearControllers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearControllers.Size = CType(resources.GetObject("cmdClearControllers.Size"), System.Drawing.Size)
+        Me.cmdClearControllers.TabIndex = CType(resources.GetObject("cmdClearControllers.TabIndex"), Integer)
+        Me.cmdClearControllers.Text = resources.GetString("cmdClearControllers.Text")
+        Me.cmdClearControllers.TextAlign = CType(resources.GetObject("cmdClearControllers.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearControllers.Visible = CType(resources.GetObject("cmdClearControllers.Visible"), Boolean)
+        '
+        'cmdClearDoors
+        '
+        Me.cmdClearDoors.AccessibleDescription = resources.GetString("cmdClearDoors.AccessibleDescription")
+        Me.cmdClearDoors.AccessibleName = resources.GetString("cmdClearDoors.AccessibleName")
+        Me.cmdClearDoors.Anchor = CType(resources.GetObject("cmdClearDoors.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearDoors.BackgroundImage = CType(resources.GetObject("cmdClearDoors.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearDoors.Dock = CType(resources.GetObject("cmdClearDoors.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearDoors.Enabled = CType(resources.GetObject("cmdClearDoors.Enabled"), Boolean)
+        Me.cmdClearDoors.FlatStyle = CType(resources.GetObject("cmdClearDoors.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearDoors.Font = CType(resources.GetObject("cmdClearDoors.Font"), System.Drawing.Font)
+        Me.cmdClearDoors.Image = CType(resources.GetObject("cmdClearDoors.Image"), System.Drawing.Image)
+        Me.cmdClearDoors.ImageAlign = CType(resources.GetObject("cmdClearDoors.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearDoors.ImageIndex = CType(resources.GetObject("cmdClearDoors.ImageIndex"), Integer)
+        Me.cmdClearDoors.ImeMode = CType(resources.GetObject("cmdClearDoors.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearDoors.Location = CType(resources.GetObject("cmdClearDoors.Location"), System.Drawing.Point)
+        Me.cmdClearDoors.Name = "cmdClearDoors"
+        Me.cmdClearDoors.RightToLeft = CType(resources.GetObject("cmdClearDoors.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearDoors.Size = CType(resources.GetObject("cmdClearDoors.Size"), System.Drawing.Size)
+        Me.cmdClearDoors.TabIndex = CType(resources.GetObject("cmdClearDoors.TabIndex"), Integer)
+        Me.cmdClearDoors.Text = resources.GetString("cmdClearDoors.Text")
+        Me.cmdClearDoors.TextAlign = CType(resources.GetObject("cmdClearDoors.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearDoors.Visible = CType(resources.GetObject("cmdClearDoors.Visible"), Boolean)
+        '
+        'cmdClearReaders
+        '
+        Me.cmdClearReaders.AccessibleDescription = resources.GetString("cmdClearReaders.AccessibleDescription")
+        Me.cmdClearReaders.AccessibleName = resources.GetString("cmdClearReaders.AccessibleName")
+        Me.cmdClearReaders.Anchor = CType(resources.GetObject("cmdClearReaders.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearReaders.BackgroundImage = CType(resources.GetObject("cmdClearReaders.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearReaders.Dock = CType(resources.GetObject("cmdClearReaders.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearReaders.Enabled = CType(resources.GetObject("cmdClearReaders.Enabled"), Boolean)
+        Me.cmdClearReaders.FlatStyle = CType(resources.GetObject("cmdClearReaders.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearReaders.Font = CType(resources.GetObject("cmdClearReaders.Font"), System.Drawing.Font)
+        Me.cmdClearReaders.Image = CType(resources.GetObject("cmdClearReaders.Image"), System.Drawing.Image)
+        Me.cmdClearReaders.ImageAlign = CType(resources.GetObject("cmdClearReaders.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearReaders.ImageIndex = CType(resources.GetObject("cmdClearReaders.ImageIndex"), Integer)
+        Me.cmdClearReaders.ImeMode = CType(resources.GetObject("cmdClearReaders.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearReaders.Location = CType(resources.GetObject("cmdClearReaders.Location"), System.Drawing.Point)
+        Me.cmdClearReaders.Name = "cmdClearReaders"
+        Me.cmdClearReaders.RightToLeft = CType(resources.GetObject("cmdClearReaders.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearReaders.Size = CType(resources.GetObject("cmdClearReaders.Size"), System.Drawing.Size)
+        Me.cmdClearReaders.TabIndex = CType(resources.GetObject("cmdClearReaders.TabIndex"), Integer)
+        Me.cmdClearReaders.Text = resources.GetString("cmdClearReaders.Text")
+        Me.cmdClearReaders.TextAlign = CType(resources.GetObject("cmdClearReaders.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearReaders.Visible = CType(resources.GetObject("cmdClearReaders.Visible"), Boolean)
+        '
+        'cmdClearCommReceiveBackup
+        '
+        Me.cmdClearCommReceiveBackup.AccessibleDescription = resources.GetString("cmdClearCommReceiveBackup.AccessibleDescription")
+        Me.cmdClearCommReceiveBackup.AccessibleName = resources.GetString("cmdClearCommReceiveBackup.AccessibleName")
+        Me.cmdClearCommReceiveBackup.Anchor = CType(resources.GetObject("cmdClearCommReceiveBackup.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdClearCommReceiveBackup.BackgroundImage = CType(resources.GetObject("cmdClearCommReceiveBackup.BackgroundImage"), System.Drawing.Image)
+        Me.cmdClearCommReceiveBackup.Dock = CType(resources.GetObject("cmdClearCommReceiveBackup.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdClearCommReceiveBackup.Enabled = CType(resources.GetObject("cmdClearCommReceiveBackup.Enabled"), Boolean)
+        Me.cmdClearCommReceiveBackup.FlatStyle = CType(resources.GetObject("cmdClearCommReceiveBackup.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdClearCommReceiveBackup.Font = CType(resources.GetObject("cmdClearCommReceiveBackup.Font"), System.Drawing.Font)
+        Me.cmdClearCommReceiveBackup.Image = CType(resources.GetObject("cmdClearCommReceiveBackup.Image"), System.Drawing.Image)
+        Me.cmdClearCommReceiveBackup.ImageAlign = CType(resources.GetObject("cmdClearCommReceiveBackup.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearCommReceiveBackup.ImageIndex = CType(resources.GetObject("cmdClearCommReceiveBackup.ImageIndex"), Integer)
+        Me.cmdClearCommReceiveBackup.ImeMode = CType(resources.GetObject("cmdClearCommReceiveBackup.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdClearCommReceiveBackup.Location = CType(resources.GetObject("cmdClearCommReceiveBackup.Location"), System.Drawing.Point)
+        Me.cmdClearCommReceiveBackup.Name = "cmdClearCommReceiveBackup"
+        Me.cmdClearCommReceiveBackup.RightToLeft = CType(resources.GetObject("cmdClearCommReceiveBackup.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdClearCommReceiveBackup.Size = CType(resources.GetObject("cmdClearCommReceiveBackup.Size"), System.Drawing.Size)
+        Me.cmdClearCommReceiveBackup.TabIndex = CType(resources.GetObject("cmdClearCommReceiveBackup.TabIndex"), Integer)
+        Me.cmdClearCommReceiveBackup.Text = resources.GetString("cmdClearCommReceiveBackup.Text")
+        Me.cmdClearCommReceiveBackup.TextAlign = CType(resources.GetObject("cmdClearCommReceiveBackup.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdClearCommReceiveBackup.Visible = CType(resources.GetObject("cmdClearCommReceiveBackup.Visible"), Boolean)
+        '
+        'cmdCompactDatabase
+        '
+        Me.cmdCompactDatabase.AccessibleDescription = resources.GetString("cmdCompactDatabase.AccessibleDescription")
+        Me.cmdCompactDatabase.AccessibleName = resources.GetString("cmdCompactDatabase.AccessibleName")
+        Me.cmdCompactDatabase.Anchor = CType(resources.GetObject("cmdCompactDatabase.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdCompactDatabase.BackgroundImage = CType(resources.GetObject("cmdCompactDatabase.BackgroundImage"), System.Drawing.Image)
+        Me.cmdCompactDatabase.Dock = CType(resources.GetObject("cmdCompactDatabase.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdCompactDatabase.Enabled = CType(resources.GetObject("cmdCompactDatabase.Enabled"), Boolean)
+        Me.cmdCompactDatabase.FlatStyle = CType(resources.GetObject("cmdCompactDatabase.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdCompactDatabase.Font = CType(resources.GetObject("cmdCompactDatabase.Font"), System.Drawing.Font)
+        Me.cmdCompactDatabase.Image = CType(resources.GetObject("cmdCompactDatabase.Image"), System.Drawing.Image)
+        Me.cmdCompactDatabase.ImageAlign = CType(resources.GetObject("cmdCompactDatabase.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCompactDatabase.ImageIndex = CType(resources.GetObject("cmdCompactDatabase.ImageIndex"), Integer)
+        Me.cmdCompactDatabase.ImeMode = CType(resources.GetObject("cmdCompactDatabase.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdCompactDatabase.Location = CType(resources.GetObject("cmdCompactDatabase.Location"), System.Drawing.Point)
+        Me.cmdCompactDatabase.Name = "cmdCompactDatabase"
+        Me.cmdCompactDatabase.RightToLeft = CType(resources.GetObject("cmdCompactDatabase.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdCompactDatabase.Size = CType(resources.GetObject("cmdCompactDatabase.Size"), System.Drawing.Size)
+        Me.cmdCompactDatabase.TabIndex = CType(resources.GetObject("cmdCompactDatabase.TabIndex"), Integer)
+        Me.cmdCompactDatabase.Text = resources.GetString("cmdCompactDatabase.Text")
+        Me.cmdCompactDatabase.TextAlign = CType(resources.GetObject("cmdCompactDatabase.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCompactDatabase.Visible = CType(resources.GetObject("cmdCompactDatabase.Visible"), Boolean)
+        '
+        'chkCard
+        '
+        Me.chkCard.AccessibleDescription = resources.GetString("chkCard.AccessibleDescription")
+        Me.chkCard.AccessibleName = resources.GetString("chkCard.AccessibleName")
+        Me.chkCard.Anchor = CType(resources.GetObject("chkCard.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkCard.Appearance = CType(resources.GetObject("chkCard.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkCard.BackgroundImage = CType(resources.GetObject("chkCard.BackgroundImage"), System.Drawing.Image)
+        Me.chkCard.CheckAlign = CType(resources.GetObject("chkCard.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkCard.Dock = CType(resources.GetObject("chkCard.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkCard.Enabled = CType(resources.GetObject("chkCard.Enabled"), Boolean)
+        Me.chkCard.FlatStyle = CType(resources.GetObject("chkCard.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkCard.Font = CType(resources.GetObject("chkCard.Font"), System.Drawing.Font)
+        Me.chkCard.Image = CType(resources.GetObject("chkCard.Image"), System.Drawing.Image)
+        Me.chkCard.ImageAlign = CType(resources.GetObject("chkCard.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkCard.ImageIndex = CType(resources.GetObject("chkCard.ImageIndex"), Integer)
+        Me.chkCard.ImeMode = CType(resources.GetObject("chkCard.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkCard.Location = CType(resources.GetObject("chkCard.Location"), System.Drawing.Point)
+        Me.chkCard.Name = "chkCard"
+        Me.chkCard.RightToLeft = CType(resources.GetObject("chkCard.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkCard.Size = CType(resources.GetObject("chkCard.Size"), System.Drawing.Size)
+        Me.chkCard.TabIndex = CType(resources.GetObject("chkCard.TabIndex"), Integer)
+        Me.chkCard.Text = resources.GetString("chkCard.Text")
+        Me.chkCard.TextAlign = CType(resources.GetObject("chkCard.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkCard.Visible = CType(resources.GetObject("chkCard.Visible"), Boolean)
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.AccessibleDescription = resources.GetString("GroupBox1.AccessibleDescription")
+        Me.GroupBox1.AccessibleName = resources.GetString("GroupBox1.AccessibleName")
+        Me.GroupBox1.Anchor = CType(resources.GetObject("GroupBox1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.BackgroundImage = CType(resources.GetObject("GroupBox1.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox1.Controls.Add(Me.btnClear)
+        Me.GroupBox1.Controls.Add(Me.chkCard)
+        Me.GroupBox1.Controls.Add(Me.chkPersonnel)
+        Me.GroupBox1.Controls.Add(Me.chkAccessPrivilege)
+        Me.GroupBox1.Controls.Add(Me.chkCardRecords)
+        Me.GroupBox1.Controls.Add(Me.chkAttendanceData)
+        Me.GroupBox1.Controls.Add(Me.chkAttendanceStat)
+        Me.GroupBox1.Controls.Add(Me.chkController)
+        Me.GroupBox1.Controls.Add(Me.chkTimeProfile)
+        Me.GroupBox1.Controls.Add(Me.chkDoor)
+        Me.GroupBox1.Controls.Add(Me.chkReader)
+        Me.GroupBox1.Controls.Add(Me.chkSendBuffer)
+        Me.GroupBox1.Controls.Add(Me.chkReceiveBuffer)
+        Me.GroupBox1.Controls.Add(Me.chkSignIn)
+        Me.GroupBox1.Controls.Add(Me.chkLeaveBusinessTrip)
+        Me.GroupBox1.Controls.Add(Me.chkLog)
+        Me.GroupBox1.Controls.Add(Me.chkDepartment)
+        Me.GroupBox1.Controls.Add(Me.chkTaskList)
+        Me.GroupBox1.Controls.Add(Me.chkOpenDoorPassword)
+        Me.GroupBox1.Dock = CType(resources.GetObject("GroupBox1.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox1.Enabled = CType(resources.GetObject("GroupBox1.Enabled"), Boolean)
+        Me.GroupBox1.Font = CType(resources.GetObject("GroupBox1.Font"), System.Drawing.Font)
+        Me.GroupBox1.ImeMode = CType(resources.GetObject("GroupBox1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox1.Location = CType(resources.GetObject("GroupBox1.Location"), System.Drawing.Point)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.RightToLeft = CType(resources.GetObject("GroupBox1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox1.Size = CType(resources.GetObject("GroupBox1.Size"), System.Drawing.Size)
+        Me.GroupBox1.TabIndex = CType(resources.GetObject("GroupBox1.TabIndex"), Integer)
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = resources.GetString("GroupBox1.Text")
+        Me.GroupBox1.Visible = CType(resources.GetObject("GroupBox1.Visible"), Boolean)
+        '
+        'btnClear
+        '
+        Me.btnClear.AccessibleDescription = resources.GetString("btnClear.AccessibleDescription")
+        Me.btnClear.AccessibleName = resources.GetString("btnClear.AccessibleName")
+        Me.btnClear.Anchor = CType(resources.GetObject("btnClear.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.btnClear.BackgroundImage = CType(resources.GetObject("btnClear.BackgroundImage"), System.Drawing.Image)
+        Me.btnClear.Dock = CType(resources.GetObject("btnClear.Dock"), System.Windows.Forms.DockStyle)
+        Me.btnClear.Enabled = CType(resources.GetObject("btnClear.Enabled"), Boolean)
+        Me.btnClear.FlatStyle = CType(resources.GetObject("btnClear.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.btnClear.Font = CType(resources.GetObject("btnClear.Font"), System.Drawing.Font)
+        Me.btnClear.Image = CType(resources.GetObject("btnClear.Image"), System.Drawing.Image)
+        Me.btnClear.ImageAlign = CType(resources.GetObject("btnClear.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.btnClear.ImageIndex = CType(resources.GetObject("btnClear.ImageIndex"), Integer)
+        Me.btnClear.ImeMode = CType(resources.GetObject("btnClear.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.btnClear.Location = CType(resources.GetObject("btnClear.Location"), System.Drawing.Point)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.RightToLeft = CType(resources.GetObject("btnClear.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.btnClear.Size = CType(resources.GetObject("btnClear.Size"), System.Drawing.Size)
+        Me.btnClear.TabIndex = CType(resources.GetObject("btnClear.TabIndex"), Integer)
+        Me.btnClear.Text = resources.GetString("btnClear.Text")
+        Me.btnClear.TextAlign = CType(resources.GetObject("btnClear.TextAlign"), System.Drawing.ContentAlignment)
+        Me.btnClear.Visible = CType(resources.GetObject("btnClear.Visible"), Boolean)
+        '
+        'chkPersonnel
+        '
+        Me.chkPersonnel.AccessibleDescription = resources.GetString("chkPersonnel.AccessibleDescription")
+        Me.chkPersonnel.AccessibleName = resources.GetString("chkPersonnel.AccessibleName")
+        Me.chkPersonnel.Anchor = CType(resources.GetObject("chkPersonnel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPersonnel.Appearance = CType(resources.GetObject("chkPersonnel.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPersonnel.BackgroundImage = CType(resources.GetObject("chkPersonnel.BackgroundImage"), System.Drawing.Image)
+        Me.chkPersonnel.CheckAlign = CType(resources.GetObject("chkPersonnel.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPersonnel.Dock = CType(resources.GetObject("chkPersonnel.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPersonnel.Enabled = CType(resources.GetObject("chkPersonnel.Enabled"), Boolean)
+        Me.chkPersonnel.FlatStyle = CType(resources.GetObject("chkPersonnel.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPersonnel.Font = CType(resources.GetObject("chkPersonnel.Font"), System.Drawing.Font)
+        Me.chkPersonnel.Image = CType(resources.GetObject("chkPersonnel.Image"), System.Drawing.Image)
+        Me.chkPersonnel.ImageAlign = CType(resources.GetObject("chkPersonnel.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPersonnel.ImageIndex = CType(resources.GetObject("chkPersonnel.ImageIndex"), Integer)
+        Me.chkPersonnel.ImeMode = CType(resources.GetObject("chkPersonnel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPersonnel.Location = CType(resources.GetObject("chkPersonnel.Location"), System.Drawing.Point)
+        Me.chkPersonnel.Name = "chkPersonnel"
+        Me.chkPersonnel.RightToLeft = CType(resources.GetObject("chkPersonnel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPersonnel.Size = CType(resources.GetObject("chkPersonnel.Size"), System.Drawing.Size)
+        Me.chkPersonnel.TabIndex = CType(resources.GetObject("chkPersonnel.TabIndex"), Integer)
+        Me.chkPersonnel.Text = resources.GetString("chkPersonnel.Text")
+        Me.chkPersonnel.TextAlign = CType(resources.GetObject("chkPersonnel.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkPersonnel.Visible = CType(resources.GetObject("chkPersonnel.Visible"), Boolean)
+        '
+        'chkAccessPrivilege
+        '
+        Me.chkAccessPrivilege.AccessibleDescription = resources.GetString("chkAccessPrivilege.AccessibleDescription")
+        Me.chkAccessPrivilege.AccessibleName = resources.GetString("chkAccessPrivilege.AccessibleName")
+        Me.chkAccessPrivilege.Anchor = CType(resources.GetObject("chkAccessPrivilege.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkAccessPrivilege.Appearance = CType(resources.GetObject("chkAccessPrivilege.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkAccessPrivilege.BackgroundImage = CType(resources.GetObject("chkAccessPrivilege.BackgroundImage"), System.Drawing.Image)
+        Me.chkAccessPrivilege.CheckAlign = CType(resources.GetObject("chkAccessPrivilege.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkAccessPrivilege.Dock = CType(resources.GetObject("chkAccessPrivilege.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkAccessPrivilege.Enabled = CType(resources.GetObject("chkAccessPrivilege.Enabled"), Boolean)
+        Me.chkAccessPrivilege.FlatStyle = CType(resources.GetObject("chkAccessPrivilege.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkAccessPrivilege.Font = CType(resources.GetObject("chkAccessPrivilege.Font"), System.Drawing.Font)
+        Me.chkAccessPrivilege.Image = CType(resources.GetObject("chkAccessPrivilege.Image"), System.Drawing.Image)
+        Me.chkAccessPrivilege.ImageAlign = CType(resources.GetObject("chkAccessPrivilege.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkAccessPrivilege.ImageIndex = CType(resources.GetObject("chkAccessPrivilege.ImageIndex"), Integer)
+        Me.chkAccessPrivilege.ImeMode = CType(resources.GetObject("chkAccessPrivilege.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkAccessPrivilege.Location = CType(resources.GetObject("chkAccessPrivilege.Location"), System.Drawing.Point)
+        Me.chkAccessPrivilege.Name = "chkAccessPrivilege"
+        Me.chkAccessPrivilege.RightToLeft = CType(resources.GetObject("chkAccessPrivilege.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkAccessPrivilege.Size = CType(resources.GetObject("chkAccessPrivilege.Size"), System.Drawing.Size)
+        Me.chkAccessPrivilege.TabIndex = CType(resources.GetObject("chkAccessPrivilege.TabIndex"), Integer)
+        Me.chkAccessPrivilege.Text = resources.GetString("chkAccessPrivilege.Text")
+        Me.chkAccessPrivilege.TextAlign = CType(resources.GetObject("chkAccessPrivilege.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkAccessPrivilege.Visible = CType(resources.GetObject("chkAccessPrivilege.Visible"), Boolean)
+        '
+        'chkCardRecords
+        '
+        Me.chkCardRecords.AccessibleDescription = resources.GetString("chkCardRecords.AccessibleDescription")
+        Me.chkCardRecords.AccessibleName = resources.GetString("chkCardRecords.AccessibleName")
+        Me.chkCardRecords.Anchor = CType(resources.GetObject("chkCardRecords.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkCardRecords.Appearance = CType(resources.GetObject("chkCardRecords.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkCardRecords.BackgroundImage = CType(resources.GetObject("chkCardRecords.BackgroundImage"), System.Drawing.Image)
+        Me.chkCardRecords.CheckAlign = CType(resources.GetObject("chkCardRecords.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkCardRecords.Dock = CType(resources.GetObject("chkCardRecords.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkCardRecords.Enabled = CType(resources.GetObject("chkCardRecords.Enabled"), Boolean)
+        Me.chkCardRecords.FlatStyle = CType(resources.GetObject("chkCardRecords.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkCardRecords.Font = CType(resources.GetObject("chkCardRecords.Font"), System.Drawing.Font)
+        Me.chkCardRecords.Image = CType(resources.GetObject("chkCardRecords.Image"), System.Drawing.Image)
+        Me.chkCardRecords.ImageAlign = CType(resources.GetObject("chkCardRecords.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkCardRecords.ImageIndex = CType(resources.GetObject("chkCardRecords.ImageIndex"), Integer)
+        Me.chkCardRecords.ImeMode = CType(resources.GetObject("chkCardRecords.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkCardRecords.Location = CType(resources.GetObject("chkCardRecords.Location"), System.Drawing.Point)
+        Me.chkCardRecords.Name = "chkCardRecords"
+        Me.chkCardRecords.RightToLeft = CType(resources.GetObject("chkCardRecords.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkCardRecords.Size = CType(resources.GetObject("chkCardRecords.Size"), System.Drawing.Size)
+        Me.chkCardRecords.TabIndex = CType(resources.GetObject("chkCardRecords.TabIndex"), Integer)
+        Me.chkCardRecords.Text = resources.GetString("chkCardRecords.Text")
+        Me.chkCardRecords.TextAlign = CType(resources.GetObject("chkCardRecords.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkCardRecords.Visible = CType(resources.GetObject("chkCardRecords.Visible"), Boolean)
+        '
+        'chkAttendanceData
+        '
+        Me.chkAttendanceData.AccessibleDescription = resources.GetString("chkAttendanceData.AccessibleDescription")
+        Me.chkAttendanceData.AccessibleName = resources.GetString("chkAttendanceData.AccessibleName")
+        Me.chkAttendanceData.Anchor = CType(resources.GetObject("chkAttendanceData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkAttendanceData.Appearance = CType(resources.GetObject("chkAttendanceData.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkAttendanceData.BackgroundImage = CType(resources.GetObject("chkAttendanceData.BackgroundImage"), System.Drawing.Image)
+        Me.chkAttendanceData.CheckAlign = CType(resources.GetObject("chkAttendanceData.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceData.Dock = CType(resources.GetObject("chkAttendanceData.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkAttendanceData.Enabled = CType(resources.GetObject("chkAttendanceData.Enabled"), Boolean)
+        Me.chkAttendanceData.FlatStyle = CType(resources.GetObject("chkAttendanceData.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkAttendanceData.Font = CType(resources.GetObject("chkAttendanceData.Font"), System.Drawing.Font)
+        Me.chkAttendanceData.Image = CType(resources.GetObject("chkAttendanceData.Image"), System.Drawing.Image)
+        Me.chkAttendanceData.ImageAlign = CType(resources.GetObject("chkAttendanceData.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceData.ImageIndex = CType(resources.GetObject("chkAttendanceData.ImageIndex"), Integer)
+        Me.chkAttendanceData.ImeMode = CType(resources.GetObject("chkAttendanceData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkAttendanceData.Location = CType(resources.GetObject("chkAttendanceData.Location"), System.Drawing.Point)
+        Me.chkAttendanceData.Name = "chkAttendanceData"
+        Me.chkAttendanceData.RightToLeft = CType(resources.GetObject("chkAttendanceData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkAttendanceData.Size = CType(resources.GetObject("chkAttendanceData.Size"), System.Drawing.Size)
+        Me.chkAttendanceData.TabIndex = CType(resources.GetObject("chkAttendanceData.TabIndex"), Integer)
+        Me.chkAttendanceData.Text = resources.GetString("chkAttendanceData.Text")
+        Me.chkAttendanceData.TextAlign = CType(resources.GetObject("chkAttendanceData.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceData.Visible = CType(resources.GetObject("chkAttendanceData.Visible"), Boolean)
+        '
+        'chkAttendanceStat
+        '
+        Me.chkAttendanceStat.AccessibleDescription = resources.GetString("chkAttendanceStat.AccessibleDescription")
+        Me.chkAttendanceStat.AccessibleName = resources.GetString("chkAttendanceStat.AccessibleName")
+        Me.chkAttendanceStat.Anchor = CType(resources.GetObject("chkAttendanceStat.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkAttendanceStat.Appearance = CType(resources.GetObject("chkAttendanceStat.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkAttendanceStat.BackgroundImage = CType(resources.GetObject("chkAttendanceStat.BackgroundImage"), System.Drawing.Image)
+        Me.chkAttendanceStat.CheckAlign = CType(resources.GetObject("chkAttendanceStat.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceStat.Dock = CType(resources.GetObject("chkAttendanceStat.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkAttendanceStat.Enabled = CType(resources.GetObject("chkAttendanceStat.Enabled"), Boolean)
+        Me.chkAttendanceStat.FlatStyle = CType(resources.GetObject("chkAttendanceStat.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkAttendanceStat.Font = CType(resources.GetObject("chkAttendanceStat.Font"), System.Drawing.Font)
+        Me.chkAttendanceStat.Image = CType(resources.GetObject("chkAttendanceStat.Image"), System.Drawing.Image)
+        Me.chkAttendanceStat.ImageAlign = CType(resources.GetObject("chkAttendanceStat.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceStat.ImageIndex = CType(resources.GetObject("chkAttendanceStat.ImageIndex"), Integer)
+        Me.chkAttendanceStat.ImeMode = CType(resources.GetObject("chkAttendanceStat.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkAttendanceStat.Location = CType(resources.GetObject("chkAttendanceStat.Location"), System.Drawing.Point)
+        Me.chkAttendanceStat.Name = "chkAttendanceStat"
+        Me.chkAttendanceStat.RightToLeft = CType(resources.GetObject("chkAttendanceStat.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkAttendanceStat.Size = CType(resources.GetObject("chkAttendanceStat.Size"), System.Drawing.Size)
+        Me.chkAttendanceStat.TabIndex = CType(resources.GetObject("chkAttendanceStat.TabIndex"), Integer)
+        Me.chkAttendanceStat.Text = resources.GetString("chkAttendanceStat.Text")
+        Me.chkAttendanceStat.TextAlign = CType(resources.GetObject("chkAttendanceStat.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceStat.Visible = CType(resources.GetObject("chkAttendanceStat.Visible"), Boolean)
+        '
+        'chkController
+        '
+        Me.chkController.AccessibleDescription = resources.GetString("chkController.AccessibleDescription")
+        Me.chkController.AccessibleName = resources.GetString("chkController.AccessibleName")
+        Me.chkController.Anchor = CType(resources.GetObject("chkController.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkController.Appearance = CType(resources.GetObject("chkController.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkController.BackgroundImage = CType(resources.GetObject("chkController.BackgroundImage"), System.Drawing.Image)
+        Me.chkController.CheckAlign = CType(resources.GetObject("chkController.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkController.Dock = CType(resources.GetObject("chkController.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkController.Enabled = CType(resources.GetObject("chkController.Enabled"), Boolean)
+        Me.chkController.FlatStyle = CType(resources.GetObject("chkController.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkController.Font = CType(resources.GetObject("chkController.Font"), System.Drawing.Font)
+        Me.chkController.Image = CType(resources.GetObject("chkController.Image"), System.Drawing.Image)
+        Me.chkController.ImageAlign = CType(resources.GetObject("chkController.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkController.ImageIndex = CType(resources.GetObject("chkController.ImageIndex"), Integer)
+        Me.chkController.ImeMode = CType(resources.GetObject("chkController.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkController.Location = CType(resources.GetObject("chkController.Location"), System.Drawing.Point)
+        Me.chkController.Name = "chkController"
+        Me.chkController.RightToLeft = CType(resources.GetObject("chkController.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkController.Size = CType(resources.GetObject("chkController.Size"), System.Drawing.Size)
+        Me.chkController.TabIndex = CType(resources.GetObject("chkController.TabIndex"), Integer)
+        Me.chkController.Text = resources.GetString("chkController.Text")
+        Me.chkController.TextAlign = CType(resources.GetObject("chkController.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkController.Visible = CType(resources.GetObject("chkController.Visible"), Boolean)
+        '
+        'chkTimeProfile
+        '
+        Me.chkTimeProfile.AccessibleDescription = resources.GetString("chkTimeProfile.AccessibleDescription")
+        Me.chkTimeProfile.AccessibleName = resources.GetString("chkTimeProfile.AccessibleName")
+        Me.chkTimeProfile.Anchor = CType(resources.GetObject("chkTimeProfile.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkTimeProfile.Appearance = CType(resources.GetObject("chkTimeProfile.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkTimeProfile.BackgroundImage = CType(resources.GetObject("chkTimeProfile.BackgroundImage"), System.Drawing.Image)
+        Me.chkTimeProfile.CheckAlign = CType(resources.GetObject("chkTimeProfile.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkTimeProfile.Dock = CType(resources.GetObject("chkTimeProfile.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkTimeProfile.Enabled = CType(resources.GetObject("chkTimeProfile.Enabled"), Boolean)
+        Me.chkTimeProfile.FlatStyle = CType(resources.GetObject("chkTimeProfile.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkTimeProfile.Font = CType(resources.GetObject("chkTimeProfile.Font"), System.Drawing.Font)
+        Me.chkTimeProfile.Image = CType(resources.GetObject("chkTimeProfile.Image"), System.Drawing.Image)
+        Me.chkTimeProfile.ImageAlign = CType(resources.GetObject("chkTimeProfile.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkTimeProfile.ImageIndex = CType(resources.GetObject("chkTimeProfile.ImageIndex"), Integer)
+        Me.chkTimeProfile.ImeMode = CType(resources.GetObject("chkTimeProfile.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkTimeProfile.Location = CType(resources.GetObject("chkTimeProfile.Location"), System.Drawing.Point)
+        Me.chkTimeProfile.Name = "chkTimeProfile"
+        Me.chkTimeProfile.RightToLeft = CType(resources.GetObject("chkTimeProfile.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkTimeProfile.Size = CType(resources.GetObject("chkTimeProfile.Size"), System.Drawing.Size)
+        Me.chkTimeProfile.TabIndex = CType(resources.GetObject("chkTimeProfile.TabIndex"), Integer)
+        Me.chkTimeProfile.Text = resources.GetString("chkTimeProfile.Text")
+        Me.chkTimeProfile.TextAlign = CType(resources.GetObject("chkTimeProfile.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkTimeProfile.Visible = CType(resources.GetObject("chkTimeProfile.Visible"), Boolean)
+        '
+        'chkDoor
+        '
+        Me.chkDoor.AccessibleDescription = resources.GetString("chkDoor.AccessibleDescription")
+        Me.chkDoor.AccessibleName = resources.GetString("chkDoor.AccessibleName")
+        Me.chkDoor.Anchor = CType(resources.GetObject("chkDoor.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkDoor.Appearance = CType(resources.GetObject("chkDoor.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkDoor.BackgroundImage = CType(resources.GetObject("chkDoor.BackgroundImage"), System.Drawing.Image)
+        Me.chkDoor.CheckAlign = CType(resources.GetObject("chkDoor.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkDoor.Dock = CType(resources.GetObject("chkDoor.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkDoor.Enabled = CType(resources.GetObject("chkDoor.Enabled"), Boolean)
+        Me.chkDoor.FlatStyle = CType(resources.GetObject("chkDoor.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkDoor.Font = CType(resources.GetObject("chkDoor.Font"), System.Drawing.Font)
+        Me.chkDoor.Image = CType(resources.GetObject("chkDoor.Image"), System.Drawing.Image)
+        Me.chkDoor.ImageAlign = CType(resources.GetObject("chkDoor.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkDoor.ImageIndex = CType(resources.GetObject("chkDoor.ImageIndex"), Integer)
+        Me.chkDoor.ImeMode = CType(resources.GetObject("chkDoor.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkDoor.Location = CType(resources.GetObject("chkDoor.Location"), System.Drawing.Point)
+        Me.chkDoor.Name = "chkDoor"
+        Me.chkDoor.RightToLeft = CType(resources.GetObject("chkDoor.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkDoor.Size = CType(resources.GetObject("chkDoor.Size"), System.Drawing.Size)
+        Me.chkDoor.TabIndex = CType(resources.GetObject("chkDoor.TabIndex"), Integer)
+        Me.chkDoor.Text = resources.GetString("chkDoor.Text")
+        Me.chkDoor.TextAlign = CType(resources.GetObject("chkDoor.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkDoor.Visible = CType(resources.GetObject("chkDoor.Visible"), Boolean)
+        '
+        'chkReader
+        '
+        Me.chkReader.AccessibleDescription = resources.GetString("chkReader.AccessibleDescription")
+        Me.chkReader.AccessibleName = resources.GetString("chkReader.AccessibleName")
+        Me.chkReader.Anchor = CType(resources.GetObject("chkReader.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkReader.Appearance = CType(resources.GetObject("chkReader.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkReader.BackgroundImage = CType(resources.GetObject("chkReader.BackgroundImage"), System.Drawing.Image)
+        Me.chkReader.CheckAlign = CType(resources.GetObject("chkReader.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkReader.Dock = CType(resources.GetObject("chkReader.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkReader.Enabled = CType(resources.GetObject("chkReader.Enabled"), Boolean)
+        Me.chkReader.FlatStyle = CType(resources.GetObject("chkReader.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkReader.Font = CType(resources.GetObject("chkReader.Font"), System.Drawing.Font)
+        Me.chkReader.Image = CType(resources.GetObject("chkReader.Image"), System.Drawing.Image)
+        Me.chkReader.ImageAlign = CType(resources.GetObject("chkReader.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkReader.ImageIndex = CType(resources.GetObject("chkReader.ImageIndex"), Integer)
+        Me.chkReader.ImeMode = CType(resources.GetObject("chkReader.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkReader.Location = CType(resources.GetObject("chkReader.Location"), System.Drawing.Point)
+        Me.chkReader.Name = "chkReader"
+        Me.chkReader.RightToLeft = CType(resources.GetObject("chkReader.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkReader.Size = CType(resources.GetObject("chkReader.Size"), System.Drawing.Size)
+        Me.chkReader.TabIndex = CType(resources.GetObject("chkReader.TabIndex"), Integer)
+        Me.chkReader.Text = resources.GetString("chkReader.Text")
+        Me.chkReader.TextAlign = CType(resources.GetObject("chkReader.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkReader.Visible = CType(resources.GetObject("chkReader.Visible"), Boolean)
+        '
+        'chkSendBuffer
+        '
+        Me.chkSendBuffer.AccessibleDescription = resources.GetString("chkSendBuffer.AccessibleDescription")
+        Me.chkSendBuffer.AccessibleName = resources.GetString("chkSendBuffer.AccessibleName")
+        Me.chkSendBuffer.Anchor = CType(resources.GetObject("chkSendBuffer.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkSendBuffer.Appearance = CType(resources.GetObject("chkSendBuffer.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkSendBuffer.BackgroundImage = CType(resources.GetObject("chkSendBuffer.BackgroundImage"), System.Drawing.Image)
+        Me.chkSendBuffer.CheckAlign = CType(resources.GetObject("chkSendBuffer.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkSendBuffer.Dock = CType(resources.GetObject("chkSendBuffer.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkSendBuffer.Enabled = CType(resources.GetObject("chkSendBuffer.Enabled"), Boolean)
+        Me.chkSendBuffer.FlatStyle = CType(resources.GetObject("chkSendBuffer.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkSendBuffer.Font = CType(resources.GetObject("chkSendBuffer.Font"), System.Drawing.Font)
+        Me.chkSendBuffer.Image = CType(resources.GetObject("chkSendBuffer.Image"), System.Drawing.Image)
+        Me.chkSendBuffer.ImageAlign = CType(resources.GetObject("chkSendBuffer.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkSendBuffer.ImageIndex = CType(resources.GetObject("chkSendBuffer.ImageIndex"), Integer)
+        Me.chkSendBuffer.ImeMode = CType(resources.GetObject("chkSendBuffer.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkSendBuffer.Location = CType(resources.GetObject("chkSendBuffer.Location"), System.Drawing.Point)
+        Me.chkSendBuffer.Name = "chkSendBuffer"
+        Me.chkSendBuffer.RightToLeft = CType(resources.GetObject("chkSendBuffer.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkSendBuffer.Size = CType(resources.GetObject("chkSendBuffer.Size"), System.Drawing.Size)
+        Me.chkSendBuffer.TabIndex = CType(resources.GetObject("chkSendBuffer.TabIndex"), Integer)
+        Me.chkSendBuffer.Text = resources.GetString("chkSendBuffer.Text")
+        Me.chkSendBuffer.TextAlign = CType(resources.GetObject("chkSendBuffer.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkSendBuffer.Visible = CType(resources.GetObject("chkSendBuffer.Visible"), Boolean)
+        '
+        'chkReceiveBuffer
+        '
+        Me.chkReceiveBuffer.AccessibleDescription = resources.GetString("chkReceiveBuffer.AccessibleDescription")
+        Me.chkReceiveBuffer.AccessibleName = resources.GetString("chkReceiveBuffer.AccessibleName")
+        Me.chkReceiveBuffer.Anchor = CType(resources.GetObject("chkReceiveBuffer.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkReceiveBuffer.Appearance = CType(resources.GetObject("chkReceiveBuffer.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkReceiveBuffer.BackgroundImage = CType(resources.GetObject("chkReceiveBuffer.BackgroundImage"), System.Drawing.Image)
+        Me.chkReceiveBuffer.CheckAlign = CType(resources.GetObject("chkReceiveBuffer.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkReceiveBuffer.Dock = CType(resources.GetObject("chkReceiveBuffer.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkReceiveBuffer.Enabled = CType(resources.GetObject("chkReceiveBuffer.Enabled"), Boolean)
+        Me.chkReceiveBuffer.FlatStyle = CType(resources.GetObject("chkReceiveBuffer.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkReceiveBuffer.Font = CType(resources.GetObject("chkReceiveBuffer.Font"), System.Drawing.Font)
+        Me.chkReceiveBuffer.Image = CType(resources.GetObject("chkReceiveBuffer.Image"), System.Drawing.Image)
+        Me.chkReceiveBuffer.ImageAlign = CType(resources.GetObject("chkReceiveBuffer.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkReceiveBuffer.ImageIndex = CType(resources.GetObject("chkReceiveBuffer.ImageIndex"), Integer)
+        Me.chkReceiveBuffer.ImeMode = CType(resources.GetObject("chkReceiveBuffer.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkReceiveBuffer.Location = CType(resources.GetObject("chkReceiveBuffer.Location"), System.Drawing.Point)
+        Me.chkReceiveBuffer.Name = "chkReceiveBuffer"
+        Me.chkReceiveBuffer.RightToLeft = CType(resources.GetObject("chkReceiveBuffer.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkReceiveBuffer.Size = CType(resources.GetObject("chkReceiveBuffer.Size"), System.Drawing.Size)
+        Me.chkReceiveBuffer.TabIndex = CType(resources.GetObject("chkReceiveBuffer.TabIndex"), Integer)
+        Me.chkReceiveBuffer.Text = resources.GetString("chkReceiveBuffer.Text")
+        Me.chkReceiveBuffer.TextAlign = CType(resources.GetObject("chkReceiveBuffer.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkReceiveBuffer.Visible = CType(resources.GetObject("chkReceiveBuffer.Visible"), Boolean)
+        '
+        'chkSignIn
+        '
+        Me.chkSignIn.AccessibleDescription = resources.GetString("chkSignIn.AccessibleDescription")
+        Me.chkSignIn.AccessibleName = resources.GetString("chkSignIn.AccessibleName")
+        Me.chkSignIn.Anchor = CType(resources.GetObject("chkSignIn.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkSignIn.Appearance = CType(resources.GetObject("chkSignIn.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkSignIn.BackgroundImage = CType(resources.GetObject("chkSignIn.BackgroundImage"), System.Drawing.Image)
+        Me.chkSignIn.CheckAlign = CType(resources.GetObject("chkSignIn.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkSignIn.Dock = CType(resources.GetObject("chkSignIn.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkSignIn.Enabled = CType(resources.GetObject("chkSignIn.Enabled"), Boolean)
+        Me.chkSignIn.FlatStyle = CType(resources.GetObject("chkSignIn.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkSignIn.Font = CType(resources.GetObject("chkSignIn.Font"), System.Drawing.Font)
+        Me.chkSignIn.Image = CType(resources.GetObject("chkSignIn.Image"), System.Drawing.Image)
+        Me.chkSignIn.ImageAlign = CType(resources.GetObject("chkSignIn.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkSignIn.ImageIndex = CType(resources.GetObject("chkSignIn.ImageIndex"), Integer)
+        Me.chkSignIn.ImeMode = CType(resources.GetObject("chkSignIn.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkSignIn.Location = CType(resources.GetObject("chkSignIn.Location"), System.Drawing.Point)
+        Me.chkSignIn.Name = "chkSignIn"
+        Me.chkSignIn.RightToLeft = CType(resources.GetObject("chkSignIn.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkSignIn.Size = CType(resources.GetObject("chkSignIn.Size"), System.Drawing.Size)
+        Me.chkSignIn.TabIndex = CType(resources.GetObject("chkSignIn.TabIndex"), Integer)
+        Me.chkSignIn.Text = resources.GetString("chkSignIn.Text")
+        Me.chkSignIn.TextAlign = CType(resources.GetObject("chkSignIn.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkSignIn.Visible = CType(resources.GetObject("chkSignIn.Visible"), Boolean)
+        '
+        'chkLeaveBusinessTrip
+        '
+        Me.chkLeaveBusinessTrip.AccessibleDescription = resources.GetString("chkLeaveBusinessTrip.AccessibleDescription")
+        Me.chkLeaveBusinessTrip.AccessibleName = resources.GetString("chkLeaveBusinessTrip.AccessibleName")
+        Me.chkLeaveBusinessTrip.Anchor = CType(resources.GetObject("chkLeaveBusinessTrip.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkLeaveBusinessTrip.Appearance = CType(resources.GetObject("chkLeaveBusinessTrip.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkLeaveBusinessTrip.BackgroundImage = CType(resources.GetObject("chkLeaveBusinessTrip.BackgroundImage"), System.Drawing.Image)
+        Me.chkLeaveBusinessTrip.CheckAlign = CType(resources.GetObject("chkLeaveBusinessTrip.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeaveBusinessTrip.Dock = CType(resources.GetObject("chkLeaveBusinessTrip.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkLeaveBusinessTrip.Enabled = CType(resources.GetObject("chkLeaveBusinessTrip.Enabled"), Boolean)
+        Me.chkLeaveBusinessTrip.FlatStyle = CType(resources.GetObject("chkLeaveBusinessTrip.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkLeaveBusinessTrip.Font = CType(resources.GetObject("chkLeaveBusinessTrip.Font"), System.Drawing.Font)
+        Me.chkLeaveBusinessTrip.Image = CType(resources.GetObject("chkLeaveBusinessTrip.Image"), System.Drawing.Image)
+        Me.chkLeaveBusinessTrip.ImageAlign = CType(resources.GetObject("chkLeaveBusinessTrip.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeaveBusinessTrip.ImageIndex = CType(resources.GetObject("chkLeaveBusinessTrip.ImageIndex"), Integer)
+        Me.chkLeaveBusinessTrip.ImeMode = CType(resources.GetObject("chkLeaveBusinessTrip.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkLeaveBusinessTrip.Location = CType(resources.GetObject("chkLeaveBusinessTrip.Location"), System.Drawing.Point)
+        Me.chkLeaveBusinessTrip.Name = "chkLeaveBusinessTrip"
+        Me.chkLeaveBusinessTrip.RightToLeft = CType(resources.GetObject("chkLeaveBusinessTrip.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkLeaveBusinessTrip.Size = CType(resources.GetObject("chkLeaveBusinessTrip.Size"), System.Drawing.Size)
+        Me.chkLeaveBusinessTrip.TabIndex = CType(resources.GetObject("chkLeaveBusinessTrip.TabIndex"), Integer)
+        Me.chkLeaveBusinessTrip.Text = resources.GetString("chkLeaveBusinessTrip.Text")
+        Me.chkLeaveBusinessTrip.TextAlign = CType(resources.GetObject("chkLeaveBusinessTrip.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeaveBusinessTrip.Visible = CType(resources.GetObject("chkLeaveBusinessTrip.Visible"), Boolean)
+        '
+        'chkLog
+        '
+        Me.chkLog.AccessibleDescription = resources.GetString("chkLog.AccessibleDescription")
+        Me.chkLog.AccessibleName = resources.GetString("chkLog.AccessibleName")
+        Me.chkLog.Anchor = CType(resources.GetObject("chkLog.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkLog.Appearance = CType(resources.GetObject("chkLog.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkLog.BackgroundImage = CType(resources.GetObject("chkLog.BackgroundImage"), System.Drawing.Image)
+        Me.chkLog.CheckAlign = CType(resources.GetObject("chkLog.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkLog.Dock = CType(resources.GetObject("chkLog.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkLog.Enabled = CType(resources.GetObject("chkLog.Enabled"), Boolean)
+        Me.chkLog.FlatStyle = CType(resources.GetObject("chkLog.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkLog.Font = CType(resources.GetObject("chkLog.Font"), System.Drawing.Font)
+        Me.chkLog.Image = CType(resources.GetObject("chkLog.Image"), System.Drawing.Image)
+        Me.chkLog.ImageAlign = CType(resources.GetObject("chkLog.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkLog.ImageIndex = CType(resources.GetObject("chkLog.ImageIndex"), Integer)
+        Me.chkLog.ImeMode = CType(resources.GetObject("chkLog.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkLog.Location = CType(resources.GetObject("chkLog.Location"), System.Drawing.Point)
+        Me.chkLog.Name = "chkLog"
+        Me.chkLog.RightToLeft = CType(resources.GetObject("chkLog.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkLog.Size = CType(resources.GetObject("chkLog.Size"), System.Drawing.Size)
+        Me.chkLog.TabIndex = CType(resources.GetObject("chkLog.TabIndex"), Integer)
+        Me.chkLog.Text = resources.GetString("chkLog.Text")
+        Me.chkLog.TextAlign = CType(resources.GetObject("chkLog.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkLog.Visible = CType(resources.GetObject("chkLog.Visible"), Boolean)
+        '
+        'chkDepartment
+        '
+        Me.chkDepartment.AccessibleDescription = resources.GetString("chkDepartment.AccessibleDescription")
+        Me.chkDepartment.AccessibleName = resources.GetString("chkDepartment.AccessibleName")
+        Me.chkDepartment.Anchor = CType(resources.GetObject("chkDepartment.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkDepartment.Appearance = CType(resources.GetObject("chkDepartment.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkDepartment.BackgroundImage = CType(resources.GetObject("chkDepartment.BackgroundImage"), System.Drawing.Image)
+        Me.chkDepartment.CheckAlign = CType(resources.GetObject("chkDepartment.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkDepartment.Dock = CType(resources.GetObject("chkDepartment.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkDepartment.Enabled = CType(resources.GetObject("chkDepartment.Enabled"), Boolean)
+        Me.chkDepartment.FlatStyle = CType(resources.GetObject("chkDepartment.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkDepartment.Font = CType(resources.GetObject("chkDepartment.Font"), System.Drawing.Font)
+        Me.chkDepartment.Image = CType(resources.GetObject("chkDepartment.Image"), System.Drawing.Image)
+        Me.chkDepartment.ImageAlign = CType(resources.GetObject("chkDepartment.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkDepartment.ImageIndex = CType(resources.GetObject("chkDepartment.ImageIndex"), Integer)
+        Me.chkDepartment.ImeMode = CType(resources.GetObject("chkDepartment.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkDepartment.Location = CType(resources.GetObject("chkDepartment.Location"), System.Drawing.Point)
+        Me.chkDepartment.Name = "chkDepartment"
+        Me.chkDepartment.RightToLeft = CType(resources.GetObject("chkDepartment.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkDepartment.Size = CType(resources.GetObject("chkDepartment.Size"), System.Drawing.Size)
+        Me.chkDepartment.TabIndex = CType(resources.GetObject("chkDepartment.TabIndex"), Integer)
+        Me.chkDepartment.Text = resources.GetString("chkDepartment.Text")
+        Me.chkDepartment.TextAlign = CType(resources.GetObject("chkDepartment.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkDepartment.Visible = CType(resources.GetObject("chkDepartment.Visible"), Boolean)
+        '
+        'chkTaskList
+        '
+        Me.chkTaskList.AccessibleDescription = resources.GetString("chkTaskList.AccessibleDescription")
+        Me.chkTaskList.AccessibleName = resources.GetString("chkTaskList.AccessibleName")
+        Me.chkTaskList.Anchor = CType(resources.GetObject("chkTaskList.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkTaskList.Appearance = CType(resources.GetObject("chkTaskList.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkTaskList.BackgroundImage = CType(resources.GetObject("chkTaskList.BackgroundImage"), System.Drawing.Image)
+        Me.chkTaskList.CheckAlign = CType(resources.GetObject("chkTaskList.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkTaskList.Dock = CType(resources.GetObject("chkTaskList.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkTaskList.Enabled = CType(resources.GetObject("chkTaskList.Enabled"), Boolean)
+        Me.chkTaskList.FlatStyle = CType(resources.GetObject("chkTaskList.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkTaskList.Font = CType(resources.GetObject("chkTaskList.Font"), System.Drawing.Font)
+        Me.chkTaskList.Image = CType(resources.GetObject("chkTaskList.Image"), System.Drawing.Image)
+        Me.chkTaskList.ImageAlign = CType(resources.GetObject("chkTaskList.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkTaskList.ImageIndex = CType(resources.GetObject("chkTaskList.ImageIndex"), Integer)
+        Me.chkTaskList.ImeMode = CType(resources.GetObject("chkTaskList.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkTaskList.Location = CType(resources.GetObject("chkTaskList.Location"), System.Drawing.Point)
+        Me.chkTaskList.Name = "chkTaskList"
+        Me.chkTaskList.RightToLeft = CType(resources.GetObject("chkTaskList.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkTaskList.Size = CType(resources.GetObject("chkTaskList.Size"), System.Drawing.Size)
+        Me.chkTaskList.TabIndex = CType(resources.GetObject("chkTaskList.TabIndex"), Integer)
+        Me.chkTaskList.Text = resources.GetString("chkTaskList.Text")
+        Me.chkTaskList.TextAlign = CType(resources.GetObject("chkTaskList.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkTaskList.Visible = CType(resources.GetObject("chkTaskList.Visible"), Boolean)
+        '
+        'chkOpenDoorPassword
+        '
+        Me.chkOpenDoorPassword.AccessibleDescription = resources.GetString("chkOpenDoorPassword.AccessibleDescription")
+        Me.chkOpenDoorPassword.AccessibleName = resources.GetString("chkOpenDoorPassword.AccessibleName")
+        Me.chkOpenDoorPassword.Anchor = CType(resources.GetObject("chkOpenDoorPassword.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkOpenDoorPassword.Appearance = CType(resources.GetObject("chkOpenDoorPassword.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkOpenDoorPassword.BackgroundImage = CType(resources.GetObject("chkOpenDoorPassword.BackgroundImage"), System.Drawing.Image)
+        Me.chkOpenDoorPassword.CheckAlign = CType(resources.GetObject("chkOpenDoorPassword.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkOpenDoorPassword.Dock = CType(resources.GetObject("chkOpenDoorPassword.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkOpenDoorPassword.Enabled = CType(resources.GetObject("chkOpenDoorPassword.Enabled"), Boolean)
+        Me.chkOpenDoorPassword.FlatStyle = CType(resources.GetObject("chkOpenDoorPassword.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkOpenDoorPassword.Font = CType(resources.GetObject("chkOpenDoorPassword.Font"), System.Drawing.Font)
+        Me.chkOpenDoorPassword.Image = CType(resources.GetObject("chkOpenDoorPassword.Image"), System.Drawing.Image)
+        Me.chkOpenDoorPassword.ImageAlign = CType(resources.GetObject("chkOpenDoorPassword.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkOpenDoorPassword.ImageIndex = CType(resources.GetObject("chkOpenDoorPassword.ImageIndex"), Integer)
+        Me.chkOpenDoorPassword.ImeMode = CType(resources.GetObject("chkOpenDoorPassword.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkOpenDoorPassword.Location = CType(resources.GetObject("chkOpenDoorPassword.Location"), System.Drawing.Point)
+        Me.chkOpenDoorPassword.Name = "chkOpenDoorPassword"
+        Me.chkOpenDoorPassword.RightToLeft = CType(resources.GetObject("chkOpenDoorPassword.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkOpenDoorPassword.Size = CType(resources.GetObject("chkOpenDoorPassword.Size"), System.Drawing.Size)
+        Me.chkOpenDoorPassword.TabIndex = CType(resources.GetObject("chkOpenDoorPassword.TabIndex"), Integer)
+        Me.chkOpenDoorPassword.Text = resources.GetString("chkOpenDoorPassword.Text")
+        Me.chkOpenDoorPassword.TextAlign = CType(resources.GetObject("chkOpenDoorPassword.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkOpenDoorPassword.Visible = CType(resources.GetObject("chkOpenDoorPassword.Visible"), Boolean)
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.AccessibleDescription = resources.GetString("GroupBox2.AccessibleDescription")
+        Me.GroupBox2.AccessibleName = resources.GetString("GroupBox2.AccessibleName")
+        Me.GroupBox2.Anchor = CType(resources.GetObject("GroupBox2.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.BackgroundImage = CType(resources.GetObject("GroupBox2.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox2.Controls.Add(Me.cmdClearControllers)
+        Me.GroupBox2.Controls.Add(Me.cmdClearConsumers)
+        Me.GroupBox2.Controls.Add(Me.cmdClearPrivilege)
+        Me.GroupBox2.Controls.Add(Me.cmdCardRecords)
+        Me.GroupBox2.Controls.Add(Me.cmdClearControlSegs)
+        Me.GroupBox2.Controls.Add(Me.cmdClearCards)
+        Me.GroupBox2.Controls.Add(Me.cmdClearDoors)
+        Me.GroupBox2.Controls.Add(Me.cmdClearReaders)
+        Me.GroupBox2.Controls.Add(Me.cmdClearCommReceiveBackup)
+        Me.GroupBox2.Dock = CType(resources.GetObject("GroupBox2.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox2.Enabled = CType(resources.GetObject("GroupBox2.Enabled"), Boolean)
+        Me.GroupBox2.Font = CType(resources.GetObject("GroupBox2.Font"), System.Drawing.Font)
+        Me.GroupBox2.ImeMode = CType(resources.GetObject("GroupBox2.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox2.Location = CType(resources.GetObject("GroupBox2.Location"), System.Drawing.Point)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.RightToLeft = CType(resources.GetObject("GroupBox2.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox2.Size = CType(resources.GetObject("GroupBox2.Size"), System.Drawing.Size)
+        Me.GroupBox2.TabIndex = CType(resources.GetObject("GroupBox2.TabIndex"), Integer)
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = resources.GetString("GroupBox2.Text")
+        Me.GroupBox2.Visible = CType(resources.GetObject("GroupBox2.Visible"), Boolean)
+        '
+        'grpSet
+        '
+        Me.grpSet.AccessibleDescription = resources.GetString("grpSet.AccessibleDescription")
+        Me.grpSet.AccessibleName = resources.GetString("grpSet.AccessibleName")
+        Me.grpSet.Anchor = CType(resources.GetObject("grpSet.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpSet.BackgroundImage = CType(resources.GetObject("grpSet.BackgroundImage"), System.Drawing.Image)
+        Me.grpSet.Controls.Add(Me.btnRestoreDefault)
+        Me.grpSet.Controls.Add(Me.chkAttendanceParam)
+        Me.grpSet.Controls.Add(Me.chkAttReportPrintOption)
+        Me.grpSet.Controls.Add(Me.chkLeave)
+        Me.grpSet.Controls.Add(Me.chkHolidayType)
+        Me.grpSet.Controls.Add(Me.chkCommParam)
+        Me.grpSet.Controls.Add(Me.chkExtensiveFunction)
+        Me.grpSet.Controls.Add(Me.chkOperator)
+        Me.grpSet.Dock = CType(resources.GetObject("grpSet.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpSet.Enabled = CType(resources.GetObject("grpSet.Enabled"), Boolean)
+        Me.grpSet.Font = CType(resources.GetObject("grpSet.Font"), System.Drawing.Font)
+        Me.grpSet.ImeMode = CType(resources.GetObject("grpSet.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpSet.Location = CType(resources.GetObject("grpSet.Location"), System.Drawing.Point)
+        Me.grpSet.Name = "grpSet"
+        Me.grpSet.RightToLeft = CType(resources.GetObject("grpSet.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpSet.Size = CType(resources.GetObject("grpSet.Size"), System.Drawing.Size)
+        Me.grpSet.TabIndex = CType(resources.GetObject("grpSet.TabIndex"), Integer)
+        Me.grpSet.TabStop = False
+        Me.grpSet.Text = resources.GetString("grpSet.Text")
+        Me.grpSet.Visible = CType(resources.GetObject("grpSet.Visible"), Boolean)
+        '
+        'btnRestoreDefault
+        '
+        Me.btnRestoreDefault.AccessibleDescription = resources.GetString("btnRestoreDefault.AccessibleDescription")
+        Me.btnRestoreDefault.AccessibleName = resources.GetString("btnRestoreDefault.AccessibleName")
+        Me.btnRestoreDefault.Anchor = CType(resources.GetObject("btnRestoreDefault.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.btnRestoreDefault.BackgroundImage = CType(resources.GetObject("btnRestoreDefault.BackgroundImage"), System.Drawing.Image)
+        Me.btnRestoreDefault.Dock = CType(resources.GetObject("btnRestoreDefault.Dock"), System.Windows.Forms.DockStyle)
+        Me.btnRestoreDefault.Enabled = CType(resources.GetObject("btnRestoreDefault.Enabled"), Boolean)
+        Me.btnRestoreDefault.FlatStyle = CType(resources.GetObject("btnRestoreDefault.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.btnRestoreDefault.Font = CType(resources.GetObject("btnRestoreDefault.Font"), System.Drawing.Font)
+        Me.btnRestoreDefault.Image = CType(resources.GetObject("btnRestoreDefault.Image"), System.Drawing.Image)
+        Me.btnRestoreDefault.ImageAlign = CType(resources.GetObject("btnRestoreDefault.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.btnRestoreDefault.ImageIndex = CType(resources.GetObject("btnRestoreDefault.ImageIndex"), Integer)
+        Me.btnRestoreDefault.ImeMode = CType(resources.GetObject("btnRestoreDefault.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.btnRestoreDefault.Location = CType(resources.GetObject("btnRestoreDefault.Location"), System.Drawing.Point)
+        Me.btnRestoreDefault.Name = "btnRestoreDefault"
+        Me.btnRestoreDefault.RightToLeft = CType(resources.GetObject("btnRestoreDefault.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.btnRestoreDefault.Size = CType(resources.GetObject("btnRestoreDefault.Size"), System.Drawing.Size)
+        Me.btnRestoreDefault.TabIndex = CType(resources.GetObject("btnRestoreDefault.TabIndex"), Integer)
+        Me.btnRestoreDefault.Text = resources.GetString("btnRestoreDefault.Text")
+        Me.btnRestoreDefault.TextAlign = CType(resources.GetObject("btnRestoreDefault.TextAlign"), System.Drawing.ContentAlignment)
+        Me.btnRestoreDefault.Visible = CType(resources.GetObject("btnRestoreDefault.Visible"), Boolean)
+        '
+        'chkAttendanceParam
+        '
+        Me.chkAttendanceParam.AccessibleDescription = resources.GetString("chkAttendanceParam.AccessibleDescription")
+        Me.chkAttendanceParam.AccessibleName = resources.GetString("chkAttendanceParam.AccessibleName")
+        Me.chkAttendanceParam.Anchor = CType(resources.GetObject("chkAttendanceParam.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkAttendanceParam.Appearance = CType(resources.GetObject("chkAttendanceParam.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkAttendanceParam.BackgroundImage = CType(resources.GetObject("chkAttendanceParam.BackgroundImage"), System.Drawing.Image)
+        Me.chkAttendanceParam.CheckAlign = CType(resources.GetObject("chkAttendanceParam.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceParam.Dock = CType(resources.GetObject("chkAttendanceParam.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkAttendanceParam.Enabled = CType(resources.GetObject("chkAttendanceParam.Enabled"), Boolean)
+        Me.chkAttendanceParam.FlatStyle = CType(resources.GetObject("chkAttendanceParam.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkAttendanceParam.Font = CType(resources.GetObject("chkAttendanceParam.Font"), System.Drawing.Font)
+        Me.chkAttendanceParam.Image = CType(resources.GetObject("chkAttendanceParam.Image"), System.Drawing.Image)
+        Me.chkAttendanceParam.ImageAlign = CType(resources.GetObject("chkAttendanceParam.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceParam.ImageIndex = CType(resources.GetObject("chkAttendanceParam.ImageIndex"), Integer)
+        Me.chkAttendanceParam.ImeMode = CType(resources.GetObject("chkAttendanceParam.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkAttendanceParam.Location = CType(resources.GetObject("chkAttendanceParam.Location"), System.Drawing.Point)
+        Me.chkAttendanceParam.Name = "chkAttendanceParam"
+        Me.chkAttendanceParam.RightToLeft = CType(resources.GetObject("chkAttendanceParam.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkAttendanceParam.Size = CType(resources.GetObject("chkAttendanceParam.Size"), System.Drawing.Size)
+        Me.chkAttendanceParam.TabIndex = CType(resources.GetObject("chkAttendanceParam.TabIndex"), Integer)
+        Me.chkAttendanceParam.Text = resources.GetString("chkAttendanceParam.Text")
+        Me.chkAttendanceParam.TextAlign = CType(resources.GetObject("chkAttendanceParam.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttendanceParam.Visible = CType(resources.GetObject("chkAttendanceParam.Visible"), Boolean)
+        '
+        'chkAttReportPrintOption
+        '
+        Me.chkAttReportPrintOption.AccessibleDescription = resources.GetString("chkAttReportPrintOption.AccessibleDescription")
+        Me.chkAttReportPrintOption.AccessibleName = resources.GetString("chkAttReportPrintOption.AccessibleName")
+        Me.chkAttReportPrintOption.Anchor = CType(resources.GetObject("chkAttReportPrintOption.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkAttReportPrintOption.Appearance = CType(resources.GetObject("chkAttReportPrintOption.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkAttReportPrintOption.BackgroundImage = CType(resources.GetObject("chkAttReportPrintOption.BackgroundImage"), System.Drawing.Image)
+        Me.chkAttReportPrintOption.CheckAlign = CType(resources.GetObject("chkAttReportPrintOption.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttReportPrintOption.Dock = CType(resources.GetObject("chkAttReportPrintOption.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkAttReportPrintOption.Enabled = CType(resources.GetObject("chkAttReportPrintOption.Enabled"), Boolean)
+        Me.chkAttReportPrintOption.FlatStyle = CType(resources.GetObject("chkAttReportPrintOption.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkAttReportPrintOption.Font = CType(resources.GetObject("chkAttReportPrintOption.Font"), System.Drawing.Font)
+        Me.chkAttReportPrintOption.Image = CType(resources.GetObject("chkAttReportPrintOption.Image"), System.Drawing.Image)
+        Me.chkAttReportPrintOption.ImageAlign = CType(resources.GetObject("chkAttReportPrintOption.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttReportPrintOption.ImageIndex = CType(resources.GetObject("chkAttReportPrintOption.ImageIndex"), Integer)
+        Me.chkAttReportPrintOption.ImeMode = CType(resources.GetObject("chkAttReportPrintOption.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkAttReportPrintOption.Location = CType(resources.GetObject("chkAttReportPrintOption.Location"), System.Drawing.Point)
+        Me.chkAttReportPrintOption.Name = "chkAttReportPrintOption"
+        Me.chkAttReportPrintOption.RightToLeft = CType(resources.GetObject("chkAttReportPrintOption.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkAttReportPrintOption.Size = CType(resources.GetObject("chkAttReportPrintOption.Size"), System.Drawing.Size)
+        Me.chkAttReportPrintOption.TabIndex = CType(resources.GetObject("chkAttReportPrintOption.TabIndex"), Integer)
+        Me.chkAttReportPrintOption.Text = resources.GetString("chkAttReportPrintOption.Text")
+        Me.chkAttReportPrintOption.TextAlign = CType(resources.GetObject("chkAttReportPrintOption.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkAttReportPrintOption.Visible = CType(resources.GetObject("chkAttReportPrintOption.Visible"), Boolean)
+        '
+        'chkLeave
+        '
+        Me.chkLeave.AccessibleDescription = resources.GetString("chkLeave.AccessibleDescription")
+        Me.chkLeave.AccessibleName = resources.GetString("chkLeave.AccessibleName")
+        Me.chkLeave.Anchor = CType(resources.GetObject("chkLeave.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkLeave.Appearance = CType(resources.GetObject("chkLeave.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkLeave.BackgroundImage = CType(resources.GetObject("chkLeave.BackgroundImage"), System.Drawing.Image)
+        Me.chkLeave.CheckAlign = CType(resources.GetObject("chkLeave.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeave.Dock = CType(resources.GetObject("chkLeave.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkLeave.Enabled = CType(resources.GetObject("chkLeave.Enabled"), Boolean)
+        Me.chkLeave.FlatStyle = CType(resources.GetObject("chkLeave.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkLeave.Font = CType(resources.GetObject("chkLeave.Font"), System.Drawing.Font)
+        Me.chkLeave.Image = CType(resources.GetObject("chkLeave.Image"), System.Drawing.Image)
+        Me.chkLeave.ImageAlign = CType(resources.GetObject("chkLeave.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeave.ImageIndex = CType(resources.GetObject("chkLeave.ImageIndex"), Integer)
+        Me.chkLeave.ImeMode = CType(resources.GetObject("chkLeave.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkLeave.Location = CType(resources.GetObject("chkLeave.Location"), System.Drawing.Point)
+        Me.chkLeave.Name = "chkLeave"
+        Me.chkLeave.RightToLeft = CType(resources.GetObject("chkLeave.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkLeave.Size = CType(resources.GetObject("chkLeave.Size"), System.Drawing.Size)
+        Me.chkLeave.TabIndex = CType(resources.GetObject("chkLeave.TabIndex"), Integer)
+        Me.chkLeave.Text = resources.GetString("chkLeave.Text")
+        Me.chkLeave.TextAlign = CType(resources.GetObject("chkLeave.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkLeave.Visible = CType(resources.GetObject("chkLeave.Visible"), Boolean)
+        '
+        'chkHolidayType
+        '
+        Me.chkHolidayType.AccessibleDescription = resources.GetString("chkHolidayType.AccessibleDescription")
+        Me.chkHolidayType.AccessibleName = resources.GetString("chkHolidayType.AccessibleName")
+        Me.chkHolidayType.Anchor = CType(resources.GetObject("chkHolidayType.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkHolidayType.Appearance = CType(resources.GetObject("chkHolidayType.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkHolidayType.BackgroundImage = CType(resources.GetObject("chkHolidayType.BackgroundImage"), System.Drawing.Image)
+        Me.chkHolidayType.CheckAlign = CType(resources.GetObject("chkHolidayType.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkHolidayType.Dock = CType(resources.GetObject("chkHolidayType.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkHolidayType.Enabled = CType(resources.GetObject("chkHolidayType.Enabled"), Boolean)
+        Me.chkHolidayType.FlatStyle = CType(resources.GetObject("chkHolidayType.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkHolidayType.Font = CType(resources.GetObject("chkHolidayType.Font"), System.Drawing.Font)
+        Me.chkHolidayType.Image = CType(resources.GetObject("chkHolidayType.Image"), System.Drawing.Image)
+        Me.chkHolidayType.ImageAlign = CType(resources.GetObject("chkHolidayType.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkHolidayType.ImageIndex = CType(resources.GetObject("chkHolidayType.ImageIndex"), Integer)
+        Me.chkHolidayType.ImeMode = CType(resources.GetObject("chkHolidayType.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkHolidayType.Location = CType(resources.GetObject("chkHolidayType.Location"), System.Drawing.Point)
+        Me.chkHolidayType.Name = "chkHolidayType"
+        Me.chkHolidayType.RightToLeft = CType(resources.GetObject("chkHolidayType.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkHolidayType.Size = CType(resources.GetObject("chkHolidayType.Size"), System.Drawing.Size)
+        Me.chkHolidayType.TabIndex = CType(resources.GetObject("chkHolidayType.TabIndex"), Integer)
+        Me.chkHolidayType.Text = resources.GetString("chkHolidayType.Text")
+        Me.chkHolidayType.TextAlign = CType(resources.GetObject("chkHolidayType.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkHolidayType.Visible = CType(resources.GetObject("chkHolidayType.Visible"), Boolean)
+        '
+        'chkCommParam
+        '
+        Me.chkCommParam.AccessibleDescription = resources.GetString("chkCommParam.AccessibleDescription")
+        Me.chkCommParam.AccessibleName = resources.GetString("chkCommParam.AccessibleName")
+        Me.chkCommParam.Anchor = CType(resources.GetObject("chkCommParam.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkCommParam.Appearance = CType(resources.GetObject("chkCommParam.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkCommParam.BackgroundImage = CType(resources.GetObject("chkCommParam.BackgroundImage"), System.Drawing.Image)
+        Me.chkCommParam.CheckAlign = CType(resources.GetObject("chkCommParam.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkCommParam.Dock = CType(resources.GetObject("chkCommParam.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkCommParam.Enabled = CType(resources.GetObject("chkCommParam.Enabled"), Boolean)
+        Me.chkCommParam.FlatStyle = CType(resources.GetObject("chkCommParam.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkCommParam.Font = CType(resources.GetObject("chkCommParam.Font"), System.Drawing.Font)
+        Me.chkCommParam.Image = CType(resources.GetObject("chkCommParam.Image"), System.Drawing.Image)
+        Me.chkCommParam.ImageAlign = CType(resources.GetObject("chkCommParam.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkCommParam.ImageIndex = CType(resources.GetObject("chkCommParam.ImageIndex"), Integer)
+        Me.chkCommParam.ImeMode = CType(resources.GetObject("chkCommParam.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkCommParam.Location = CType(resources.GetObject("chkCommParam.Location"), System.Drawing.Point)
+        Me.chkCommParam.Name = "chkCommParam"
+        Me.chkCommParam.RightToLeft = CType(resources.GetObject("chkCommParam.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkCommParam.Size = CType(resources.GetObject("chkCommParam.Size"), System.Drawing.Size)
+        Me.chkCommParam.TabIndex = CType(resources.GetObject("chkCommParam.TabIndex"), Integer)
+        Me.chkCommParam.Text = resources.GetString("chkCommParam.Text")
+        Me.chkCommParam.TextAlign = CType(resources.GetObject("chkCommParam.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkCommParam.Visible = CType(resources.GetObject("chkCommParam.Visible"), Boolean)
+        '
+        'chkExtensiveFunction
+        '
+        Me.chkExtensiveFunction.AccessibleDescription = resources.GetString("chkExtensiveFunction.AccessibleDescription")
+        Me.chkExtensiveFunction.AccessibleName = resources.GetString("chkExtensiveFunction.AccessibleName")
+        Me.chkExtensiveFunction.Anchor = CType(resources.GetObject("chkExtensiveFunction.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkExtensiveFunction.Appearance = CType(resources.GetObject("chkExtensiveFunction.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkExtensiveFunction.BackgroundImage = CType(resources.GetObject("chkExtensiveFunction.BackgroundImage"), System.Drawing.Image)
+        Me.chkExtensiveFunction.CheckAlign = CType(resources.GetObject("chkExtensiveFunction.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkExtensiveFunction.Dock = CType(resources.GetObject("chkExtensiveFunction.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkExtensiveFunction.Enabled = CType(resources.GetObject("chkExtensiveFunction.Enabled"), Boolean)
+        Me.chkExtensiveFunction.FlatStyle = CType(resources.GetObject("chkExtensiveFunction.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkExtensiveFunction.Font = CType(resources.GetObject("chkExtensiveFunction.Font"), System.Drawing.Font)
+        Me.chkExtensiveFunction.Image = CType(resources.GetObject("chkExtensiveFunction.Image"), System.Drawing.Image)
+        Me.chkExtensiveFunction.ImageAlign = CType(resources.GetObject("chkExtensiveFunction.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkExtensiveFunction.ImageIndex = CType(resources.GetObject("chkExtensiveFunction.ImageIndex"), Integer)
+        Me.chkExtensiveFunction.ImeMode = CType(resources.GetObject("chkExtensiveFunction.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkExtensiveFunction.Location = CType(resources.GetObject("chkExtensiveFunction.Location"), System.Drawing.Point)
+        Me.chkExtensiveFunction.Name = "chkExtensiveFunction"
+        Me.chkExtensiveFunction.RightToLeft = CType(resources.GetObject("chkExtensiveFunction.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkExtensiveFunction.Size = CType(resources.GetObject("chkExtensiveFunction.Size"), System.Drawing.Size)
+        Me.chkExtensiveFunction.TabIndex = CType(resources.GetObject("chkExtensiveFunction.TabIndex"), Integer)
+        Me.chkExtensiveFunction.Text = resources.GetString("chkExtensiveFunction.Text")
+        Me.chkExtensiveFunction.TextAlign = CType(resources.GetObject("chkExtensiveFunction.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkExtensiveFunction.Visible = CType(resources.GetObject("chkExtensiveFunction.Visible"), Boolean)
+        '
+        'chkOperator
+        '
+        Me.chkOperator.AccessibleDescription = resources.GetString("chkOperator.AccessibleDescription")
+        Me.chkOperator.AccessibleName = resources.GetString("chkOperator.AccessibleName")
+        Me.chkOperator.Anchor = CType(resources.GetObject("chkOperator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkOperator.Appearance = CType(resources.GetObject("chkOperator.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkOperator.BackgroundImage = CType(resources.GetObject("chkOperator.BackgroundImage"), System.Drawing.Image)
+        Me.chkOperator.CheckAlign = CType(resources.GetObject("chkOperator.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkOperator.Dock = CType(resources.GetObject("chkOperator.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkOperator.Enabled = CType(resources.GetObject("chkOperator.Enabled"), Boolean)
+        Me.chkOperator.FlatStyle = CType(resources.GetObject("chkOperator.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkOperator.Font = CType(resources.GetObject("chkOperator.Font"), System.Drawing.Font)
+        Me.chkOperator.Image = CType(resources.GetObject("chkOperator.Image"), System.Drawing.Image)
+        Me.chkOperator.ImageAlign = CType(resources.GetObject("chkOperator.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkOperator.ImageIndex = CType(resources.GetObject("chkOperator.ImageIndex"), Integer)
+        Me.chkOperator.ImeMode = CType(resources.GetObject("chkOperator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkOperator.Location = CType(resources.GetObject("chkOperator.Location"), System.Drawing.Point)
+        Me.chkOperator.Name = "chkOperator"
+        Me.chkOperator.RightToLeft = CType(resources.GetObject("chkOperator.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkOperator.Size = CType(resources.GetObject("chkOperator.Size"), System.Drawing.Size)
+        Me.chkOperator.TabIndex = CType(resources.GetObject("chkOperator.TabIndex"), Integer)
+        Me.chkOperator.Text = resources.GetString("chkOperator.Text")
+        Me.chkOperator.TextAlign = CType(resources.GetObject("chkOperator.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkOperator.Visible = CType(resources.GetObject("chkOperator.Visible"), Boolean)
+        '
+        'btnClose
+        '
+        Me.btnClose.AccessibleDescription = resources.GetString("btnClose.AccessibleDescription")
+        Me.btnClose.AccessibleName = resources.GetString("btnClose.AccessibleName")
+        Me.btnClose.Anchor = CType(resources.GetObject("btnClose.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.btnClose.BackgroundImage = CType(resources.GetObject("btnClose.BackgroundImage"), System.Drawing.Image)
+        Me.btnClose.Dock = CType(resources.GetObject("btnClose.Dock"), System.Windows.Forms.DockStyle)
+        Me.btnClose.Enabled = CType(resources.GetObject("btnClose.Enabled"), Boolean)
+        Me.btnClose.FlatStyle = CType(resources.GetObject("btnClose.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.btnClose.Font = CType(resources.GetObject("btnClose.Font"), System.Drawing.Font)
+        Me.btnClose.Image = CType(resources.GetObject("btnClose.Image"), System.Drawing.Image)
+        Me.btnClose.ImageAlign = CType(resources.GetObject("btnClose.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.btnClose.ImageIndex = CType(resources.GetObject("btnClose.ImageIndex"), Integer)
+        Me.btnClose.ImeMode = CType(resources.GetObject("btnClose.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.btnClose.Location = CType(resources.GetObject("btnClose.Location"), System.Drawing.Point)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.RightToLeft = CType(resources.GetObject("btnClose.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.btnClose.Size = CType(resources.GetObject("btnClose.Size"), System.Drawing.Size)
+        Me.btnClose.TabIndex = CType(resources.GetObject("btnClose.TabIndex"), Integer)
+        Me.btnClose.Text = resources.GetString("btnClose.Text")
+        Me.btnClose.TextAlign = CType(resources.GetObject("btnClose.TextAlign"), System.Drawing.ContentAlignment)
+        Me.btnClose.Visible = CType(resources.GetObject("btnClose.Visible"), Boolean)
+        '
+        'btnImport
+        '
+        Me.btnImport.AccessibleDescription = resources.GetString("btnImport.AccessibleDescription")
+        Me.btnImport.AccessibleName = resources.GetString("btnImport.AccessibleName")
+        Me.btnImport.Anchor = CType(resources.GetObject("btnImport.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.btnImport.BackgroundImage = CType(resources.GetObject("btnImport.BackgroundImage"), System.Drawing.Image)
+        Me.btnImport.Dock = CType(resources.GetObject("btnImport.Dock"), System.Windows.Forms.DockStyle)
+        Me.btnImport.Enabled = CType(resources.GetObject("btnImport.Enabled"), Boolean)
+        Me.btnImport.FlatStyle = CType(resources.GetObject("btnImport.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.btnImport.Font = CType(resources.GetObject("btnImport.Font"), System.Drawing.Font)
+        Me.btnImport.Image = CType(resources.GetObject("btnImport.Image"), System.Drawing.Image)
+        Me.btnImport.ImageAlign = CType(resources.GetObject("btnImport.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.btnImport.ImageIndex = CType(resources.GetObject("btnImport.ImageIndex"), Integer)
+        Me.btnImport.ImeMode = CType(resources.GetObject("btnImport.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.btnImport.Location = CType(resources.GetObject("btnImport.Location"), System.Drawing.Point)
+        Me.btnImport.Name = "btnImport"
+        Me.btnImport.RightToLeft = CType(resources.GetObject("btnImport.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.btnImport.Size = CType(resources.GetObject("btnImport.Size"), System.Drawing.Size)
+        Me.btnImport.TabIndex = CType(resources.GetObject("btnImport.TabIndex"), Integer)
+        Me.btnImport.Text = resources.GetString("btnImport.Text")
+        Me.btnImport.TextAlign = CType(resources.GetObject("btnImport.TextAlign"), System.Drawing.ContentAlignment)
+        Me.btnImport.Visible = CType(resources.GetObject("btnImport.Visible"), Boolean)
+        '
+        'dfrmDbmanage
+        '
+        Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
+        Me.AccessibleName = resources.GetString("$this.AccessibleName")
+        Me.AutoScaleBaseSize = CType(resources.GetObject("$this.AutoScaleBaseSize"), System.Drawing.Size)
+        Me.AutoScroll = CType(resources.GetObject("$this.AutoScroll"), Boolean)
+        Me.AutoScrollMargin = CType(resources.GetObject("$this.AutoScrollMargin"), System.Drawing.Size)
+        Me.AutoScrollMinSize = CType(resources.GetObject("$this.AutoScrollMinSize"), System.Drawing.Size)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.ClientSize = CType(resources.GetObject("$this.ClientSize"), System.Drawing.Size)
+        Me.Controls.Add(Me.btnImport)
+        Me.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.grpSet)
+        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.cmdCompactDatabase)
+        Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
+        Me.Font = CType(resources.GetObject("$this.Font"), System.Drawing.Font)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ImeMode = CType(resources.GetObject("$this.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
+        Me.MaximumSize = CType(resources.GetObject("$this.MaximumSize"), System.Drawing.Size)
+        Me.MinimumSize = CType(resources.GetObject("$this.MinimumSize"), System.Drawing.Size)
+        Me.Name = "dfrmDbmanage"
+        Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.StartPosition = CType(resources.GetObject("$this.StartPosition"), System.Windows.Forms.FormStartPosition)
+        Me.Text = resources.GetString("$this.Text")
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.grpSet.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

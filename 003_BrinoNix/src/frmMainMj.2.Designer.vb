@@ -1,0 +1,67 @@
+Partial Class frmMainMj
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdBeginTitle As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink60 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin3 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink61 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin4 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink62 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin5 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink63 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin6 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink64 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin7 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink65 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBegin8 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink66 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents cmdBeginClose As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink67 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink58 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink68 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandControl1 As C1.Win.C1Command.C1CommandControl
+    Friend WithEvents chkNextTime As System.Windows.Forms.CheckBox
+    Friend WithEvents C1CommandDock1 As C1.Win.C1Command.C1CommandDock
+    Friend WithEvents C1DockingTab1 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents C1DockingTabPage1 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1DockingTabPage2 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1ToolBar2 As C1.Win.C1Command.C1ToolBar
+    Friend WithEvents C1CommandLink69 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink70 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink71 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink72 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink73 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink74 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink75 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink76 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents chkNextTime2 As System.Windows.Forms.CheckBox
+    Friend WithEvents C1CommandLink77 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink78 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandControl2 As C1.Win.C1Command.C1CommandControl
+    Friend WithEvents C1CommandLink79 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink80 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents mnuSystemCharacteristic As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink81 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1Command2 As C1.Win.C1Command.C1Command
+    Friend WithEvents mnuShiftSet As C1.Win.C1Command.C1Command
+    Friend WithEvents mnuShiftArrange As C1.Win.C1Command.C1Command
+    Friend WithEvents mnuShiftAttReport As C1.Win.C1Command.C1Command
+    Friend WithEvents mnuShiftAttStatistic As C1.Win.C1Command.C1Command
+    Friend WithEvents mnuShiftRule As C1.Win.C1Command.C1Command
+    Friend WithEvents C1Command3 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink89 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink90 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1Command4 As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink91 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink92 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents C1CommandLink82 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents mnuManual As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink83 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents mnuWarn As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink84 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents mnuControllerPassword As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink85 As C1.Win.C1Command.C1CommandLink
+    Friend WithEvents mnuAntiBack As C1.Win.C1Command.C1Command
+    Friend WithEvents C1CommandLink86 As C1.Win.C1Command.C1CommandLink
+
+End Class
