@@ -17,6 +17,18 @@ namespace JPGVIEWLib {
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DJpgView {
         
+        [DispId(1)]
+        string filename { get; set; }
+        
+        [DispId(2)]
+        string strIpAddr { get; set; }
+        
+        [DispId(3)]
+        string strUserName { get; set; }
+        
+        [DispId(4)]
+        string strPassword { get; set; }
+        
         /// <summary>
         /// A short parameter travels as a 16-bit VT_I2, so values outside -32768..32767 cannot be
         /// passed.
@@ -421,31 +433,24 @@ namespace JPGVIEWLib {
     /// including the BStr marshalling, or the event sink cannot forward the call.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_AddDurationOKEventHandler(int bOK, [MarshalAs(UnmanagedType.BStr)] string szFName);
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_ClickEventHandler();
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_CreateAVIFileStatusEventHandler(int bAviOK, [MarshalAs(UnmanagedType.BStr)] string szFileName);
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_CreateAVIStatusEventHandler(int bOK);
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_DblClickEventHandler();
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_ImageCommingEventHandler();
     
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_ImageFactorChangeEventHandler();
     
     /// <summary>
@@ -453,6 +458,5 @@ namespace JPGVIEWLib {
     /// positions, mirroring the MouseDown event signature.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DJpgViewEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 }
