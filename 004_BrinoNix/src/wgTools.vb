@@ -400,7 +400,7 @@ Public Class wgTools
     Public Shared Function msDateToWgDate(ByVal msDate As Date, ByRef YMDH As Byte, ByRef YMDL As Byte, Optional ByRef HMSH As Byte = Nothing, Optional ByRef HMSL As Byte = Nothing) As Long
         Try
             YMDH = (Year(msDate) Mod 100) * 2 + Int(Month(msDate) / 8)
-            YMDL = (Month(msDate) Mod 8) * 32 + Day(msDate)
+            YMDL = (Month(msDate) Mod 8) * 32 + DateAndTime.Day(msDate)
             HMSH = Hour(msDate) * 8 + Int(Minute(msDate) / 8)
             HMSL = (Minute(msDate) Mod 8) * 32 + Int(Second(msDate) / 2)
             Exit Try
