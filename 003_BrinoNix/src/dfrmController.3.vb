@@ -374,7 +374,7 @@ Partial Public Class dfrmController
             If txtIPAddr.Text = "" Then
                 ' A default address is filled in only when the box is empty, so an entered address
                 ' is kept.
-                txtIPAddr.Text = "192.168.168.1"
+                txtIPAddr.Text = IIf(wgTools.GetKeyVal("controllerDefaultIP") = "", "192.168.168.1", wgTools.GetKeyVal("controllerDefaultIP"))
             End If
         End If
 

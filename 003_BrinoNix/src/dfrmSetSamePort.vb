@@ -105,7 +105,7 @@ Public Class dfrmSetSamePort
     Private Sub optTCPIP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optTCPIP.CheckedChanged
         If optTCPIP.Checked Then
             If txtIPAddr.Text = "" Then
-                txtIPAddr.Text = "192.168.168.1"
+                txtIPAddr.Text = IIf(wgTools.GetKeyVal("controllerDefaultIP") = "", "192.168.168.1", wgTools.GetKeyVal("controllerDefaultIP"))
             End If
         End If
     End Sub

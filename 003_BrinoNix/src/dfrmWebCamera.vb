@@ -5,7 +5,7 @@ Public Class dfrmWebCamera
     Inherits System.Windows.Forms.Form
     Public username As String = "abcd"
     Public password As String = "<camera-password>"
-    Public ipAddr As String = "192.168.0.1"
+    Public ipAddr As String = IIf(wgTools.GetKeyVal("cameraDefaultIP") = "", "192.168.0.1", wgTools.GetKeyVal("cameraDefaultIP"))
     Public port As Integer = 9001
     Public cameraNo As Integer = 1
     Public fileToSave As String = ""

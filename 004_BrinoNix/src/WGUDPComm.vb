@@ -28,7 +28,7 @@ Public Class WGUDPComm
             verifyString(1) = 13
             Try
                 Dim ipEndpoint As New IPEndPoint(IPAddress.Any, 0)                       '接收任何发来的数据
-                Dim sendEndpoint As New IPEndPoint(IPAddress.Broadcast, 60000)          'udp服务器广播端点
+                Dim sendEndpoint As New IPEndPoint(IPAddress.Parse(IIf(wgTools.GetKeyVal("broadcastIP") = "", "255.255.255.255", wgTools.GetKeyVal("broadcastIP"))), 60000)          'udp服务器广播端点
                 ' This send happens before Receive so the socket gets a local port; udp_get sends
                 ' on the same socket, so replies reach this loop.
                 udpListenServer.Send(verifyString, verifyString.Length, sendEndpoint)                     '发出UDP检测命令
@@ -131,7 +131,7 @@ Public Class WGUDPComm
             '计算ipEp
             If ipAddr = "" Then
                 ' Broadcast always uses port 60000, ignoring ipPort.
-                endP = New IPEndPoint(IPAddress.Broadcast, 60000)          'udp服务器广播端点
+                endP = New IPEndPoint(IPAddress.Parse(IIf(wgTools.GetKeyVal("broadcastIP") = "", "255.255.255.255", wgTools.GetKeyVal("broadcastIP"))), 60000)          'udp服务器广播端点
             Else
                 Dim isIPString As Boolean
                 isIPString = True

@@ -136,7 +136,7 @@ Public Class wgCommOperate
                 maxTries = 3
                 ' Fixed at 3 rather than triesMax, giving 4 attempts with no pause between them.
                 Do
-                    comm_get = wgudp.udp_get(cmdString, WaitMs, tcpClientIndex, recString, "255.255.255.255", 60000)
+                    comm_get = wgudp.udp_get(cmdString, WaitMs, tcpClientIndex, recString, IIf(wgTools.GetKeyVal("broadcastIP") = "", "255.255.255.255", wgTools.GetKeyVal("broadcastIP")), 60000)
                     If comm_get = 0 Then Exit Do
 
                     i = i + 1
@@ -191,7 +191,7 @@ Public Class wgCommOperate
                 ' ms when tryInterval is 100.
                 maxTries = triesMax + 3
                 Do
-                    comm_get4Largeframe = wgudp.udp_get(cmdString, WaitMs, tcpClientIndex, recString, "255.255.255.255", 60000)
+                    comm_get4Largeframe = wgudp.udp_get(cmdString, WaitMs, tcpClientIndex, recString, IIf(wgTools.GetKeyVal("broadcastIP") = "", "255.255.255.255", wgTools.GetKeyVal("broadcastIP")), 60000)
 
                     If comm_get4Largeframe = 0 Then Exit Do
 
