@@ -8,9 +8,8 @@ Public Class AppSetting
       Return mstrKey
     End Get
     Set
-      ' The parent is told before the field changes, so Update sees the old key and value.
-      UpdateParent()
       mstrKey = value
+      UpdateParent()
     End Set
   End Property
   Public Property Value As String
@@ -18,8 +17,8 @@ Public Class AppSetting
       Return mstrValue
     End Get
     Set
-      UpdateParent()
       mstrValue = value
+      UpdateParent()
     End Set
   End Property
 

@@ -30,7 +30,7 @@ Public Class frmSqlServerSetup
     ''' <summary>
     ''' This file is resolved against the current directory in UpdateKeyVal.
     ''' </summary>
-    Private customConfigureFileName As String = "iCCardCust.config"
+    Private Shared customConfigureFileName As String = "iCCardCust.config"
     ''' <summary>
     ''' Shows where the data and log files of wgDatabaseName are stored. If the database exists, it
     ''' then reads t_a_SystemParam to report the schema version.
@@ -319,7 +319,7 @@ CheckDbExist:
     ''' matches, or any step raises, for example a missing appSettings node or an add element
     ''' without a key attribute.
     ''' </summary>
-    Public Function UpdateKeyVal(ByVal key As String, ByVal keyVal As String) As Boolean
+    Public Shared Function UpdateKeyVal(ByVal key As String, ByVal keyVal As String) As Boolean
         Dim configDoc As XmlDocument = New XmlDocument()
         Dim mySettingFile As String
         Dim bUpdated As Boolean

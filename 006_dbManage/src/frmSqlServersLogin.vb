@@ -51,7 +51,7 @@ Public Class frmSqlServersLogin
             goSQLServer = oSQLServer
             gLoginOn = 1
             'Save setting into config file.
-            UpdateKeyVal("dbConnection", strSQLString)
+            frmSqlServerSetup.UpdateKeyVal("dbConnection", strSQLString)
             Me.Close()
         Catch exc
             If Not oSQLServer Is Nothing Then

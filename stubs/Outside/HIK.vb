@@ -1,0 +1,95 @@
+' Stand-in for the HIK network-camera SDK (HCNetSDK and its .NET structures). A camera is a
+' device and is not rebuilt: this plain stand-in logs in to any address and keeps, for each
+' address and configuration command, the last structure it was given, handing it back when read.
+Imports System.Runtime.InteropServices
+
+Namespace HIK
+
+    <StructLayout(LayoutKind.Sequential)>
+    Public Structure NET_DVR_DEVICEINFO
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=48)> Public sSerialNumber() As Byte
+    End Structure
+
+    <StructLayout(LayoutKind.Sequential)>
+    Public Structure NET_DVR_DEVICECFG
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=48)> Public sSerialNumber() As Byte
+    End Structure
+
+    <StructLayout(LayoutKind.Sequential)>
+    Public Structure NET_DVR_ETHERNET
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=16)> Public sDVRIP() As Char
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=16)> Public sDVRIPMask() As Char
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public byMACAddr() As Byte
+    End Structure
+
+    <StructLayout(LayoutKind.Sequential)>
+    Public Structure NET_DVR_NETCFG
+        Public struEtherNet As NET_DVR_ETHERNET
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=16)> Public sGatewayIP() As Char
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=32)> Public sPPPoEUser() As Byte
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=16)> Public sPPPoEPassword() As Char
+    End Structure
+
+    <StructLayout(LayoutKind.Sequential)>
+    Public Structure NET_DVR_TIME
+        Public dwYear As UInteger
+        Public dwMonth As UInteger
+        Public dwDay As UInteger
+        Public dwHour As UInteger
+        Public dwMinute As UInteger
+        Public dwSecond As UInteger
+    End Structure
+
+    Public Class Hik_HCNetSDK
+        Private Shared ReadOnly logins As New List(Of String)
+        Private Shared ReadOnly configs As New Dictionary(Of String, Object)
+
+        Public Shared Function NET_DVR_Init() As Boolean
+            Return True
+        End Function
+
+        Public Shared Function NET_DVR_Cleanup() As Boolean
+            Return True
+        End Function
+
+        Public Function NET_DVR_Login(ByVal sDVRIP As String, ByVal wDVRPort As UShort, ByVal sUserName As String, ByVal sPassword As String, ByRef lpDeviceInfo As NET_DVR_DEVICEINFO) As Integer
+            SyncLock logins
+                logins.Add(sDVRIP & ":" & wDVRPort)
+                Return logins.Count - 1
+            End SyncLock
+        End Function
+
+        Public Function NET_DVR_Logout(ByVal lUserID As Integer) As Boolean
+            Return LoggedIn(lUserID)
+        End Function
+
+        Private Shared Function LoggedIn(ByVal lUserID As Integer) As Boolean
+            SyncLock logins
+                Return lUserID >= 0 AndAlso lUserID < logins.Count
+            End SyncLock
+        End Function
+
+        Public Function NET_DVR_GetDVRConfig(Of T)(ByVal lUserID As Integer, ByVal dwCommand As UInteger, ByVal lChannel As Integer, ByRef lpOutBuffer As T, ByVal dwOutBufferSize As UInteger, ByRef lpBytesReturned As UInteger) As Boolean
+            If Not LoggedIn(lUserID) Then Return False
+            Dim kept As Object = Nothing
+            SyncLock configs
+                If configs.TryGetValue(logins(lUserID) & "/" & dwCommand, kept) AndAlso TypeOf kept Is T Then lpOutBuffer = CType(kept, T)
+            End SyncLock
+            lpBytesReturned = dwOutBufferSize
+            Return True
+        End Function
+
+        Public Function NET_DVR_SetDVRConfig(Of T)(ByVal lUserID As Integer, ByVal dwCommand As UInteger, ByVal lChannel As Integer, ByVal lpInBuffer As T, ByVal dwInBufferSize As UInteger) As Boolean
+            If Not LoggedIn(lUserID) Then Return False
+            SyncLock configs
+                configs(logins(lUserID) & "/" & dwCommand) = lpInBuffer
+            End SyncLock
+            Return True
+        End Function
+
+        Public Function NET_DVR_RebootDVR(ByVal lUserID As Integer) As Boolean
+            Return LoggedIn(lUserID)
+        End Function
+    End Class
+
+End Namespace
