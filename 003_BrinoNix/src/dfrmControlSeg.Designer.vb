@@ -1,6 +1,49 @@
 Partial Class dfrmControlSeg
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cbof_ControlSegID As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkMonday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTuesday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkWednesday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThursday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFriday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSaturday As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSunday As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dateBeginHMS1 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents dateEndHMS1 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents dateBeginHMS2 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents dateEndHMS2 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents dateBeginHMS3 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents dateEndHMS3 As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents cmdOK As System.Windows.Forms.Button
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtf_ControlSegName As System.Windows.Forms.TextBox
+    Friend WithEvents gpbTime As System.Windows.Forms.GroupBox
+    Friend WithEvents dtpEnd As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpBegin As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cbof_ControlSegIDLinked As System.Windows.Forms.ComboBox
+    Friend WithEvents grpNextLinkedProfile As System.Windows.Forms.GroupBox
+    Friend WithEvents chkHolidayControl As System.Windows.Forms.CheckBox
+
     'NOTA: El Diseñador de Windows Forms requiere el siguiente procedimiento
     '
     'Se puede modificar usando el Diseñador de Windows Forms. 

@@ -5,6 +5,13 @@ Partial Public Class dfrmController
     Public ControllerID As Long
     Private oldSn As String
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        resStr = New System.Resources.ResourceManager("BrinoNix." & Me.Name & "Str", System.Reflection.Assembly.GetExecutingAssembly())
+        resStr.IgnoreCase = True
+    End Sub
+
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
@@ -16,7 +23,7 @@ Partial Public Class dfrmController
     Friend WithEvents lblIP As System.Windows.Forms.Label
     Friend WithEvents lblPORT As System.Windows.Forms.Label
 
-    Private Sub dfrmController_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dfrmController_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         optSerial.Visible = True
         optTCPIP.Visible = True
         lblPORT.Visible = False
@@ -186,7 +193,7 @@ Partial Public Class dfrmController
         replaceStr4Control(Me, True)
     End Sub
 
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         Try
             txtf_ControllerNO.Text = Trim(txtf_ControllerNO.Text)
             txtf_ControllerSN.Text = Trim(txtf_ControllerSN.Text)
@@ -338,7 +345,7 @@ Partial Public Class dfrmController
 
     End Sub
 
-    Private Sub chkMoreCardRead_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMoreCardRead_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMoreCardRead.CheckedChanged
         If chkMoreCardRead.Checked Then
             nudCards.Enabled = True
         Else
@@ -363,13 +370,13 @@ Partial Public Class dfrmController
         txtIPAddr.Enabled = optTCPIP.Checked
         nudPort.Enabled = optTCPIP.Checked
     End Sub
-    Private Sub optSerial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optSerial_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSerial.CheckedChanged
         commModeSelectControlUpdate()
     End Sub
-    Private Sub optUDP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optUDP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUDP.CheckedChanged
         commModeSelectControlUpdate()
     End Sub
-    Private Sub optTCPIP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optTCPIP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optTCPIP.CheckedChanged
         If optTCPIP.Checked Then
             If txtIPAddr.Text = "" Then
                 ' A default address is filled in only when the box is empty, so an entered address
@@ -412,27 +419,27 @@ Partial Public Class dfrmController
     End Sub
 
 
-    Private Sub chkMoreDoorInterLock1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMoreDoorInterLock1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMoreDoorInterLock1.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
-    Private Sub chkMoreDoorInterLock2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMoreDoorInterLock2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMoreDoorInterLock2.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
-    Private Sub chkMoreDoorInterLock3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMoreDoorInterLock3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMoreDoorInterLock3.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
-    Private Sub chkMoreDoorInterLock4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMoreDoorInterLock4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMoreDoorInterLock4.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
-    Private Sub chkInterLock123_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkInterLock123_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInterLock123.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
-    Private Sub chkInterLock1234_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkInterLock1234_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInterLock1234.CheckedChanged
         ReenableTwoDoorInterLock()
     End Sub
 
 
-    Private Sub dfrmController_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dfrmController_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If Not isSuperManager(currentOperatorPriority) Then
             Exit Sub
         End If

@@ -425,7 +425,7 @@ Partial Public Class dfrmController
     ''' <summary>
     ''' operateMode decides between insert and update. Any other value does nothing.
     ''' </summary>
-    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         If operateMode = "New" Then
             _addController()
@@ -441,7 +441,7 @@ Partial Public Class dfrmController
 
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 End Class

@@ -6,11 +6,6 @@ Partial Public Class dfrmOption
 #Region "←初始代码"
 #End Region
 
-    Private dvInterface As DataView
-    Private dvNormal As DataView
-    Private dvAdvanced As DataView
-    Private dvOthers As DataView
-
     Private Sub _LoadData()
         Try
             '/****************************************************

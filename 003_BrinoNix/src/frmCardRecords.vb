@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.ComponentModel
 Imports System.Threading
-Imports Interop.SQLDMO
 Imports WgInfoProc.WgSql.WgSqlAdo
 Imports WgInfoProc.WgSql.WgSqlCss
 Imports WgInfoProc.WgSql.OldCSSFunc

@@ -43,7 +43,7 @@ Public Class frmPatrolTask
             C1TDBmain.DataSource = dv
             ' Edit and delete read f_TaskID at CM.Position. CM must be taken again after dv is
             ' replaced, so it follows the grid's current row in the new view.
-            CM = CType(Me.C1TDBmain.BindingContext(dv), CurrencyManager)
+            Me.CM = CType(Me.C1TDBmain.BindingContext(dv), CurrencyManager)
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally

@@ -193,7 +193,7 @@ Module mdlXmlOutput
                             ' An empty or unparseable f_EndYMD throws here. The catch then ends
                             ' the export with no file and an unchanged snapshot, so the same
                             ' changes are found again next cycle.
-                            xmlInsert(RecordNode, doc, "SQQX", Parse(SetObjToStr(currentDt.Rows(i)("f_EndYMD"))).ToString("yyyy-MM-dd"))
+                            xmlInsert(RecordNode, doc, "SQQX", Date.Parse(SetObjToStr(currentDt.Rows(i)("f_EndYMD"))).ToString("yyyy-MM-dd"))
                             xmlInsert(RecordNode, doc, "SQFW", "")
 
                             RecordsNode.AppendChild(RecordNode)
@@ -303,7 +303,7 @@ Module mdlXmlOutput
                             Dim RecordNode As XmlElement = doc.CreateElement("RECORD")
                             xmlInsert(RecordNode, doc, "SC", HouseHireSytemCode)
                             xmlInsert(RecordNode, doc, "KH", SetObjToStr(currentDt.Rows(i)("f_CardNO")))
-                            xmlInsert(RecordNode, doc, "SJSJ", Parse(SetObjToStr(currentDt.Rows(i)("f_ReadDate"))).ToString("yyyy-MM-dd HH:mm:ss"))
+                            xmlInsert(RecordNode, doc, "SJSJ", Date.Parse(SetObjToStr(currentDt.Rows(i)("f_ReadDate"))).ToString("yyyy-MM-dd HH:mm:ss"))
 
                             sTemp = ""
 

@@ -31,7 +31,16 @@ Public Class DoorController
     Public Restarts As Integer = 0
     Public Privileges As New SortedDictionary(Of String, Privilege)   ' key "card door"
     Public Records As New List(Of SwipeRecord)
+    Public Config As New SortedDictionary(Of String, String)           ' key "item key": item data (0511)
     Public StateFile As String
+    ' 9010/9011 (inferred codes): the network settings as their 24 data bytes in hex: IP, mask,
+    ' gateway, port (LE16), data server IP, its port, the port toward it, send cycle (LE16).
+    Public NetSettings As String = ""
+
+    ' Settings of a controller that listens on this machine at port.
+    Public Shared Function NetDefaults(ByVal port As Integer) As String
+        Return "7F000001" & "FF000000" & "7F000001" & wgTools.intToStr4(port) & "C0000000" & wgTools.intToStr4(61001) & wgTools.intToStr4(61002) & wgTools.intToStr4(0)
+    End Function
 
     Public Function ClockNow() As Date
         Return Now.AddSeconds(ClockOffset)
@@ -67,11 +76,36 @@ Public Class DoorController
                 data = AddCard(frame)
             Case "0811"
                 data = DeleteCard(frame)
+            Case "9010"
+                data = NetSettings
+            Case "9011"
+                NetSettings = Mid(frame, 11, 48)
+                Save()
+                data = NetSettings
+            Case "0211"         ' set the clock (inferred): BCD yy MM dd weekday HH mm ss at bytes 5-11
+                Dim t As New Date(2000 + CInt(Mid(frame, 11, 2)), CInt(Mid(frame, 13, 2)), CInt(Mid(frame, 15, 2)), CInt(Mid(frame, 19, 2)), CInt(Mid(frame, 21, 2)), CInt(Mid(frame, 23, 2)))
+                ClockOffset = CLng(t.Subtract(Now).TotalSeconds)
+                Save()
+                data = Mid(RunInfo(-1), 1, 14)
+            Case "0311"         ' remote open (inferred): byte 5 the door; logged as event record "remote open door"
+                Records.Add(New SwipeRecord With {.Card = B(frame, 5) - 1, .Door = B(frame, 5), .Status = 3, .Time = ClockNow()})
+                Save()
+                data = Mid(frame, 11, 52)
+            Case "0511"         ' a configuration item (inferred): byte 5 the item, byte 6 its key, the rest its data
+                Config(Mid(frame, 11, 2) & " " & Mid(frame, 13, 2)) = Mid(frame, 15, 48)
+                Save()
+                data = Mid(frame, 11, 52)
+            Case "0911"         ' clear the swipe records (inferred)
+                Records.Clear()
+                Save()
+                data = Mid(frame, 11, 52)
             Case Else
                 data = Nothing
         End Select
         If data Is Nothing Then Return Nothing
-        Dim body As String = Mid(frame, 3, 8) & data
+        ' Bytes 1-2 are this controller's SN also where the request names every controller (FFFF).
+        Dim hexSn As String = Hex(SN).PadLeft(4, "0"c)
+        Dim body As String = Mid(hexSn, 3, 2) & Mid(hexSn, 1, 2) & Mid(frame, 7, 4) & data
         body = body.PadRight(60, "0"c)
         Return "7E" & body & wgTools._checkSum(body) & "0D"
     End Function
@@ -204,8 +238,12 @@ Public Class DoorController
         w.AppendLine("clockOffset " & ClockOffset)
         w.AppendLine("productDate " & Format(ProductDate, "yyyy-MM-dd"))
         w.AppendLine("restarts " & Restarts)
+        w.AppendLine("net " & NetSettings)
         For Each p As Privilege In Privileges.Values
             w.AppendLine("card " & p.Card & " door " & p.Door & " begin " & p.BeginDate & " end " & Format(p.EndDate, "yyyy-MM-dd") & " seg " & p.Seg & " pin " & p.Pin & " first " & p.FirstCard & " group " & p.Group)
+        Next
+        For Each item As KeyValuePair(Of String, String) In Config
+            w.AppendLine("config " & item.Key & " " & item.Value)
         Next
         For i As Integer = 0 To Records.Count - 1
             Dim r As SwipeRecord = Records(i)
@@ -229,11 +267,14 @@ Public Class DoorController
                 Case "clockOffset" : ClockOffset = CLng(f(1))
                 Case "productDate" : ProductDate = CDate(f(1))
                 Case "restarts" : Restarts = CInt(f(1))
+                Case "net" : NetSettings = f(1)
                 Case "card"
                     Dim p As New Privilege
                     p.Card = CLng(f(1)) : p.Door = CInt(f(3)) : p.BeginDate = f(5) : p.EndDate = CDate(f(7))
                     p.Seg = CInt(f(9)) : p.Pin = CLng(f(11)) : p.FirstCard = CInt(f(13)) : p.Group = CInt(f(15))
                     Privileges(p.Card & " " & p.Door) = p
+                Case "config"
+                    Config(f(1) & " " & f(2)) = If(f.Length > 3, f(3), "")
                 Case "record"
                     Dim r As New SwipeRecord
                     r.Card = CLng(f(3)) : r.Door = CInt(f(5)) : r.Status = CInt("&H" & f(7)) : r.Time = CDate(f(9) & " " & f(10))

@@ -30,6 +30,7 @@ Module Program
                 c.Firmware = CInt("&H" & args(2))
             End If
             If args.Length > 3 Then c.Password = CLng(args(3))
+            If c.NetSettings = "" Then c.NetSettings = DoorController.NetDefaults(port)
             c.Restarts += 1
             c.Save()
             Dim hexSn As String = Hex(c.SN).PadLeft(4, "0"c)
@@ -53,7 +54,14 @@ Module Program
                 Continue Do
             End Try
             Dim reply() As Byte = Answer(datagram)
-            If reply IsNot Nothing Then udp.Send(reply, reply.Length, remote)
+            ' One 34-byte datagram per controller that answers.
+            If reply IsNot Nothing Then
+                For i As Integer = 0 To reply.Length - 34 Step 34
+                    Dim one(33) As Byte
+                    Array.Copy(reply, i, one, 0, 34)
+                    udp.Send(one, 34, remote)
+                Next
+            End If
         Loop
     End Sub
 
@@ -67,8 +75,9 @@ Module Program
         t.Start()
     End Sub
 
-    ' A reply for a valid 34-byte frame to a controller of this process; Nothing for anything else
-    ' (such as the program's 0D 0D start-up datagram, or a code no handler knows).
+    ' The replies (34 bytes each) for a valid 34-byte frame to a controller of this process, or to
+    ' every one for SN FFFF; Nothing for anything else (such as the program's 0D 0D start-up
+    ' datagram, or a code no handler knows).
     Private Function Answer(ByVal frame() As Byte) As Byte()
         If frame.Length <> 34 OrElse frame(0) <> &H7E OrElse frame(33) <> &HD Then Return Nothing
         Dim hexFrame As String = ""
@@ -76,15 +85,24 @@ Module Program
             hexFrame &= wgTools.bytToStr(b)
         Next
         If wgTools._checkSum(Mid(hexFrame, 3, 60)) <> Mid(hexFrame, 63, 4) Then Return Nothing
+        Dim targets As New List(Of DoorController)
         Dim c As DoorController = Nothing
-        If Not controllers.TryGetValue(Mid(hexFrame, 3, 4), c) Then Return Nothing
-        Dim reply As String
-        SyncLock gate
-            reply = c.Handle(hexFrame)
-        End SyncLock
-        Console.WriteLine(Format(Now, "HH:mm:ss") & " " & c.SN & " " & Mid(hexFrame, 7, 4) & IIf(reply Is Nothing, " (no reply)", ""))
-        If reply Is Nothing Then Return Nothing
-        Return wgTools.ConvertStringToByteArrayHex(reply)
+        If Mid(hexFrame, 3, 4) = "FFFF" Then
+            targets.AddRange(controllers.Values)
+        ElseIf controllers.TryGetValue(Mid(hexFrame, 3, 4), c) Then
+            targets.Add(c)
+        End If
+        Dim replies As New List(Of Byte)
+        For Each c In targets
+            Dim reply As String
+            SyncLock gate
+                reply = c.Handle(hexFrame)
+            End SyncLock
+            Console.WriteLine(Format(Now, "HH:mm:ss") & " " & c.SN & " " & Mid(hexFrame, 7, 4) & IIf(reply Is Nothing, " (no reply)", ""))
+            If reply IsNot Nothing Then replies.AddRange(wgTools.ConvertStringToByteArrayHex(reply))
+        Next
+        If replies.Count = 0 Then Return Nothing
+        Return replies.ToArray()
     End Function
 
     Private Sub ServeTcp(ByVal listener As TcpListener)

@@ -10,6 +10,9 @@ Namespace Global.System.Data.OleDb
 
         Public SelectCommand As OleDbCommand
 
+        Public Sub New()
+        End Sub
+
         Public Sub New(ByVal selectCmd As OleDbCommand)
             SelectCommand = selectCmd
         End Sub

@@ -1,6 +1,8 @@
 ' Stand-in for the HIK network-camera SDK (HCNetSDK and its .NET structures). A camera is a
 ' device and is not rebuilt: this plain stand-in logs in to any address and keeps, for each
-' address and configuration command, the last structure it was given, handing it back when read.
+' address, the configuration structures it was given, handing them back when read. A device
+' never written answers with zeroed structures that carry its own address; after a reboot it
+' answers at the address its network settings were given.
 Imports System.Runtime.InteropServices
 
 Namespace HIK
@@ -69,11 +71,29 @@ Namespace HIK
             End SyncLock
         End Function
 
+        ' A write command is its read command plus one (103 writes what 102 reads, 119 what 118 reads).
+        Private Shared Function Key(ByVal lUserID As Integer, ByVal dwCommand As UInteger) As String
+            Return logins(lUserID) & "/" & (dwCommand And Not 1UI)
+        End Function
+
         Public Function NET_DVR_GetDVRConfig(Of T)(ByVal lUserID As Integer, ByVal dwCommand As UInteger, ByVal lChannel As Integer, ByRef lpOutBuffer As T, ByVal dwOutBufferSize As UInteger, ByRef lpBytesReturned As UInteger) As Boolean
             If Not LoggedIn(lUserID) Then Return False
             Dim kept As Object = Nothing
             SyncLock configs
-                If configs.TryGetValue(logins(lUserID) & "/" & dwCommand, kept) AndAlso TypeOf kept Is T Then lpOutBuffer = CType(kept, T)
+                If Not configs.TryGetValue(Key(lUserID, dwCommand), kept) OrElse Not TypeOf kept Is T Then
+                    Dim p As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(GetType(T)))
+                    For i As Integer = 0 To Marshal.SizeOf(GetType(T)) - 1
+                        Marshal.WriteByte(p, i, 0)
+                    Next
+                    kept = Marshal.PtrToStructure(p, GetType(T))
+                    Marshal.FreeHGlobal(p)
+                    If TypeOf kept Is NET_DVR_NETCFG Then
+                        Dim net As NET_DVR_NETCFG = CType(kept, NET_DVR_NETCFG)
+                        net.struEtherNet.sDVRIP = logins(lUserID).Split(":"c)(0).PadRight(16, Chr(0)).ToCharArray(0, 16)
+                        kept = net
+                    End If
+                End If
+                lpOutBuffer = CType(kept, T)
             End SyncLock
             lpBytesReturned = dwOutBufferSize
             Return True
@@ -82,13 +102,29 @@ Namespace HIK
         Public Function NET_DVR_SetDVRConfig(Of T)(ByVal lUserID As Integer, ByVal dwCommand As UInteger, ByVal lChannel As Integer, ByVal lpInBuffer As T, ByVal dwInBufferSize As UInteger) As Boolean
             If Not LoggedIn(lUserID) Then Return False
             SyncLock configs
-                configs(logins(lUserID) & "/" & dwCommand) = lpInBuffer
+                configs(Key(lUserID, dwCommand)) = lpInBuffer
             End SyncLock
             Return True
         End Function
 
+        ' The device restarts at the address its network settings hold, keeping what it was given.
         Public Function NET_DVR_RebootDVR(ByVal lUserID As Integer) As Boolean
-            Return LoggedIn(lUserID)
+            If Not LoggedIn(lUserID) Then Return False
+            SyncLock configs
+                Dim kept As Object = Nothing
+                If Not configs.TryGetValue(Key(lUserID, 102), kept) Then Return True
+                Dim newIP As String = New String(CType(kept, NET_DVR_NETCFG).struEtherNet.sDVRIP).TrimEnd(Chr(0))
+                Dim oldAddr As String = logins(lUserID)
+                Dim newAddr As String = newIP & oldAddr.Substring(oldAddr.IndexOf(":"c))
+                If newIP = "" OrElse newAddr = oldAddr Then Return True
+                For Each k As String In New List(Of String)(configs.Keys)
+                    If k.StartsWith(oldAddr & "/") Then
+                        configs(newAddr & k.Substring(oldAddr.Length)) = configs(k)
+                        configs.Remove(k)
+                    End If
+                Next
+            End SyncLock
+            Return True
         End Function
     End Class
 

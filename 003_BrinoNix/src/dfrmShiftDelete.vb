@@ -1,0 +1,5 @@
+' Placeholder: the class with only the members its callers use, so that the program compiles;
+' the issue that writes this screen fills it in here.
+Public Class dfrmShiftDelete
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,7 @@
+' Placeholder: the class with only the members its callers use, so that the program compiles;
+' the issue that writes this screen fills it in here.
+Public Class dfrmShiftSet
+    Inherits System.Windows.Forms.Form
+    Public curShiftID As Integer
+    Public operateMode As String = ""
+End Class
