@@ -969,7 +969,8 @@ Namespace C1.Win.C1TrueDBGrid
                 Return RowTemplate.Height
             End Get
             Set(ByVal value As Integer)
-                RowTemplate.Height = Math.Max(value, 4)
+                ' At least the height the cell text needs, or the text is clipped away.
+                RowTemplate.Height = Math.Max(value, Font.Height + 7)
             End Set
         End Property
 
