@@ -1,0 +1,286 @@
+Imports System.Data.OleDb
+Imports System.IO
+Imports C1.C1Excel
+
+''' <summary>
+''' The attendance statistics (t_d_Shift_AttStatistic through v_d_Shift_AttStatistic), shown as a
+''' child of the main window: one row a person adding up the detail report of the last creation,
+''' with the days of leave of each leave type. Create runs dfrmShiftAttReportCreate as the detail
+''' report does.
+''' </summary>
+Public Class frmShiftAttStatistic
+
+    Private resStr As System.Resources.ResourceManager
+    Private arrGroupID As New ArrayList
+    Private dsConsumers As DataSet
+    Private dvConsumers As DataView
+    Private da As OleDbDataAdapter
+    Private ds As DataSet
+    Private WithEvents dv As DataView
+    Private CM As CurrencyManager
+    Private bLogCreateReport As Boolean = False
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        resStr = New System.Resources.ResourceManager("BrinoNix." & Me.Name & "Str", System.Reflection.Assembly.GetExecutingAssembly)
+        resStr.IgnoreCase = True
+    End Sub
+
+    Private Sub frmShiftAttStatistic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            updateColorOfC1ToolBar(Me.C1ToolBar1)
+            cmdPrint.Enabled = False
+            cmdExportToExcel.Enabled = False
+            Me.C1TDBMain.AllowUpdate = False
+            dtpStartDate.Value = DateSerial(Now.Year, Now.Month, 1)
+            dtpEndDate.Value = Now.Date
+            _dataTableLoad()
+            cbof_Group.SelectedIndex = 0
+            Dim iAddData, iModify, iDelete As Integer
+            If getOperatorPrivilege(iAddData, iModify, iDelete, currentOperatorID, "frmAttStatistic", "") = True Then
+                ' Read-only rights see the report but do not create it.
+                If iAddData <= 0 AndAlso iModify > 0 Then cmdCreateReports.Visible = False
+            End If
+            getLogCreateReport()
+            If bLogCreateReport Then cmdQuery.PerformClick()
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        End Try
+        replaceStr4Control(Me, True)
+    End Sub
+
+    ''' <summary>The departments (ALL first) and the people, as the report creation lists them.</summary>
+    Private Sub _dataTableLoad()
+        Dim cn As New OleDbConnection(g_cnStrAcc)
+        Try
+            Dim da1 As New OleDbDataAdapter(New OleDbCommand("SELECT f_ConsumerID, f_GroupName, CStr([f_ConsumerNo]) +'- '+ [f_ConsumerName] as [f_UserFullName] FROM v_b_ConsumerIDCard ORDER BY f_ConsumerNO", cn))
+            dsConsumers = New DataSet("Consumers")
+            da1.Fill(dsConsumers, "Consumers")
+            dvConsumers = New DataView(dsConsumers.Tables("Consumers"))
+            cbof_Group.Items.Clear()
+            arrGroupID.Clear()
+            cbof_Group.Items.Add(resStr.GetString("strALL"))
+            arrGroupID.Add("")
+            cn.Open()
+            Dim rdr As OleDbDataReader = New OleDbCommand("SELECT f_GroupID, f_GroupName FROM t_b_Group ORDER BY f_GroupName ASC", cn).ExecuteReader()
+            While rdr.Read()
+                cbof_Group.Items.Add(SetObjToStr(rdr(1)))
+                arrGroupID.Add(SetObjToStr(rdr(0)))
+            End While
+            rdr.Close()
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn.State <> ConnectionState.Closed Then cn.Close()
+        End Try
+        ' An operator limited to some departments sees only those.
+        getGroups(cbof_Group, arrGroupID)
+    End Sub
+
+    Private Sub cbof_Group_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbof_Group.SelectedIndexChanged
+        Try
+            If dvConsumers Is Nothing Then Exit Sub
+            If cbof_Group.Text = resStr.GetString("strALL") Then
+                dvConsumers.RowFilter = ""
+            Else
+                Dim g As String = Replace(cbof_Group.Text, "'", "''")
+                dvConsumers.RowFilter = " (f_GroupName = '" & g & "' ) OR (f_GroupName like '" & g & "\%')"
+            End If
+            cbof_ConsumerName.Items.Clear()
+            cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
+            For i As Integer = 0 To dvConsumers.Count - 1
+                cbof_ConsumerName.Items.Add(dvConsumers(i)("f_UserFullName"))
+            Next
+            cbof_ConsumerName.SelectedIndex = 0
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        End Try
+    End Sub
+
+    Private Sub cbof_ConsumerName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbof_ConsumerName.Leave
+        checkUserValid(Me.cbof_ConsumerName)
+    End Sub
+
+    ''' <summary>
+    ''' The note of the last creation: row 15 of t_a_Shift_Attendence (shifts) or of t_a_Attendence
+    ''' (fixed duty times), whichever was written last ("yyyy-MM-dd--yyyy-MM-dd" in f_Value).
+    ''' </summary>
+    Private Sub getLogCreateReport()
+        bLogCreateReport = False
+        lblLogCreateReport.Text = resStr.GetString("strCreateReportLogNone")
+        Dim cn As New OleDbConnection(g_cnStrAcc)
+        Try
+            cn.Open()
+            Dim rdr As OleDbDataReader = New OleDbCommand("SELECT f_Value, f_Notes FROM t_a_Shift_Attendence WHERE f_NO = 15 UNION ALL SELECT f_Value, f_Notes FROM t_a_Attendence WHERE f_No = 15", cn).ExecuteReader()
+            Dim notes As String = ""
+            While rdr.Read()
+                If SetObjToStr(rdr("f_Notes")) > notes AndAlso Len(SetObjToStr(rdr("f_Value"))) >= 22 Then
+                    notes = SetObjToStr(rdr("f_Notes"))
+                    dtpStartDate.Value = CDate(Mid(SetObjToStr(rdr("f_Value")), 1, 10))
+                    dtpEndDate.Value = CDate(Mid(SetObjToStr(rdr("f_Value")), 13, 10))
+                End If
+            End While
+            rdr.Close()
+            If notes <> "" Then
+                bLogCreateReport = True
+                lblLogCreateReport.Text = Replace(notes, vbCrLf, "   ")
+            End If
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn.State <> ConnectionState.Closed Then cn.Close()
+        End Try
+    End Sub
+
+    Private Sub cmdQuery_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdQuery.Click
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            If Not bLogCreateReport Then
+                MsgBox(resStr.GetString("strCreateInAdvance"), MsgBoxStyle.Exclamation, MSGTITLE)
+                Exit Sub
+            End If
+            Dim strSQL As String = "SELECT f_ConsumerNO, f_ConsumerName, f_GroupName, f_DayShouldWork, f_DayRealWork, f_LateMinutes, f_LateCount, " & _
+                "f_LeaveEarlyMinutes, f_LeaveEarlyCount, f_OvertimeHours, f_AbsenceDays, f_NotReadCardCount, f_ManualReadTimesCount, f_AttDateStart, f_AttDateEnd"
+            For i As Integer = 1 To 32
+                strSQL &= ", f_SpecialType" & i
+            Next
+            strSQL &= " FROM v_d_Shift_AttStatistic WHERE 1>0 "
+            Dim cmd As New OleDbCommand("", New OleDbConnection(g_cnStrAcc))
+            If cbof_Group.Text <> resStr.GetString("strALL") Then
+                strSQL &= " AND ((f_GroupName = ?) OR (f_GroupName like ?)) "
+                cmd.Parameters.AddWithValue("@group", cbof_Group.Text)
+                cmd.Parameters.AddWithValue("@groupLike", cbof_Group.Text & "\%")
+            End If
+            If cbof_ConsumerName.SelectedIndex > 0 Then
+                strSQL &= " AND f_ConsumerID = ? "
+                cmd.Parameters.AddWithValue("@consumer", dvConsumers(cbof_ConsumerName.SelectedIndex - 1)("f_ConsumerID"))
+            End If
+            cmd.CommandText = strSQL & " ORDER BY f_ConsumerNO"
+            da = New OleDbDataAdapter(cmd)
+            ds = New DataSet("AttStatistic")
+            C1TDBMain.DataSource = Nothing
+            da.Fill(ds, "v_d_Shift_AttStatistic")
+            dv = New DataView(ds.Tables("v_d_Shift_AttStatistic"))
+            C1TDBMain.DataSource = dv
+            CM = CType(Me.C1TDBMain.BindingContext(dv), CurrencyManager)
+            gRunInfo2 = dv.Count
+            cmdPrint.Enabled = dv.Count > 0
+            cmdExportToExcel.Enabled = dv.Count > 0
+            C1TDBMain.Splits(0).Caption = resStr.GetString("strAttStatistic")
+            If dv.Count > 0 Then C1TDBMain.Splits(0).Caption &= " [" & Format(dv(0)("f_AttDateStart"), "yyyy.MM.dd") & "--" & Format(dv(0)("f_AttDateEnd"), "yyyy.MM.dd") & "]"
+            _tdbStyle()
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Captions from the string resources ("str" &amp; field); f_SpecialType1 to 32 are the days of
+    ''' each leave type of t_a_HolidayType, in the order the engine counts them.
+    ''' </summary>
+    Private Sub _tdbStyle()
+        Try
+            Dim dsTypes As New DataSet
+            Call New OleDbDataAdapter(New OleDbCommand("SELECT * FROM t_a_HolidayType ORDER BY f_NO", New OleDbConnection(g_cnStrAcc))).Fill(dsTypes, "t_a_HolidayType")
+            Dim types As DataTable = dsTypes.Tables("t_a_HolidayType")
+            localizedHolidayType(types)
+            With C1TDBMain.Splits(0)
+                For i As Integer = 0 To .DisplayColumns.Count - 1
+                    Dim f As String = .DisplayColumns(i).DataColumn.DataField
+                    Dim caption As String = resStr.GetString("str" & f)
+                    If f Like "f_SpecialType*" Then
+                        Dim n As Integer = CInt(Mid(f, 14))
+                        caption = If(n <= types.Rows.Count, SetObjToStr(types.Rows(n - 1)("f_HolidayType")), "")
+                    End If
+                    If caption <> "" Then .DisplayColumns(i).DataColumn.Caption = caption
+                    .DisplayColumns(i).Visible = (caption <> "")
+                Next
+            End With
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        End Try
+    End Sub
+
+    Private Sub cmdCreateReports_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdCreateReports.Click
+        Try
+            ' The creation dialog starts on its own (runCreate) for the period, department and
+            ' person chosen here, and closes when it has succeeded.
+            Dim dfrm As New dfrmShiftAttReportCreate
+            dfrm.dtpStartDate.Value = dtpStartDate.Value.Date
+            dfrm.dtpEndDate.Value = dtpEndDate.Value.Date
+            If cbof_Group.SelectedIndex > 0 Then dfrm.groupSelected = cbof_Group.Text
+            If cbof_ConsumerName.SelectedIndex > 0 Then dfrm.userSelected = cbof_ConsumerName.Text
+            dfrm.runCreate = True
+            dfrm.ShowDialog(Me)
+            dfrm.Dispose()
+            getLogCreateReport()
+            If bLogCreateReport Then cmdQuery.PerformClick()
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        End Try
+    End Sub
+
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdPrint.Click
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            With Me.C1TDBMain.PrintInfo
+                .PageHeaderHeight = 40
+                .RepeatGridHeader = True
+                .RepeatColumnHeaders = True
+                .UseGridColors = True
+                .ShowOptionsDialog = False
+                Dim sCurrentDirectory As String = Environment.CurrentDirectory
+                .PrintPreview()
+                Environment.CurrentDirectory = sCurrentDirectory
+            End With
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub cmdExportToExcel_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdExportToExcel.Click
+        Dim fname As String = ""
+        Try
+            Dim book As New C1XLBook()
+            Dim sheet As XLSheet = book.Sheets(0)
+            Dim c As Integer = 0
+            With Me.C1TDBMain.Splits(0)
+                For i As Integer = 0 To .DisplayColumns.Count - 1
+                    If .DisplayColumns(i).Visible Then
+                        sheet(0, c).Value = .DisplayColumns(i).DataColumn.Caption
+                        sheet.Columns(c).Width = .DisplayColumns(i).Width * 18
+                        c += 1
+                    End If
+                Next
+                For r As Integer = 0 To .Rows.Count - 1
+                    Me.C1TDBMain.Row = r
+                    c = 0
+                    For j As Integer = 0 To .DisplayColumns.Count - 1
+                        If .DisplayColumns(j).Visible Then
+                            Dim v As Object = .DisplayColumns(j).DataColumn.Value
+                            sheet(r + 1, c).Value = IIf(IsNumeric(v), v, SetObjToStr(v))
+                            c += 1
+                        End If
+                    Next
+                Next
+            End With
+            fname = Me.C1TDBMain.Splits(0).Caption & "-" & Format(Now, "yyyy-MM-dd_HHmmss") & ".xls"
+            Dim sd As New SaveFileDialog
+            sd.FileName = fname
+            sd.Filter = " (*.xls)|*.xls"
+            If sd.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+            book.Save(sd.FileName)
+            MsgBox(resStr.GetString("strExportToExcel") & " " & sd.FileName, MsgBoxStyle.OkOnly, MSGTITLE)
+        Catch ex As Exception
+            MsgBox(resStr.GetString("strFile") & fname & resStr.GetString("strWasOpen"), MsgBoxStyle.Critical, MSGTITLE)
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            Directory.SetCurrentDirectory(Application.StartupPath)
+        End Try
+    End Sub
+End Class
