@@ -35,7 +35,6 @@ Public Class frmWatch4SingleClient
 
     Private watchThread As Thread
     Private bWatchStop As Boolean = True
-    Private newSwipe As String()
     Private dfrmPCCheck As dfrmPCCheckAccess
     Private arrCamera As New Hashtable
 
@@ -115,6 +114,7 @@ Public Class frmWatch4SingleClient
             dv = New DataView(dtDoors)
             C1TDBmain.DataSource = dv
             C1TDBmain.Columns("f_Selected").Caption = resStr.GetString("strSelected")
+            C1TDBmain.Columns("f_Selected").ValueItems.Presentation = C1.Win.C1TrueDBGrid.PresentationEnum.CheckBox
             C1TDBmain.Columns("f_DoorName").Caption = resStr.GetString("strDoor")
             C1TDBmain.Columns("f_ControllerNO").Caption = resStr.GetString("strController")
             C1TDBmain.Columns("f_ControllerSN").Caption = resStr.GetString("strSN")
@@ -662,7 +662,11 @@ Public Class frmWatch4SingleClient
                     s &= bytToStr(week)
                     For k As Integer = 1 To 3
                         For Each f As String In New String() {"f_BeginHMS", "f_EndHMS"}
-                            s &= IIf(IsDBNull(r(f & k)), "0000", Format(r(f & k), "HHmm"))
+                            If IsDBNull(r(f & k)) Then
+                                s &= "0000"
+                            Else
+                                s &= Format(CDate(r(f & k)), "HHmm")
+                            End If
                         Next
                     Next
                     msDateToWgDate(IIf(IsDBNull(r("f_BeginYMD")), #1/1/2004#, r("f_BeginYMD")), ymdh, ymdl)
