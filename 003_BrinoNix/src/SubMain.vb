@@ -50,8 +50,8 @@ Partial Module iCCardGlobal
         getArrUploadPrivilegeTaskList()
         getFunctionOption()
         gbWatchingNewRecordBeeper = (wgTools.GetKeyVal("watchingNewRecordBeeper") = "1")
-        If getSystemParam(42, "") <> "" Then gPath4Photo = getSystemParam(42, "")
-        If getSystemParam(43, "") <> "" Then gPath4PhotoAvi = getSystemParam(43, "")
+        If getSystemParam(42, "") <> "" Then gPath4Photo = getSystemParam(42, "") & "\"
+        If getSystemParam(43, "") <> "" Then gPath4PhotoAvi = getSystemParam(43, "") & "\"
 
         ' The extended-function password is this installation's own; without one the gate stays shut.
         gExtendFunctionPassword = wgTools.GetKeyVal("ExtendFunctionPassword")

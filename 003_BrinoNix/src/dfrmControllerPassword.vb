@@ -89,7 +89,7 @@ Public Class dfrmControllerPassword
             Return False
         End If
         If Not chkAll.Checked AndAlso cbo.SelectedIndex < 0 Then
-            MsgBox(resStr.GetString(strSelect), MsgBoxStyle.Exclamation, MSGTITLE)
+            MsgBox(strSelect, MsgBoxStyle.Exclamation, MSGTITLE)
             Return False
         End If
         Dim cn As New OleDbConnection(g_cnStrAcc)
@@ -138,11 +138,11 @@ Public Class dfrmControllerPassword
     End Sub
 
     Private Sub btnAddController_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddController.Click
-        If _addPassword("t_b_ControllerPassword", "f_ControllerID", txtControllerPassword, chkAllControllers, cboController, txtControllerNotes, "strSelectController") Then _fillGrids()
+        If _addPassword("t_b_ControllerPassword", "f_ControllerID", txtControllerPassword, chkAllControllers, cboController, txtControllerNotes, resStr.GetString("strSelectController")) Then _fillGrids()
     End Sub
 
     Private Sub btnAddReader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddReader.Click
-        If _addPassword("t_b_ReaderPassword", "f_ReaderID", txtReaderPassword, chkAllReaders, cboReader, txtReaderNotes, "strSelectReader") Then _fillGrids()
+        If _addPassword("t_b_ReaderPassword", "f_ReaderID", txtReaderPassword, chkAllReaders, cboReader, txtReaderNotes, resStr.GetString("strSelectReader")) Then _fillGrids()
     End Sub
 
     Private Sub btnDeleteController_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteController.Click

@@ -53,7 +53,7 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
         InitializeComponent()
         ' Defaults to the first of the current month through today.
         dtpEndDate.Enabled = True
-        dtpEndDate.Text = CStr(Today)
+        dtpEndDate.Value = Today
         dtpStartDate.Text = Microsoft.VisualBasic.Format(Today, "yyyy-MM-01")
         ' Strings come from a resource set named after the form plus "Str".
         resStr = New System.Resources.ResourceManager("BrinoNix." + Me.Name + "Str", System.Reflection.Assembly.GetExecutingAssembly())

@@ -274,13 +274,13 @@ Public Class dfrmDbDelCardRecord
             cboEnd.DropDownStyle = ComboBoxStyle.DropDownList
             dtpEndDate.Enabled = False
             dtpEndTime.Enabled = False
-            dtpEndDate.Text = Today()
+            dtpEndDate.Value = Today()
 
             cboStart.SelectedIndex = 0
             cboStart.DropDownStyle = ComboBoxStyle.DropDownList
             dtpStartDate.Enabled = False
             dtpStartTime.Enabled = False
-            dtpStartDate.Text = Today()
+            dtpStartDate.Value = Today()
         Catch myerror As Exception
             '记录错误
             wgDebugWrite(myerror.ToString, EventLogEntryType.Error)

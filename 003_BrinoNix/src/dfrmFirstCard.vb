@@ -25,10 +25,9 @@ Public Class dfrmFirstCard
 
     Private Sub dfrmFirstCard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
-        For i = 0 To 3
-            cboBeginControl.Items.Add(resStr.GetString("strControl" & i))
-            cboEndControl.Items.Add(resStr.GetString("strControl" & i))
-        Next
+        Dim controls() As String = {resStr.GetString("strControl0"), resStr.GetString("strControl1"), resStr.GetString("strControl2"), resStr.GetString("strControl3")}
+        cboBeginControl.Items.AddRange(controls)
+        cboEndControl.Items.AddRange(controls)
         dtUsers = New DataTable
         dtUsers.Columns.Add("f_ConsumerID", GetType(Long))
         dtUsers.Columns.Add("f_UserFullName", GetType(String))

@@ -32,6 +32,7 @@ Partial Class dfrmInputPassword
         '
         resources.ApplyResources(Me.txtInput, "txtInput")
         Me.txtInput.Name = "txtInput"
+        Me.txtInput.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         '
         'btnOK
         '

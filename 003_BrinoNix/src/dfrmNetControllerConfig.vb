@@ -73,18 +73,21 @@ Public Class dfrmNetControllerConfig
         Return s
     End Function
 
-    ' One reply of 9010 or 9011 as a row (replacing the row of the same SN).
+    ' One reply of 9010 or 9011 as a row (updating the row of the same SN in place).
     Private Sub _addFound(ByVal rec As String)
         If rec Is Nothing OrElse rec.Length <> 68 OrElse Mid(rec, 7, 3) <> "901" Then Exit Sub
         Dim sn As String = wgTools.strToInt(Mid(rec, 3, 4)).ToString
-        For Each old As DataRow In dtFound.Select("f_ControllerSN = '" & sn & "'")
-            dtFound.Rows.Remove(old)
-        Next
         ' The MAC is made from the SN, as dfrmTCPIPEdit makes it.
         Dim mac As String = "00-57-47-01-" & Hex(CLng(sn) >> 8).PadLeft(2, "0") & "-" & Hex(CLng(sn) Mod 256).PadLeft(2, "0")
-        dtFound.Rows.Add(sn, mac, _ipFromHex(Mid(rec, 11, 8)), _ipFromHex(Mid(rec, 19, 8)), _ipFromHex(Mid(rec, 27, 8)), _
+        Dim values() As Object = {sn, mac, _ipFromHex(Mid(rec, 11, 8)), _ipFromHex(Mid(rec, 19, 8)), _ipFromHex(Mid(rec, 27, 8)), _
             wgTools.strToInt(Mid(rec, 35, 4)).ToString, "", _ipFromHex(Mid(rec, 39, 8)), wgTools.strToInt(Mid(rec, 47, 4)).ToString, _
-            wgTools.strToInt(Mid(rec, 51, 4)).ToString, wgTools.strToInt(Mid(rec, 55, 4)).ToString)
+            wgTools.strToInt(Mid(rec, 51, 4)).ToString, wgTools.strToInt(Mid(rec, 55, 4)).ToString}
+        Dim same() As DataRow = dtFound.Select("f_ControllerSN = '" & sn & "'")
+        If same.Length > 0 Then
+            same(0).ItemArray = values
+        Else
+            dtFound.Rows.Add(values)
+        End If
     End Sub
 
     ' Marks the controllers already in t_b_Controller.
@@ -112,7 +115,9 @@ Public Class dfrmNetControllerConfig
         Dim CurTemp As Cursor = Cursor.Current
         Cursor.Current = Cursors.WaitCursor
         Try
-            If wgudp Is Nothing Then wgudp = New WGUDPComm
+            ' A new socket each time: a refused send (no one at the address) ends a listener.
+            If wgudp IsNot Nothing Then wgudp.bUDPListenStop = True
+            wgudp = New WGUDPComm
             dtFound.Rows.Clear()
             Dim rec As String = ""
             If wgudp.udp_get(_command(&HFFFF, "9010", ""), 500, 0, rec, "") = 0 Then

@@ -145,7 +145,7 @@ Partial Public Class dfrmPersonsInside
         cboEnd.DropDownStyle = ComboBoxStyle.DropDownList
         dtpEndDate.Enabled = False
         dtpEndTime.Enabled = False
-        dtpEndDate.Text = Today
+        dtpEndDate.Value = Today
         cboStart.SelectedIndex = 0
         cboStart.DropDownStyle = ComboBoxStyle.DropDownList
         dtpStartDate.Enabled = False

@@ -554,7 +554,7 @@ Partial Public Class frmCardRecords
         cboEnd.DropDownStyle = ComboBoxStyle.DropDownList
         Me.dtpEndDate.Enabled = False
         Me.dtpEndTime.Enabled = False
-        Me.dtpEndDate.Text = Today
+        Me.dtpEndDate.Value = Today
 
 
         cboStart.SelectedIndex = 0

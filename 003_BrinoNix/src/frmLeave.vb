@@ -169,7 +169,7 @@ Public Class frmLeave
 
         dtpEndDate.Enabled = False
         dtpEndTime.Enabled = False
-        dtpEndDate.Text = Today
+        dtpEndDate.Value = Today
 
         cboStart.SelectedIndex = 0
         cboStart.DropDownStyle = ComboBoxStyle.DropDownList

@@ -298,7 +298,7 @@ Public Class frmManualCardRecords
         Me.cboEnd.DropDownStyle = ComboBoxStyle.DropDownList
         Me.dtpEndDate.Enabled = False
         Me.dtpEndTime.Enabled = False
-        Me.dtpEndDate.Text = Today
+        Me.dtpEndDate.Value = Today
 
 
         Me.cboStart.SelectedIndex = 0

@@ -268,7 +268,7 @@ Partial Public Class frmPatrolData
                 Me.dtpStartDate.Value = Me.logDateStart
                 Me.dtpEndDate.Value = Me.logDateEnd
             Else
-                Me.dtpEndDate.Text = CStr(Today)
+                Me.dtpEndDate.Value = Today
                 Me.dtpStartDate.Text = Format(Today, "yyyy-MM-01")
             End If
             replaceStr4Control(Me, True)

@@ -382,7 +382,7 @@ Public Class frmShiftData
         cboEnd.DropDownStyle = ComboBoxStyle.DropDownList
         dtpEndDate.Enabled = False
         dtpEndTime.Enabled = False
-        dtpEndDate.Text = Today
+        dtpEndDate.Value = Today
 
         cboStart.SelectedIndex = 0
         cboStart.DropDownStyle = ComboBoxStyle.DropDownList

@@ -481,8 +481,8 @@ Partial Module iCCardGlobal
                 Exit Function
             End If
             ' Relative names are resolved against the startup folder. Names of 2 characters or
-            ' fewer, UNC paths and paths with a drive colon are used as given.
-            If str.Length > 2 AndAlso str.Substring(0, 2) <> "\\" AndAlso str.IndexOf(":") <= 0 Then
+            ' fewer, UNC paths, paths with a drive colon and other rooted paths are used as given.
+            If str.Length > 2 AndAlso str.Substring(0, 2) <> "\\" AndAlso str.IndexOf(":") <= 0 AndAlso Not Path.IsPathRooted(str) Then
                 str = Application.StartupPath & "\" & str
             End If
             Dim aFileInfo As New FileInfo(str)

@@ -665,6 +665,18 @@ Namespace C1.Win.C1Command
             End Set
         End Property
 
+        ''' <summary>An index past the pages added so far is kept, and taken once that page is added.</summary>
+        Public Shadows Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                _pendingIndex = -1
+                If value < MyBase.TabCount Then MyBase.SelectedIndex = value Else _pendingIndex = value
+            End Set
+        End Property
+        Private _pendingIndex As Integer = -1
+
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
             MyBase.OnControlAdded(e)
             Dim p = TryCast(e.Control, C1DockingTabPage)
@@ -672,6 +684,7 @@ Namespace C1.Win.C1Command
                 _pages.List.Add(p)
                 p.Owner = Me
             End If
+            If _pendingIndex >= 0 AndAlso _pendingIndex < MyBase.TabCount Then SelectedIndex = _pendingIndex
         End Sub
 
         ''' <summary>Removes or puts back a page's tab, keeping the design order.</summary>
