@@ -352,6 +352,7 @@ Partial Module iCCardGlobal
     Public Sub _HideStartProc()
         Try
             If dprocStart IsNot Nothing Then
+                dprocStart.Hide()
                 dprocStart.Close()
                 dprocStart = Nothing
             End If
