@@ -819,6 +819,8 @@ Public Class frmWatch4SingleClient
 
     ' A camera bound to the reader (t_b_CameraTriggerSource) records the swipe under its record ID.
     Private Sub _capture(ByVal readerID As Long, ByVal recID As Long)
+        ' The capture window hosts the viewer's ActiveX control, which only Windows can show.
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Return
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim dt As New DataTable
         Try
