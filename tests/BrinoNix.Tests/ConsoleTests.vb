@@ -1,0 +1,181 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports BrinoNix
+
+' The console's jobs (frmWatch4SingleClient, shown and driven through its own commands) against
+' the controller stand-in, which each test starts on a free port of 127.0.0.1 with its state in
+' the test's working folder and kills at the end.
+<Collection(TestDb.Collection)>
+Public Class ConsoleTests
+    Inherits TestDb
+    Implements IDisposable
+
+    Private Const SN As String = "17123"
+    Private ReadOnly stateFile As String = Path.Combine(WorkFolder, "controller", SN & ".state")
+    Private controller As Process
+    Private frm As frmWatch4SingleClient
+    Private WithEvents answer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+    Private answerWith As Action(Of Form) = Sub(f As Form)
+                                            End Sub
+
+    Public Sub New()
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerNO, f_ConsumerName, f_EndYMD) VALUES (1, 'Alice Smith', '2030-06-30 00:00:00')")
+        Sql("INSERT INTO t_b_IDCard (f_CardNO, f_ConsumerID) VALUES ('1234567', 1)")
+        ' The messages of iCCardGlobal, as the program's start loads them.
+        GetType(iCCardGlobal).GetField("resStr", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, New Resources.ResourceManager("BrinoNix.iCCardGlobalStr", GetType(iCCardGlobal).Assembly))
+    End Sub
+
+    Private Sub cleanUp() Implements IDisposable.Dispose
+        answer.Dispose()
+        If frm IsNot Nothing Then frm.Close()
+        If controller IsNot Nothing Then
+            controller.Kill()
+            controller.WaitForExit(5000)
+        End If
+        GlobalVar.gbStopComm = False
+        MyBase.Dispose()
+    End Sub
+
+    ' Closes the message boxes (none is expected) and answers the dialogs a command shows.
+    Private Sub answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answer.Tick
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            If f.GetType().Assembly Is GetType(Form).Assembly Then f.Close() Else answerWith(f)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts the stand-in for controller SN (firmware 56) with the given state lines, unless
+    ''' unreachable, and enters it with its door and reader in the database; then shows the console
+    ''' with every door selected.
+    ''' </summary>
+    Private Sub startConsole(ByVal state As String, Optional ByVal unreachable As Boolean = False)
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Directory.CreateDirectory(Path.GetDirectoryName(stateFile))
+        File.WriteAllText(stateFile, state)
+        If Not unreachable Then
+            Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until File.Exists(Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"))
+                root = Path.GetDirectoryName(root.TrimEnd("/"c))
+            Loop
+            Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} 56 0 ""{3}""", Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"), port, SN, Path.GetDirectoryName(stateFile)))
+            info.UseShellExecute = False
+            info.RedirectStandardOutput = True
+            info.RedirectStandardInput = True
+            Dim ready As New ManualResetEvent(False)
+            controller = New Process With {.StartInfo = info}
+            AddHandler controller.OutputDataReceived, Sub(s, e)
+                                                          If e.Data IsNot Nothing AndAlso e.Data.Contains("127.0.0.1:" & port) Then ready.Set()
+                                                      End Sub
+            controller.Start()
+            controller.BeginOutputReadLine()
+            Assert.True(ready.WaitOne(30000), "the controller stand-in did not start")
+        End If
+        Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", SN, port.ToString)
+        Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (1, '1', 'Gate door', 1)")
+        Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 'R1-A', 'Gate door in')")
+        frm = New frmWatch4SingleClient
+        frm.Show()
+        Assert.True(waitFor(Function() Not frm.bStarting), "the console did not start")
+        frm.cmdSelectAll.PerformClick()
+    End Sub
+
+    ' Runs the UI until the condition holds; False after the given seconds.
+    Private Shared Function waitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > deadline Then Return False
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ' The newest line of the console's run list.
+    Private Function lastInfo() As ListViewItem
+        Return frm.lvwRunInfo.Items(0)
+    End Function
+
+    Private Function state() As String
+        Return File.ReadAllText(stateFile)
+    End Function
+
+    <Fact>
+    Public Sub DoorInfo_ShowsTheControllersFirmwareAndClock()
+        startConsole("clockOffset " & CLng(New Date(2031, 2, 3, 4, 5, 6).Subtract(Now).TotalSeconds))
+        frm.cmdControllerInfo.PerformClick()
+        Assert.Contains("Firmware:56", lastInfo.SubItems(2).Text)
+        Assert.Contains("Clock:2031-02-03 04:05", lastInfo.SubItems(2).Text)
+    End Sub
+
+    <Fact>
+    Public Sub AdjustTime_SetsTheControllersClockToThePCs()
+        startConsole("clockOffset -100000000")
+        frm.cmdAdjustTime.PerformClick()
+        Dim offset As Long = CLng(Split(Array.Find(File.ReadAllLines(stateFile), Function(s) s.StartsWith("clockOffset ")))(1))
+        Assert.InRange(offset, -2, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Upload_PutsTheDatabasesPrivilegesIntoTheController()
+        Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 1)")
+        startConsole("")
+        answerWith = Sub(f As Form)
+                         If TypeOf f Is dfrmUploadOption Then
+                             CType(f, dfrmUploadOption).chkPrivilege.Checked = True
+                             CType(f, dfrmUploadOption).btnOK.PerformClick()
+                         End If
+                     End Sub
+        frm.cmdUpload.PerformClick()
+        Assert.Contains("card 1234567 door 1 begin - end 2030-06-30 seg 1 pin 123456 ", state())
+    End Sub
+
+    <Fact>
+    Public Sub Watch_ShowsANewSwipeWithThePersonsName()
+        startConsole("")
+        frm.cmdWatch.PerformClick()
+        File.AppendAllText(Path.Combine(WorkFolder, "controller", "swipes.txt"), SN & " 1234567 1" & vbLf)
+        Assert.True(waitFor(Function() frm.lvwRunInfo.Items.Count > 0 AndAlso lastInfo.SubItems(2).Text.Contains("1234567  Alice Smith"), 10), "no swipe shown")
+        frm.cmdStop.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub GetRecords_StoresTheControllersRecords_ForQueryCardRecords()
+        startConsole("record 1 card 1234567 door 1 status 00 time 2024-06-01 08:00:00" & vbLf & "record 2 card 7654321 door 1 status 90 time 2024-06-01 08:00:02")
+        frm.cmdGetRecord.PerformClick()
+        Dim records As New frmCardRecords
+        records.Show()
+        Try
+            Assert.True(waitFor(Function() records.CM IsNot Nothing AndAlso records.CM.Count = 2), "Query card records does not list the two records")
+            Dim newest As DataRowView = records.CM.List(0)
+            Dim oldest As DataRowView = records.CM.List(1)
+            Assert.Equal({"7654321", "2024-06-01 08:00:02", ""}, {newest("f_CardNO"), Format(newest("f_ReadDate"), "yyyy-MM-dd HH:mm:ss"), newest("f_ConsumerName").ToString})
+            Assert.Equal({"1234567", "2024-06-01 08:00:00", "Alice Smith"}, {oldest("f_CardNO"), Format(oldest("f_ReadDate"), "yyyy-MM-dd HH:mm:ss"), oldest("f_ConsumerName").ToString})
+        Finally
+            records.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RemoteOpen_ReachesTheController()
+        startConsole("")
+        frm.cmdOpenDoor.PerformClick()
+        Assert.Contains("record 1 card 0 door 1 status 03 ", state())
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableController_GivesTheProgramsFailureMessage()
+        startConsole("", True)
+        frm.cmdControllerInfo.PerformClick()
+        Dim resStr As New Resources.ResourceManager("BrinoNix.frmWatch4SingleClientStr", GetType(frmWatch4SingleClient).Assembly)
+        Assert.StartsWith(resStr.GetString("strCommFailed") & "[", lastInfo.SubItems(2).Text)
+        Assert.Equal(Drawing.Color.Red, lastInfo.ForeColor)
+    End Sub
+End Class
