@@ -1,0 +1,230 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports BrinoNix
+
+' Issue 11 through the screens of the main window: consumers and their cards, time profiles,
+' operators and their rights, the scheduled collection times and the operation log.
+<Collection(TestDb.Collection)>
+Public Class FormsJobsTests
+    Inherits TestDb
+    Implements IDisposable
+
+    Private ReadOnly ui As New Answerer
+
+    Private Sub cleanUp() Implements IDisposable.Dispose
+        ui.Dispose()
+        currentOperatorID = 0
+        currentOperatorPriority = ""
+        MyBase.Dispose()
+    End Sub
+
+    Private Shared Function grid(ByVal g As C1.Win.C1TrueDBGrid.C1TrueDBGrid) As DataView
+        Return CType(g.DataSource, DataView)
+    End Function
+
+    ' Logs in through the login window, as Sub Main does.
+    Private Sub login(ByVal name As String, ByVal password As String)
+        Dim f As New frmPasswordCheck
+        f.Show()
+        f.txtOperatorName.Text = name
+        f.txtPassword.Text = password
+        f.btnOK.PerformClick()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Consumer_IsAddedWithACard_Edited_AndDeleted_AnEmptyNumberIsRefused()
+        Dim list As New frmConsumers
+        Dim leftByRefusal As Object = Nothing, cardShown As String = ""
+        ui.Dialog = Sub(f As Form)
+                        Dim d As dfrmConsumer = f
+                        If d.operateMode = "New" Then
+                            d.txtf_ConsumerNO.Text = ""
+                            d.btnOK.PerformClick()
+                            leftByRefusal = Sql("SELECT COUNT(*) FROM t_b_Consumer")
+                            d.txtf_ConsumerNO.Text = "7"
+                            d.txtf_ConsumerName.Text = "Ann"
+                            d.txtf_CardNO.Text = "0765432"
+                        Else
+                            cardShown = d.txtf_CardNO.Text
+                            d.txtf_ConsumerName.Text = "Ann B"
+                            d.txtf_CardNO.Text = "111222"
+                        End If
+                        d.btnOK.PerformClick()
+                    End Sub
+        list.Show()
+        Assert.True(ui.Until(Function() list.C1TDBMain.DataSource IsNot Nothing))
+        list.cmdNew.PerformClick()
+        Assert.Equal({"0", "1"}, {CStr(leftByRefusal), CStr(ui.Seen.Count)})
+        Assert.Equal("765432", Sql("SELECT f_CardNO FROM t_b_IDCard c, t_b_Consumer p WHERE c.f_ConsumerID = p.f_ConsumerID AND f_ConsumerNO = 7 AND f_ConsumerName = 'Ann' AND f_CardStatusDesc = '0'"))
+        Assert.True(ui.Until(Function() grid(list.C1TDBMain).Count = 1))
+        list.cmdEdit.PerformClick()
+        Assert.Equal("765432", cardShown)
+        Assert.Equal("Ann B 111222 1", Sql("SELECT f_ConsumerName || ' ' || group_concat(f_CardNO) || ' ' || COUNT(*) FROM t_b_IDCard c, t_b_Consumer p WHERE c.f_ConsumerID = p.f_ConsumerID"))
+        Assert.True(ui.Until(Function() grid(list.C1TDBMain).Count = 1 AndAlso grid(list.C1TDBMain)(0)("f_ConsumerName").ToString = "Ann B"))
+        list.cmdDelete.PerformClick()
+        Assert.Equal(0L, Sql("SELECT (SELECT COUNT(*) FROM t_b_Consumer) + (SELECT COUNT(*) FROM t_b_IDCard)"))
+    End Sub
+
+    <Fact>
+    Public Sub Consumer_ANumberOrCardOfAnotherPerson_OrAnInvalidCard_IsRefused()
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerNO, f_ConsumerName) VALUES (1, 7, 'Ann')")
+        Sql("INSERT INTO t_b_IDCard (f_CardNO, f_ConsumerID, f_CardStatusDesc) VALUES ('5000', 1, '0')")
+        For Each entry As String() In {New String() {"7", "6000"}, New String() {"8", "5000"}, New String() {"8", "12x"}}
+            Dim d As New dfrmConsumer With {.operateMode = "New"}
+            d.Show()
+            d.txtf_ConsumerNO.Text = entry(0)
+            d.txtf_CardNO.Text = entry(1)
+            d.btnOK.PerformClick()
+            Assert.NotEqual(DialogResult.OK, d.DialogResult)
+            d.Close()
+        Next
+        Assert.Equal(3, ui.Seen.Count)
+        Assert.Equal(2L, Sql("SELECT (SELECT COUNT(*) FROM t_b_Consumer) + (SELECT COUNT(*) FROM t_b_IDCard)"))
+    End Sub
+
+    <Fact>
+    Public Sub TimeProfile_IsAdded_Edited_AndDeleted_OnlyWhenNoPrivilegeNamesIt()
+        Dim list As New frmControlSegs
+        list.Show()
+        ui.Dialog = Sub(f As Form)
+                        Dim d As dfrmControlSeg = f
+                        d.txtf_ControlSegName.Text = If(d.operateMode = "New", "Office", "Shop")
+                        d.chkSunday.Checked = False
+                        d.cmdOK.PerformClick()
+                    End Sub
+        list.cmdNew.PerformClick()
+        Assert.Equal("Office 0 1", Sql("SELECT f_ControlSegName || ' ' || f_Sunday || ' ' || f_Monday FROM t_b_ControlSeg WHERE f_ControlSegID = 2"))
+        list.cmdEdit.PerformClick()
+        Assert.Equal("Shop", Sql("SELECT f_ControlSegName FROM t_b_ControlSeg WHERE f_ControlSegID = 2"))
+        Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 2)")
+        ui.Button = "Yes"
+        list.cmdDelete.PerformClick()
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM t_b_ControlSeg"))
+        Sql("DELETE FROM t_d_Privilege")
+        list.cmdDelete.PerformClick()
+        Assert.Equal(0L, Sql("SELECT COUNT(*) FROM t_b_ControlSeg"))
+    End Sub
+
+    <Fact>
+    Public Sub Operator_AddedWithRights_SeesTheCommandsOfThoseRightsOnly_AtLogin()
+        Dim list As New dfrmOperators
+        list.Show()
+        ui.Dialog = Sub(f As Form)
+                        If TypeOf f Is dfrmOperatorEdit Then
+                            Dim d As dfrmOperatorEdit = f
+                            d.txtf_OperatorName.Text = "ANN"
+                            d.txtf_Password.Text = "77"
+                            d.txtConfirmPassword.Text = "77"
+                            d.cmbPrivilege.SelectedIndex = 1
+                            d.btnNew.PerformClick()
+                            d.Close()
+                        Else
+                            CType(f, dfrmOperatorMode).btnFullControOff.PerformClick()
+                            CType(f, dfrmOperatorMode).btnOK.PerformClick()
+                        End If
+                    End Sub
+        list.btnAdd.PerformClick()
+        Dim operators As DataView = grid(list.C1TDBMain)
+        list.C1TDBMain.BindingContext(operators).Position = operators.Count - 1
+        Assert.Equal("ANN", operators(operators.Count - 1)("f_OperatorName"))
+        list.btnOperatorMode.PerformClick()
+
+        login("ann", "77")
+        Dim main As New frmMainMj
+        main.GetType.GetMethod("_privilegeLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing)
+        ' Without full control the manager loses the full-control commands, keeps those he may
+        ' modify, and is no super manager.
+        Assert.Equal({False, True, False}, {main.mnuWarn.Visible, main.mnuShiftRule.Visible, main.cmdOperatorManage.Visible})
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CollectionTime_IsStored_ShownAgain_AndHandedToTheMainWindowsTimer()
+        Dim f As New dfrmGetRecordTaskList
+        f.Show()
+        f.dtpTime.Value = Today.AddHours(7.5)
+        f.btnAdd.PerformClick()
+        f.Close()
+        Assert.Equal("07:30:00", arrGetRecordTaskList(0))
+        f = New dfrmGetRecordTaskList
+        f.Show()
+        Assert.Equal({"07:30:00"}, f.lstTimes.Items.Cast(Of String).ToArray)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OperationLog_ListsTheLogins()
+        login("wg", "1234")
+        Dim f As New dfrmLogQuery
+        f.Show()
+        Dim log As DataView = grid(f.C1TDBMain)
+        Assert.Equal(1, log.Count)
+        Assert.Equal("wg", log(0)("f_UserName"))
+        f.Close()
+    End Sub
+End Class
+
+' Answers on the test's thread what a job shows modally, as its user would: a message box with
+' the button named Button, else its first one (its text is kept in Seen), any other modal dialog
+' once by Dialog. After the deadline it closes every window, so that no test can hang.
+Friend Class Answerer
+    Implements IDisposable
+
+    Public Button As String = "OK"
+    Public Dialog As Action(Of Form) = Sub(f As Form) f.Close()
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly deadline As Date = Now.AddSeconds(30)
+    Private ReadOnly answered As New List(Of Form)
+    Private WithEvents timer As New Timer With {.Interval = 100, .Enabled = True}
+
+    Private Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            Try
+                If Now > deadline Then
+                    f.Close()
+                    If Now > deadline.AddSeconds(5) Then f.Dispose()
+                ElseIf answered.Contains(f) Then
+                ElseIf f.GetType.Assembly Is GetType(Form).Assembly Then
+                    answered.Add(f)
+                    Dim text As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                    Seen.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                    Dim buttons As Button() = f.Controls.OfType(Of Button)().ToArray
+                    Dim named As Button = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Button)
+                    If named IsNot Nothing Then named.PerformClick() Else buttons(0).PerformClick()
+                ElseIf f.Modal Then
+                    ' Posted, as a tick that waits in a message box stops the timer.
+                    answered.Add(f)
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            Dialog(f)
+                                                        Catch ex As Exception
+                                                            Seen.Add(ex.ToString)
+                                                            f.Close()
+                                                        End Try
+                                                    End Sub))
+                End If
+            Catch ex As Exception
+                Seen.Add(ex.ToString)
+                f.Close()
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms work until done holds or the deadline passes; gives done.</summary>
+    Public Function Until(ByVal done As Func(Of Boolean)) As Boolean
+        While Not done() AndAlso Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return done()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+        For Each f As Form In answered.Concat(New ArrayList(Application.OpenForms).Cast(Of Form)).ToArray
+            f.Dispose()
+        Next
+    End Sub
+End Class
