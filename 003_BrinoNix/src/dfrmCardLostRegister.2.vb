@@ -703,6 +703,7 @@ finally_line:
                 End Try
 
             End If
+            retVal = currentCtrlSn
 
         End Try
 

@@ -404,7 +404,7 @@ Partial Public Class dfrmPrivilegeCopy
                         Else
 
                             Dim tNow1 As DateTime = Now
-                            outval = wgCommOp.comm_get(comm, ipaddress, strSend, getTimeout4UploadUpdateOneRegister(registerCardNum) + 400, regnum, strRet, getValidIPPort(ipport))
+                            outval = wgCommOp.comm_get(comm, ipaddress, strSend, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, regnum, strRet, getValidIPPort(ipport))
 
                         End If
                     End If

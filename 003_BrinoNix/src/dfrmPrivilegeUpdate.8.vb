@@ -187,16 +187,16 @@ Partial Public Class dfrmPrivilegeUpdate
 
                     For i = 0 To 3
                         If dvSelected_cnt_Mc > 0 Then
-                            dvSelectedMc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & i
+                            dvSelectedMc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & (i + 1)
                             If dvSelectedMc.Count > 0 Then
                                 iCardWeeks(i) = dvSelectedMc(0)("f_MoreCards_GrpID")
                             End If
                         End If
                         If dvSelected_cnt_Fc > 0 Then
-                            dvSelectedFc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & i
+                            dvSelectedFc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & (i + 1)
                             If dvSelectedFc.Count > 0 Then
-                                ' Bit i marks door i as needing the first card. First-card rows
-                                ' for doors 0 and 2 give 1 + 4 = 5.
+                                ' Bit i marks door i + 1 as needing the first card. First-card rows
+                                ' for doors 1 and 3 give 1 + 4 = 5.
                                 controlAttri = controlAttri Or (1 << i)
                             End If
                         End If

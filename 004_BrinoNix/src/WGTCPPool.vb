@@ -357,9 +357,9 @@ Public Class WGTCPPool
                     If readLen > 0 Then '收到数据
                         If readLen < 524 Then
                             For i = 0 To readLen - 1
-                                ' Reads shorter than 524 bytes fill only the first 34 positions of
-                                ' ReadBuf. readLen2 still counts every byte.
-                                If i + readLen2 < 34 Then ReadBuf(i + readLen2) = tcpReadBuf(i)
+                                ' Reads shorter than 524 bytes fill only the first 68 positions of
+                                ' ReadBuf (two replies). readLen2 still counts every byte.
+                                If i + readLen2 < 68 Then ReadBuf(i + readLen2) = tcpReadBuf(i)
                                 sTIPs &= Hex(tcpReadBuf(i)).ToString.PadLeft(2, "0")
                             Next
                             readLen2 = readLen + readLen2
