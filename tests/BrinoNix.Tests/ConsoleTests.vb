@@ -54,30 +54,10 @@ Public Class ConsoleTests
     ''' with every door selected.
     ''' </summary>
     Private Sub startConsole(ByVal state As String, Optional ByVal unreachable As Boolean = False)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
+        Dim port As Integer = FreePort()
         Directory.CreateDirectory(Path.GetDirectoryName(stateFile))
         File.WriteAllText(stateFile, state)
-        If Not unreachable Then
-            Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-            Do Until File.Exists(Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"))
-                root = Path.GetDirectoryName(root.TrimEnd("/"c))
-            Loop
-            Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} 56 0 ""{3}""", Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"), port, SN, Path.GetDirectoryName(stateFile)))
-            info.UseShellExecute = False
-            info.RedirectStandardOutput = True
-            info.RedirectStandardInput = True
-            Dim ready As New ManualResetEvent(False)
-            controller = New Process With {.StartInfo = info}
-            AddHandler controller.OutputDataReceived, Sub(s, e)
-                                                          If e.Data IsNot Nothing AndAlso e.Data.Contains("127.0.0.1:" & port) Then ready.Set()
-                                                      End Sub
-            controller.Start()
-            controller.BeginOutputReadLine()
-            Assert.True(ready.WaitOne(30000), "the controller stand-in did not start")
-        End If
+        If Not unreachable Then controller = StartStandIn(port, String.Format("{0} 56 0 ""{1}""", SN, Path.GetDirectoryName(stateFile)))
         Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", SN, port.ToString)
         Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (1, '1', 'Gate door', 1)")
         Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 'R1-A', 'Gate door in')")
@@ -86,17 +66,6 @@ Public Class ConsoleTests
         Assert.True(waitFor(Function() Not frm.bStarting), "the console did not start")
         frm.cmdSelectAll.PerformClick()
     End Sub
-
-    ' Runs the UI until the condition holds; False after the given seconds.
-    Private Shared Function waitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
-        Dim deadline As Date = Now.AddSeconds(seconds)
-        Do Until condition()
-            If Now > deadline Then Return False
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Return True
-    End Function
 
     ' The newest line of the console's run list.
     Private Function lastInfo() As ListViewItem

@@ -64,37 +64,12 @@ Public Class ControllerDialogsTests
         b.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
     End Sub
 
-    Private Shared Function waitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do Until condition()
-            If Now > until Then Return False
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Return True
-    End Function
-
     <Fact>
     Public Sub Search_ListsTheStandIn_AndAddsItWithTheSettingsEntered()
         ' The search goes to port 60000 of the settings' broadcastIP (127.0.0.1), as the code fixes
         ' it: the stand-in answers there for two controllers (no other test uses that port).
         Dim state As String = Path.Combine(WorkFolder, "controller")
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"))
-            root = Path.GetDirectoryName(root.TrimEnd("/"c))
-        Loop
-        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" 60000 17123,23456 50 0 ""{1}""", Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"), state))
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        info.RedirectStandardInput = True
-        Dim ready As New ManualResetEvent(False)
-        controller = New Process With {.StartInfo = info}
-        AddHandler controller.OutputDataReceived, Sub(s, e)
-                                                      If e.Data IsNot Nothing AndAlso e.Data.Contains("127.0.0.1:60000") Then ready.Set()
-                                                  End Sub
-        controller.Start()
-        controller.BeginOutputReadLine()
-        Assert.True(ready.WaitOne(30000), "the controller stand-in did not start")
+        controller = StartStandIn(60000, String.Format("17123,23456 50 0 ""{0}""", state))
 
         Dim frm As New dfrmNetControllerConfig
         frm.Show()

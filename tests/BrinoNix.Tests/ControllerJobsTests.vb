@@ -61,44 +61,15 @@ Public Class ControllerJobsTests
         Next
     End Sub
 
-    ' Runs the UI until the condition holds; False after the given seconds.
-    Private Shared Function waitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
-        Dim deadline As Date = Now.AddSeconds(seconds)
-        Do Until condition()
-            If Now > deadline Then Return False
-            Application.DoEvents()
-            Thread.Sleep(20)
-        Loop
-        Return True
-    End Function
-
     ''' <summary>
     ''' Starts the stand-in for controller SN (firmware 50, the given password and state lines) and
     ''' enters it in the database with its door, on which the given consumers have privileges.
     ''' </summary>
     Private Sub startController(ByVal password As String, ByVal state As String, ParamArray privileged() As Integer)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
+        Dim port As Integer = FreePort()
         Directory.CreateDirectory(stateFolder)
         File.WriteAllText(Path.Combine(stateFolder, SN & ".state"), state)
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"))
-            root = Path.GetDirectoryName(root.TrimEnd("/"c))
-        Loop
-        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} 50 {3} ""{4}""", Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"), port, SN, password, stateFolder))
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        info.RedirectStandardInput = True
-        Dim ready As New ManualResetEvent(False)
-        controller = New Process With {.StartInfo = info}
-        AddHandler controller.OutputDataReceived, Sub(s, e)
-                                                      If e.Data IsNot Nothing AndAlso e.Data.Contains("127.0.0.1:" & port) Then ready.Set()
-                                                  End Sub
-        controller.Start()
-        controller.BeginOutputReadLine()
-        Assert.True(ready.WaitOne(30000), "the controller stand-in did not start")
+        controller = StartStandIn(port, String.Format("{0} 50 {1} ""{2}""", SN, password, stateFolder))
         Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", SN, port.ToString)
         Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (1, '1', 'Gate door', 1)")
         For Each consumer As Integer In privileged

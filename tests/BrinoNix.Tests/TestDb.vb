@@ -1,4 +1,8 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+Imports System.Windows.Forms
 Imports BrinoNix
 Imports Mono.Data.Sqlite
 
@@ -34,6 +38,47 @@ Public Class TestDb
             cn.Open()
             Return cmd.ExecuteScalar()
         End Using
+    End Function
+
+    ''' <summary>A TCP port of 127.0.0.1 that nothing listens on.</summary>
+    Public Shared Function FreePort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
+    ''' <summary>Starts the controller stand-in (stubs/Controller) on port with the rest of its arguments; returns once it listens.</summary>
+    Public Shared Function StartStandIn(ByVal port As Integer, ByVal arguments As String) As Process
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"))
+            root = Path.GetDirectoryName(root.TrimEnd("/"c))
+        Loop
+        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2}", Path.Combine(root, "stubs/Controller/bin/Debug/net48/Controller.exe"), port, arguments))
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        info.RedirectStandardInput = True
+        Dim ready As New ManualResetEvent(False)
+        Dim controller As New Process With {.StartInfo = info}
+        AddHandler controller.OutputDataReceived, Sub(s, e)
+                                                      If e.Data IsNot Nothing AndAlso e.Data.Contains("127.0.0.1:" & port) Then ready.Set()
+                                                  End Sub
+        controller.Start()
+        controller.BeginOutputReadLine()
+        Assert.True(ready.WaitOne(30000), "the controller stand-in did not start")
+        Return controller
+    End Function
+
+    ''' <summary>Runs the UI until the condition holds; False after the given seconds.</summary>
+    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > deadline Then Return False
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
