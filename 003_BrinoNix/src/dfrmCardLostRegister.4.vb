@@ -251,38 +251,7 @@ Partial Public Class dfrmCardLostRegister
 
 
     Private Sub sendCommand4Mj4SingleClient(ByVal sn As String, ByVal commandString As String, ByVal comport As String, Optional ByRef dataString As String = "", Optional ByRef receiveStatus As String = "", Optional ByVal ipaddr As String = "", Optional ByVal port As String = "")
-        Dim bJudged As Boolean = False
-
-        ' The state is -1 while unchecked, 0 when refused and 1 when allowed. sn must be in
-        ' arrControlSN, or IndexOf returns -1 and the array access throws.
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
-            Me.checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
-            bJudged = True
-        End If
-        ' If the check could not finish (open or first exchange failed), the state stays -1 and no
-        ' command is sent.
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
-            Return
-        End If
-
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1 Then
-            ' An allowed controller is checked again after 100 seconds. Abs means a clock moved
-            ' backwards also triggers the check.
-            If Math.Abs(Me.arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)).Subtract(Now).TotalSeconds) > 100 Then
-                Me.checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
-            End If
-        End If
-
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 0 Then
-            receiveStatus = CStr(-90)
-            ' Only the call that ran the first check shows the message. A refusal found by the
-            ' 100-second recheck is silent.
-            If bJudged Then
-                If bEnabledCheckFalseBoard = False OrElse wgTools.GetKeyVal("KaoqinStartNo") <> "74000" Then
-                    MsgBox(sn & "." & resStr.GetString("strNetControlWrongPassword"), MsgBoxStyle.Critical, MSGTITLE)
-                End If
-            End If
-        Else
+        If controllerAllowAccess(sn, comport, receiveStatus, ipaddr, port) Then
             Dim iRetXX As Long
             Dim send_szBuffer(33) As Byte
             Dim iTimeMul As Long = 1000
@@ -331,6 +300,48 @@ Partial Public Class dfrmCardLostRegister
             End Try
         End If
     End Sub
+
+    ''' <summary>
+    ''' The communication-password check that sendCommand4Mj4SingleClient runs before it sends a
+    ''' command to sn: True when the controller allows this PC. False when it refuses (receiveStatus
+    ''' -90, and the first refusal is shown) or when it could not be checked.
+    ''' </summary>
+    Friend Function controllerAllowAccess(ByVal sn As String, ByVal comport As String, ByRef receiveStatus As String, ByVal ipaddr As String, ByVal port As String) As Boolean
+        Dim bJudged As Boolean = False
+
+        ' The state is -1 while unchecked, 0 when refused and 1 when allowed. sn must be in
+        ' arrControlSN, or IndexOf returns -1 and the array access throws.
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
+            Me.checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
+            bJudged = True
+        End If
+        ' If the check could not finish (open or first exchange failed), the state stays -1 and no
+        ' command is sent.
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
+            Return False
+        End If
+
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1 Then
+            ' An allowed controller is checked again after 100 seconds. Abs means a clock moved
+            ' backwards also triggers the check.
+            If Math.Abs(Me.arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)).Subtract(Now).TotalSeconds) > 100 Then
+                Me.checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
+            End If
+        End If
+
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 0 Then
+            receiveStatus = CStr(-90)
+            ' Only the call that ran the first check shows the message. A refusal found by the
+            ' 100-second recheck is silent.
+            If bJudged Then
+                If bEnabledCheckFalseBoard = False OrElse wgTools.GetKeyVal("KaoqinStartNo") <> "74000" Then
+                    MsgBox(sn & "." & resStr.GetString("strNetControlWrongPassword"), MsgBoxStyle.Critical, MSGTITLE)
+                End If
+            End If
+            Return False
+        End If
+        Return True
+    End Function
 
     '检查控制器是否允许通信
     Private Sub checkControllerAllowAccess(ByVal sn As String, ByVal comport As String, Optional ByRef receiveStatus As String = "", Optional ByVal ipaddr As String = "", Optional ByVal port As String = "")

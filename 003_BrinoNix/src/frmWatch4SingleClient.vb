@@ -36,6 +36,7 @@ Public Class frmWatch4SingleClient
     Private watchThread As Thread
     Private bWatchStop As Boolean = True
     Private dfrmPCCheck As dfrmPCCheckAccess
+    Private accessCheck As dfrmCardLostRegister
     Private arrCamera As New Hashtable
 
     Public Sub New()
@@ -193,9 +194,13 @@ Public Class frmWatch4SingleClient
         Dim handle As Integer = 0
         Dim status As Long = -53
         dataString = ""
-        If commOp Is Nothing Then commOp = wgCommOp
         Try
-            If commOp Is Nothing Then Return -53
+            ' The watch, which sends through its own, checks its controllers before it starts.
+            If commOp Is Nothing Then
+                If wgCommOp Is Nothing Then Return -53
+                If Not _allowAccess(dr, status) Then Return status
+                commOp = wgCommOp
+            End If
             status = commOp.comm_open(comport, ip, port, commTimeOut, handle)
             If status = 0 Then
                 status = commOp.comm_get(comport, ip, strCommand, commTimeOut, handle, dataString, getValidIPPort(port))
@@ -209,6 +214,19 @@ Public Class frmWatch4SingleClient
             End Try
         End Try
         Return status
+    End Function
+
+    ''' <summary>
+    ''' The program's communication-password check (dfrmCardLostRegister's, with its controller
+    ''' lists) before anything is sent to the door's controller: False, with the status, when the
+    ''' controller refuses this PC's password (the check shows it) or could not be checked.
+    ''' </summary>
+    Private Function _allowAccess(ByVal dr As DataRow, ByRef status As Long) As Boolean
+        If accessCheck Is Nothing Then accessCheck = dfrmCardLostRegister.newAccessCheck()
+        Dim receiveStatus As String = ""
+        If accessCheck.controllerAllowAccess(SetObjToStr(dr("f_ControllerSN")), SetObjToStr(dr("f_ComPort")), receiveStatus, SetObjToStr(dr("f_IP")), SetObjToStr(dr("f_PORT"))) Then Return True
+        status = IIf(IsNumeric(receiveStatus) AndAlso receiveStatus <> "0", CLng(Val(receiveStatus)), -13)
+        Return False
     End Function
 
     Private Function _controllerName(ByVal dr As DataRow) As String
@@ -341,16 +359,18 @@ Public Class frmWatch4SingleClient
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Try
             cn.Open()
-            Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM t_d_CardRecord WHERE f_CardNO = ? AND f_ReadDate = ? AND f_WarnType = ?", cn)
-            cmd.Parameters.AddWithValue("f_CardNO", CStr(cardNo))
-            cmd.Parameters.AddWithValue("f_ReadDate", readDate)
-            cmd.Parameters.AddWithValue("f_WarnType", bytToStr(status))
-            If CLng(cmd.ExecuteScalar()) > 0 Then Return 0
-            If bCheckOnly Then Return 1
-            cmd = New OleDbCommand("SELECT f_ReaderID FROM t_b_Reader WHERE f_ControllerID = ? AND f_ReaderNO = ?", cn)
+            Dim cmd As New OleDbCommand("SELECT f_ReaderID FROM t_b_Reader WHERE f_ControllerID = ? AND f_ReaderNO = ?", cn)
             cmd.Parameters.AddWithValue("f_ControllerID", dr("f_ControllerID"))
             cmd.Parameters.AddWithValue("f_ReaderNO", _readerNoStr(sn, readerNo))
             Dim readerID As Object = cmd.ExecuteScalar()
+            ' The same card, second and status on another reader (another controller) is another record.
+            cmd = New OleDbCommand("SELECT COUNT(*) FROM t_d_CardRecord WHERE f_CardNO = ? AND f_ReadDate = ? AND f_WarnType = ? AND " & IIf(readerID Is Nothing, "f_ReaderID IS NULL", "f_ReaderID = ?"), cn)
+            cmd.Parameters.AddWithValue("f_CardNO", CStr(cardNo))
+            cmd.Parameters.AddWithValue("f_ReadDate", readDate)
+            cmd.Parameters.AddWithValue("f_WarnType", bytToStr(status))
+            If readerID IsNot Nothing Then cmd.Parameters.AddWithValue("f_ReaderID", readerID)
+            If CLng(cmd.ExecuteScalar()) > 0 Then Return 0
+            If bCheckOnly Then Return 1
             cmd = New OleDbCommand("SELECT f_ConsumerID FROM t_b_IDCard WHERE f_CardNO = ? AND f_CardStatusDesc = '0'", cn)
             cmd.Parameters.AddWithValue("f_CardNO", CStr(cardNo))
             Dim consumerID As Object = cmd.ExecuteScalar()
@@ -597,7 +617,8 @@ Public Class frmWatch4SingleClient
     ''' The configuration items the other screens save (inferred function 0511: byte 5 the item,
     ''' byte 6 its key, the door, profile or index, 0 for the controller's own options): 01 door
     ''' control and delay, 02 time profile, 03 control holiday, 04 anti-passback and interlock,
-    ''' 05 first card, 06 multi-card, 07 password.
+    ''' 05 first card, 06 multi-card, 07 password, 08 keypad password (its reader, 0 for every reader,
+    ''' then the password).
     ''' </summary>
     Private Function _uploadConfigure(ByVal drController As DataRow, ByVal bConfigure As Boolean, ByVal bTimeSegment As Boolean) As Long
         Dim items As New ArrayList
@@ -648,6 +669,16 @@ Public Class frmWatch4SingleClient
                     n += 1
                     items.Add("07" & bytToStr(n) & Mid(lngToStr8(CLng(r("f_Password"))), 1, 6))
                 Next
+                dt = _fillTable(_paramCommand("SELECT t_b_ReaderPassword.f_Password, t_b_ReaderPassword.f_BAll, t_b_Reader.f_ReaderNO FROM t_b_ReaderPassword LEFT JOIN t_b_Reader ON t_b_ReaderPassword.f_ReaderID = t_b_Reader.f_ReaderID WHERE t_b_ReaderPassword.f_BAll = 1 OR t_b_Reader.f_ControllerID = ? ORDER BY t_b_ReaderPassword.f_Id", cn, controllerID))
+                n = 0
+                For Each r As DataRow In dt.Rows
+                    n += 1
+                    Dim reader As Integer = 0
+                    For k As Integer = 1 To 4
+                        If SetObjToStr(r("f_BAll")) <> "1" AndAlso _readerNoStr(SetObjToStr(drController("f_ControllerSN")), k) = UCase(SetObjToStr(r("f_ReaderNO"))) Then reader = k
+                    Next
+                    items.Add("08" & bytToStr(n) & bytToStr(reader) & Mid(lngToStr8(CLng(r("f_Password"))), 1, 6))
+                Next
             End If
             If bTimeSegment Then
                 dt = _fillTable(New OleDbCommand("SELECT * FROM t_b_ControlSeg ORDER BY f_ControlSegID", cn))
@@ -697,6 +728,13 @@ Public Class frmWatch4SingleClient
         Try
             If Not bWatchStop Then Return
             Dim arr As ArrayList = _selectedDoors(True)
+            For Each dr As DataRow In New ArrayList(arr)
+                Dim status As Long
+                If Not _allowAccess(dr, status) Then
+                    _commFailed(dr, status)
+                    arr.Remove(dr)
+                End If
+            Next
             If arr.Count = 0 Then Return
             bWatchStop = False
             gbStopComm = False
@@ -889,6 +927,7 @@ Public Class frmWatch4SingleClient
             If Not cam.IsDisposed Then cam.Close()
         Next
         If dfrmPCCheck IsNot Nothing AndAlso Not dfrmPCCheck.IsDisposed Then dfrmPCCheck.Close()
+        If accessCheck IsNot Nothing Then accessCheck.Dispose()
         wgCommOp = Nothing
     End Sub
 End Class
@@ -897,6 +936,13 @@ End Class
 ' 0711 frames: dfrmCardLostRegister's per-controller layout (firmware 0x50 and above) and
 ' dfrmPrivilegeCopy's per-door layout.
 Partial Public Class dfrmCardLostRegister
+    ''' <summary>A form that is not shown, for its controllerAllowAccess, with the lists of _dataTableLoad.</summary>
+    Friend Shared Function newAccessCheck() As dfrmCardLostRegister
+        Dim f As New dfrmCardLostRegister
+        f._dataTableLoad()
+        Return f
+    End Function
+
     ''' <summary>Every privilege of one controller (uploadAdded_V50); the routine's status.</summary>
     Friend Function uploadControllerPrivileges(ByVal doors As DataTable, ByVal controllerID As Long) As Long
         dtSelectedDoors = doors.Clone()

@@ -16,12 +16,14 @@ Public Class ConsoleTests
     Implements IDisposable
 
     Private Const SN As String = "17123"
+    Private Const SN2 As String = "17124"
     Private ReadOnly stateFile As String = Path.Combine(WorkFolder, "controller", SN & ".state")
     Private controller As Process
     Private frm As frmWatch4SingleClient
     Private WithEvents answer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
     Private answerWith As Action(Of Form) = Sub(f As Form)
                                             End Sub
+    Private ReadOnly messages As New List(Of String)
 
     Public Sub New()
         Sql("INSERT INTO t_b_Consumer (f_ConsumerNO, f_ConsumerName, f_EndYMD) VALUES (1, 'Alice Smith', '2030-06-30 00:00:00')")
@@ -38,29 +40,48 @@ Public Class ConsoleTests
             controller.WaitForExit(5000)
         End If
         GlobalVar.gbStopComm = False
+        gNetControlCurrentPassword = -1
         MyBase.Dispose()
     End Sub
 
-    ' Closes the message boxes (none is expected) and answers the dialogs a command shows.
+    ' Closes the message boxes (noting their texts) and answers the dialogs a command shows.
     Private Sub answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answer.Tick
         For Each f As Form In New ArrayList(Application.OpenForms)
-            If f.GetType().Assembly Is GetType(Form).Assembly Then f.Close() Else answerWith(f)
+            If f.GetType().Assembly Is GetType(Form).Assembly Then
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                If text IsNot Nothing Then messages.Add(CStr(text.GetValue(f)))
+                f.Close()
+            Else
+                answerWith(f)
+            End If
         Next
     End Sub
 
     ''' <summary>
-    ''' Starts the stand-in for controller SN (firmware 56) with the given state lines, unless
-    ''' unreachable, and enters it with its door and reader in the database; then shows the console
-    ''' with every door selected.
+    ''' Starts the stand-in for controller SN (firmware 56, communication password) with the given
+    ''' state lines, unless unreachable, and with SN2 too where its state is given, and enters them
+    ''' with their door and reader in the database; then shows the console with every door selected.
     ''' </summary>
-    Private Sub startConsole(ByVal state As String, Optional ByVal unreachable As Boolean = False)
+    Private Sub startConsole(ByVal state As String, Optional ByVal unreachable As Boolean = False, Optional ByVal password As String = "0", Optional ByVal state2 As String = Nothing)
         Dim port As Integer = FreePort()
         Directory.CreateDirectory(Path.GetDirectoryName(stateFile))
         File.WriteAllText(stateFile, state)
-        If Not unreachable Then controller = StartStandIn(port, String.Format("{0} 56 0 ""{1}""", SN, Path.GetDirectoryName(stateFile)))
-        Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", SN, port.ToString)
-        Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (1, '1', 'Gate door', 1)")
-        Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 'R1-A', 'Gate door in')")
+        Dim sns As New List(Of String)({SN})
+        If state2 IsNot Nothing Then
+            File.WriteAllText(Path.Combine(Path.GetDirectoryName(stateFile), SN2 & ".state"), state2)
+            sns.Add(SN2)
+        End If
+        If Not unreachable Then controller = StartStandIn(port, String.Format("{0} 56 {1} ""{2}""", String.Join(",", sns), password, Path.GetDirectoryName(stateFile)))
+        For i As Integer = 1 To sns.Count
+            Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES (?, ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", i.ToString, sns(i - 1), port.ToString)
+            Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (?, '1', 'Gate door', 1)", i)
+            Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (?, 'R1-A', 'Gate door in')", i)
+        Next
+        showConsole()
+    End Sub
+
+    Private Sub showConsole()
+        If frm IsNot Nothing Then frm.Close()
         frm = New frmWatch4SingleClient
         frm.Show()
         Assert.True(waitFor(Function() Not frm.bStarting), "the console did not start")
@@ -146,5 +167,51 @@ Public Class ConsoleTests
         Dim resStr As New Resources.ResourceManager("BrinoNix.frmWatch4SingleClientStr", GetType(frmWatch4SingleClient).Assembly)
         Assert.StartsWith(resStr.GetString("strCommFailed") & "[", lastInfo.SubItems(2).Text)
         Assert.Equal(Drawing.Color.Red, lastInfo.ForeColor)
+    End Sub
+
+    <Fact>
+    Public Sub Upload_AWrongCommunicationPasswordIsRefused_TheRightOneUploads()
+        Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 1)")
+        answerWith = Sub(f As Form)
+                         If TypeOf f Is dfrmUploadOption Then
+                             CType(f, dfrmUploadOption).chkPrivilege.Checked = True
+                             CType(f, dfrmUploadOption).btnOK.PerformClick()
+                         End If
+                     End Sub
+        gNetControlCurrentPassword = 1111
+        startConsole("", False, "2222")
+        Dim before As String = state()
+        frm.cmdUpload.PerformClick()
+        Dim resStr As New Resources.ResourceManager("BrinoNix.dfrmCardLostRegisterStr", GetType(dfrmCardLostRegister).Assembly)
+        Assert.True(waitFor(Function() messages.Contains(SN & "." & resStr.GetString("strNetControlWrongPassword")), 5), "no wrong-password message")
+        Assert.Equal(before, state())
+        gNetControlCurrentPassword = 2222
+        showConsole()
+        frm.cmdUpload.PerformClick()
+        Assert.Contains("card 1234567 door 1 ", state())
+    End Sub
+
+    <Fact>
+    Public Sub Upload_PutsTheKeypadPasswordsOfTheReadersIntoTheController()
+        startConsole("")
+        Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 'R1-B', 'Gate door out')")
+        Sql("INSERT INTO t_b_ReaderPassword (f_Password, f_BAll, f_ReaderID) VALUES (123456, 0, 1), (654321, 0, 2)")
+        answerWith = Sub(f As Form)
+                         If TypeOf f Is dfrmUploadOption Then
+                             CType(f, dfrmUploadOption).chkBasicConfigure.Checked = True
+                             CType(f, dfrmUploadOption).btnOK.PerformClick()
+                         End If
+                     End Sub
+        frm.cmdUpload.PerformClick()
+        Assert.Contains("config 08 01 0140E201", state())
+        Assert.Contains("config 08 02 02F1FB09", state())
+    End Sub
+
+    <Fact>
+    Public Sub GetRecords_StoresSwipesOfTheSameSecondOnTwoControllers()
+        startConsole("record 1 card 1234567 door 1 status 00 time 2024-06-01 08:00:05", False, "0", _
+                     "record 1 card 7654321 door 1 status 00 time 2024-06-01 08:00:00" & vbLf & "record 2 card 1234567 door 1 status 00 time 2024-06-01 08:00:05")
+        frm.cmdGetRecord.PerformClick()
+        Assert.Equal(3L, CLng(Sql("SELECT COUNT(*) FROM t_d_CardRecord")))
     End Sub
 End Class
