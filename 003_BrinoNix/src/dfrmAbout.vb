@@ -131,13 +131,13 @@ Partial Class dfrmAbout
 
         ' KeyPreview lets these shortcuts work while a button has focus; each Ctrl+Shift+P appends
         ' the text to Label5 again.
-        If e.Shift And e.Control And e.KeyValue = Asc("Q") Then Me.Label4.Visible = True
-        If e.Shift And e.Control And e.KeyValue = Asc("P") Then
+        If e.Shift And e.Control And e.KeyCode = Asc("Q") Then Me.Label4.Visible = True
+        If e.Shift And e.Control And e.KeyCode = Asc("P") Then
             Me.Label4.Visible = True
             Me.Label5.Text = Me.Label5.Text & Chr(13) & Chr(10) & "Jordan Doe Program 王明 制作"
             Me.Label5.Visible = True
         End If
-        If e.Shift And e.Control And e.KeyValue = Asc("R") Then
+        If e.Shift And e.Control And e.KeyCode = Asc("R") Then
             btnRegister_Click(Nothing, Nothing)
         End If
     End Sub

@@ -395,7 +395,7 @@ EndOfFunc:
 
     Private Sub dfrmAutoShift_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_ConsumerName.KeyDown, cbof_Group.KeyDown
         Try
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused; a second request while it is visible does nothing.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind

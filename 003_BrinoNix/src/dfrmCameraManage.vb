@@ -456,13 +456,13 @@ Public Class dfrmCameraManage
 	Private Sub dfrmCameraManage_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Try
 			' Ctrl+Shift+Q reveals the directory button and the capture checkbox.
-			If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+			If e.Shift And e.Control And e.KeyCode = Keys.Q Then
 				btnSetDirectory.Visible = True
 				chkOnlyCapturePhoto.Visible = True
 			End If
 			Try
 				' This parses as (Ctrl and F) or F3, so F3 alone also opens the find window.
-				If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then
+				If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then
 					' One find window is reused. A key press while it is visible is ignored,
 					' and it only opens for a ListBox or a grid.
 					If dfrmFind1 Is Nothing Then

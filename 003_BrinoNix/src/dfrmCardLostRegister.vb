@@ -488,7 +488,7 @@ Partial Public Class dfrmCardLostRegister
     Private Sub dfrmCardLostRegister_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, cbof_Group.KeyDown
         Try
             ' A single find dialog is reused. If it is already visible, the key press is ignored.
-            If (e.Control = True And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control = True And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
 
                 If Me.dfrmFind1 Is Nothing Then
                     Me.dfrmFind1 = New dfrmFind

@@ -317,7 +317,7 @@ Public Class dfrmConsumerBatchUpdate
 
     Private Sub dfrmConsumerBatchUpdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown, cbof_GroupNew.KeyDown
         Try
-            If (e.Control = True And e.KeyValue = Keys.F) Or e.KeyValue = Keys.F3 Then
+            If (e.Control = True And e.KeyCode = Keys.F) Or e.KeyCode = Keys.F3 Then
                 ' Only one find window is reused, and a second request is ignored while it is
                 ' showing.
                 If dfrmFind1 Is Nothing Then

@@ -447,7 +447,7 @@ Partial Public Class dfrmController
 
         ' Only a super manager reaches this. Nothing records that the panel is already shown, so
         ' each press grows the form by another 128 pixels.
-        If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+        If e.Shift And e.Control And e.KeyCode = Keys.Q Then
             Dim nHeight As Integer
             nHeight = 128
             gpbConfigure.Height = gpbConfigure.Height + nHeight

@@ -165,7 +165,7 @@ Partial Public Class dfrmControllerOtherSet
     Private Sub dfrmControllerOtherSet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' Ctrl+F and F3 both open the same search.
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' A single find window is created once and reused. If it is already showing, the
                 ' keypress does nothing.
                 If dfrmFind1 Is Nothing Then

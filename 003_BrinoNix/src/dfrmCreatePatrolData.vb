@@ -694,7 +694,7 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
     Private Sub dfrmCreatePatrolData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
         Try
             ' Ctrl+F or F3 opens the find form. Nothing happens while it is already visible.
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 ElseIf dfrmFind1.Visible Then

@@ -30,7 +30,7 @@ Partial Public Class dfrmExtBoard
         ' The hidden Ctrl+Shift+Q options are only for super managers. They allow one decimal
         ' place in the timeouts, clear bSelectOneDoor and reveal btnArmOption.
         If isSuperManager(currentOperatorPriority) = False Then Exit Sub
-        If e.Shift = True And e.Control = True And e.KeyValue = Keys.Q Then
+        If e.Shift = True And e.Control = True And e.KeyCode = Keys.Q Then
             nudTimeout1.DecimalPlaces = 1
             nudTimeout2.DecimalPlaces = 1
             nudTimeout3.DecimalPlaces = 1

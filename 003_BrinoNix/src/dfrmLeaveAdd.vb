@@ -645,8 +645,8 @@ Public Class dfrmLeaveAdd
         Try
             ' The find window opens on Ctrl+F (key value 70) or F3 (key value 114). KeyPreview
             ' lets the form see these keys first.
-            If (e.Control And e.KeyValue = 70) _
-           OrElse e.KeyValue = 114 Then
+            If (e.Control And e.KeyCode = 70) _
+           OrElse e.KeyCode = 114 Then
 
                 ' One find window is reused. A second press while it is open does nothing.
                 If dfrmFind1 Is Nothing Then

@@ -290,7 +290,7 @@ Public Class dfrmLocate
         Try
             ' Ctrl+F or F3 opens one find dialog for the focused list or combo box. A second one
             ' is not opened while it is visible.
-            If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else
@@ -308,7 +308,7 @@ Public Class dfrmLocate
                 End If
 
             End If
-            If e.KeyValue = Keys.Enter Then
+            If e.KeyCode = Keys.Enter Then
                 If sender Is cbof_ConsumerName Then
                     ' Enter in the consumer box runs the query only for a valid entry. Otherwise
                     ' focus returns to the box.

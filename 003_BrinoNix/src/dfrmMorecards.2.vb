@@ -500,7 +500,7 @@ Partial Public Class dfrmMorecards
 
     Private Sub dfrmMorecards_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
-            If (e.Control And (e.KeyValue = Keys.F)) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And (e.KeyCode = Keys.F)) OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused, and a second request while it is open is ignored.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
@@ -520,7 +520,7 @@ Partial Public Class dfrmMorecards
             End If
 
 
-            If e.Control And e.Shift And e.KeyValue = Keys.Q Then
+            If e.Control And e.Shift And e.KeyCode = Keys.Q Then
                 grpOption.Visible = True
             End If
         Catch ex As Exception

@@ -292,7 +292,7 @@ nextRow1:
     Private Sub dfrmOptionalNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+Shift with key value 81 reloads every table through _LoadData4Specail and rebinds
         ' all grids. Unsaved edits are lost because dsOption is replaced.
-        If e.Shift And e.Control And e.KeyValue = 81 Then
+        If e.Shift And e.Control And e.KeyCode = 81 Then
             '加载特殊选项
             _LoadData4Specail()
             C1TDBComm.DataSource = dtComm

@@ -17,7 +17,7 @@ Public Class dfrmOption4ExtensionBoard
 
     Private Sub dfrmOption4ExtensionBoard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' 81 is the key code of Q. Nothing here hides the group again once shown.
-        If e.Shift And e.Control And e.KeyValue = 81 Then
+        If e.Shift And e.Control And e.KeyCode = 81 Then
             grpInterLink.Visible = True
             Exit Sub
         End If

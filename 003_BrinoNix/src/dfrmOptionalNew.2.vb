@@ -305,9 +305,9 @@ Partial Public Class dfrmOptionalNew
 
     Private Sub dfrmOptionalNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         '当按下 CTRL+SHIFT +Q的时候显示特殊设置按钮
-        If e.Shift And e.Control And e.KeyValue = 81 Then
+        If e.Shift And e.Control And e.KeyCode = 81 Then
             ' This depends on KeyPreview being set in Load, so the form sees the keys while a
-            ' child control has focus. KeyValue 81 is Q.
+            ' child control has focus. KeyCode 81 is Q.
             Me.btnSpecialSetup.Visible = True
         End If
     End Sub

@@ -118,7 +118,7 @@ Partial Public Class dfrmPCCheckAccess
         Next
         ' Only unmodified top-row keys D0..D9 count. Numpad digits are not collected.
         If Not e.Control And Not e.Alt And Not e.Shift Then
-            If (e.KeyValue >= Keys.D0 And e.KeyValue <= Keys.D9) Then
+            If (e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) Then
                 ' The first digit opens a 500 ms window. Every digit typed before Timer1 fires
                 ' joins the same number.
                 If inputCard.Length = 0 Then

@@ -237,7 +237,7 @@ Public Class dfrmPatrolConsumerSet
 
             ' Ctrl+F or F3 opens find. KeyPreview, set in Load, lets the form see these keys
             ' first.
-            If (e.Control And e.KeyValue = Keys.F) Or e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) Or e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else

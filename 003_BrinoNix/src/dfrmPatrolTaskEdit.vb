@@ -248,7 +248,7 @@ Public Class dfrmPatrolTaskEdit
 
     Private Sub dfrmPatrolTaskEdit_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboPatrolUsers.KeyDown, cboRoute.KeyDown, MyBase.KeyDown
         Try
-            If (e.Control And e.KeyValue = Keys.F) Or e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) Or e.KeyCode = Keys.F3 Then
                 ' One finder window is reused. Pressing the key again while it is visible does
                 ' nothing.
                 If dfrmFind1 Is Nothing Then

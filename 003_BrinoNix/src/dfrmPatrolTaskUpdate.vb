@@ -636,7 +636,7 @@ Public Class dfrmPatrolTaskUpdate
         Try
             ' Ctrl+F or F3 opens the find dialog. One dialog instance is reused, and the key is
             ' ignored while it is already showing.
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then       '查找
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then       '查找
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else

@@ -342,10 +342,10 @@ Partial Public Class dfrmPersonsInside
 
     Private Sub frmPersonsInside_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown, cboReader.KeyDown
         Try
-            If e.Shift And e.Control And e.KeyValue = Keys.I Then
+            If e.Shift And e.Control And e.KeyCode = Keys.I Then
                 copyCardRecord()
             End If
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 Dim tdbTmp As C1TrueDBGrid
                 ' A single find window is reused. While it is visible, further find keys do
                 ' nothing.
@@ -373,11 +373,11 @@ Partial Public Class dfrmPersonsInside
                 End If
             End If
             ' Enter runs the query from any of the controls hooked to this handler.
-            If e.KeyValue = Keys.Return Then
+            If e.KeyCode = Keys.Return Then
                 cmdQuery.PerformClick()
             End If
             'ctrl+A  chose all readers in checked list
-            If e.Control And e.KeyValue = Keys.A Then
+            If e.Control And e.KeyCode = Keys.A Then
                 Dim i As Long
                 For i = 0 To clbReader.Items.Count - 1
                     clbReader.SetItemChecked(i, True)

@@ -523,7 +523,7 @@ Partial Public Class dfrmPrivilegeCopy
     Private Sub dfrmPrivilegeCopy_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, cbof_Group.KeyDown, lstOptionalUsers.KeyDown
         Try
             ' Ctrl+F or F3 opens the find box.
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused. If it is already visible, the key press does nothing.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind

@@ -296,7 +296,7 @@ Public Class dfrmPrivilegeQueryCreate
     Private Sub frmCardRecords_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
         Try
             ' And binds tighter than OrElse, so this means Ctrl+F, or F3 alone.
-            If e.Control And e.KeyValue = Asc("F") OrElse e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Asc("F") OrElse e.KeyCode = Keys.F3 Then
                 ' A single find dialog is reused, and a second request while it is showing is
                 ' ignored.
                 If dfrmFind1 Is Nothing Then
@@ -318,7 +318,7 @@ Public Class dfrmPrivilegeQueryCreate
                     dfrmFind1.Show()
                 End If
             End If
-            If e.KeyValue = Keys.Enter Then
+            If e.KeyCode = Keys.Enter Then
                 btnQuery.PerformClick()
             End If
         Catch ex As Exception

@@ -477,7 +477,7 @@ Partial Public Class dfrmPrivilegeUpdate
     Private Sub dfrmPrivilegeUpdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, lstOptionalDoors.KeyDown, cbof_Group.KeyDown, lstOptionalUsers.KeyDown, cbof_ControlSegID.KeyDown
         Try
             ' This evaluates as (Ctrl And F) OrElse F3, so either Ctrl+F or F3 opens the search.
-            If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused. Pressing the key again while it is visible does
                 ' nothing.
                 If dfrmFind1 Is Nothing Then

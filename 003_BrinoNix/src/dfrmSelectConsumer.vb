@@ -256,7 +256,7 @@ Public Class dfrmSelectConsumer
 
     Private Sub dfrmFirstCard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' One search box is reused; a second shortcut press while it is showing does
                 ' nothing.
                 If dfrmFind1 Is Nothing Then

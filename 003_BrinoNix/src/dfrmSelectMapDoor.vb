@@ -68,7 +68,7 @@ Public Class dfrmSelectMapDoor
     Private Sub dfrmSelectMapDoor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' F3 alone opens search; only F needs Ctrl, because And binds tighter than OrElse.
-            If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then 'search
+            If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then 'search
                 ' One search window is reused; while it is visible, further presses do nothing.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind()

@@ -151,7 +151,7 @@ Public Class dfrmSetCommPassword
     Private Sub dfrmSetCommPassword_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+F9 without Shift enlarges the form to 736 x 216 and relabels OK, but only while OK
         ' is visible.
-        If e.Control = True AndAlso e.KeyValue = System.Windows.Forms.Keys.F9 AndAlso e.Shift = False AndAlso btnOk.Visible = True Then
+        If e.Control = True AndAlso e.KeyCode = System.Windows.Forms.Keys.F9 AndAlso e.Shift = False AndAlso btnOk.Visible = True Then
             btnOk.Text = resStr.GetString("strChangePwd")
             Me.Size = New System.Drawing.Size(New System.Drawing.Point(736, 216))
         End If

@@ -700,7 +700,7 @@ start_deal_fail:
             ' Ctrl+F or F3 opens a single shared find window; a second press while it is visible
             ' does nothing. The window searches the focused list or combo box, or the user combo
             ' otherwise.
-            If (e.Control = True And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control = True And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else

@@ -249,7 +249,7 @@ Public Class dfrmTCPIPEdit
         End If
 
         'Shift+Ctrl+Q:
-        If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+        If e.Shift And e.Control And e.KeyCode = Keys.Q Then
             Try
                 Dim f As New dfrmInputPassword
                 f.ShowDialog(Me)
@@ -274,7 +274,7 @@ Public Class dfrmTCPIPEdit
         End If
 
         'Shift+Ctrl+W:
-        If e.Shift And e.Control And e.KeyValue = Keys.W Then
+        If e.Shift And e.Control And e.KeyCode = Keys.W Then
             Try
                 Dim f As New dfrmInputPassword
                 f.ShowDialog(Me)

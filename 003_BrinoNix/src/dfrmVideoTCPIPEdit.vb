@@ -319,7 +319,7 @@ Public Class dfrmVideoTCPIPEdit
         If Not isSuperManager(currentOperatorPriority) Then Exit Sub
         Dim frm As dfrmInputPassword
         ' Ctrl+Shift+Q reveals the options group plus the mask and gateway fields.
-        If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+        If e.Shift And e.Control And e.KeyCode = Keys.Q Then
             Try
 
                 frm = New dfrmInputPassword
@@ -343,7 +343,7 @@ Public Class dfrmVideoTCPIPEdit
         End If
         ' Ctrl+Shift+W also reveals the access-password group and widens the form to 700 to fit
         ' it.
-        If e.Shift And e.Control And e.KeyValue = Keys.W Then
+        If e.Shift And e.Control And e.KeyCode = Keys.W Then
             Try
 
                 frm = New dfrmInputPassword

@@ -457,7 +457,7 @@ Public Class dfrmWarnSet
         Try
             ' Ctrl+F or F3 opens the find box. A single dfrmFind1 is reused, and nothing happens
             ' while it is already showing.
-            If ((e.Control = True) And (e.KeyValue = Keys.F)) OrElse e.KeyValue = Keys.F3 Then
+            If ((e.Control = True) And (e.KeyCode = Keys.F)) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else
@@ -487,7 +487,7 @@ Public Class dfrmWarnSet
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
         If iCCardGlobal.isSuperManager(iCCardGlobal.currentOperatorPriority) = False Then Exit Sub
-        If e.Shift And e.Control And e.KeyValue = Keys.Q Then Exit Sub
+        If e.Shift And e.Control And e.KeyCode = Keys.Q Then Exit Sub
     End Sub
 
     Private Sub btnChangeThreatPassword_Click( _

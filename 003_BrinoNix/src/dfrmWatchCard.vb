@@ -887,7 +887,7 @@ Public Class dfrmWatchCard
         Try
             ' Ctrl+F or F3 (key value 114) opens the find window on the active list or combo, or
             ' else on the card list.
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = 114 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = 114 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 ElseIf dfrmFind1.Visible Then
@@ -915,7 +915,7 @@ Public Class dfrmWatchCard
                 Next
 
                 If Not e.Control And Not e.Alt And Not e.Shift Then
-                    If e.KeyValue >= Keys.D0 And e.KeyValue <= Keys.D9 Then
+                    If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
                         ' The first digit starts a 500 ms timer, and every digit typed before it
                         ' fires forms one card number.
                         If Me.inputCard.Length = 0 Then

@@ -253,7 +253,7 @@ Public Class dfrmWorkShedule
         Try
             ' Ctrl+Shift+Q lifts the overtime cap from 90 to 600. This only reaches the form
             ' because Load sets KeyPreview.
-            If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+            If e.Shift And e.Control And e.KeyCode = Keys.Q Then
                 nudOvertimeTimeout.Maximum = 600
             End If
         Catch ex As Exception

@@ -266,10 +266,10 @@ Partial Public Class frmCardRecords
 
     Private Sub frmCardRecords_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown, cboReader.KeyDown
         Try
-            If e.Shift And e.Control And e.KeyValue = 73 Then       'ctrl+shift+I
+            If e.Shift And e.Control And e.KeyCode = 73 Then       'ctrl+shift+I
                 copyCardRecord()
             End If
-            If ((e.Control And e.KeyValue = 70) OrElse e.KeyValue = Keys.F3) Then
+            If ((e.Control And e.KeyCode = 70) OrElse e.KeyCode = Keys.F3) Then
                 ' One find dialog is reused, and a second request while it is open does nothing.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
@@ -289,7 +289,7 @@ Partial Public Class frmCardRecords
                     dfrmFind1.Show()
                 End If
             End If
-            If e.KeyValue = 13 Then Me.cmdQuery.PerformClick()
+            If e.KeyCode = 13 Then Me.cmdQuery.PerformClick()
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try

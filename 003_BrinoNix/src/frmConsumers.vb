@@ -784,19 +784,19 @@ Public Class frmConsumers
         cmdCheckCardNO.Visible = True
     End Sub
     Private Sub frmConsumers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        ' "=" binds tighter than "And", so this reads Shift And Control And (KeyValue = Q).
+        ' "=" binds tighter than "And", so this reads Shift And Control And (KeyCode = Q).
         ' KeyPreview lets the form see these keys before the grid.
-        If e.Shift And e.Control And e.KeyValue = Keys.Q Then
+        If e.Shift And e.Control And e.KeyCode = Keys.Q Then
             FuncCtrlShiftQ()
         End If
 
-        If e.Shift And e.Control And e.KeyValue = Keys.I Then
+        If e.Shift And e.Control And e.KeyCode = Keys.I Then
             copyRecord()
         End If
 
         Try
 
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' Find Dialog
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
@@ -818,7 +818,7 @@ Public Class frmConsumers
 
         ' Delete works only when the command is both enabled and visible, so it follows the
         ' privilege rule above.
-        If e.KeyValue = Keys.Delete AndAlso (cmdDelete.Enabled And cmdDelete.Visible) Then
+        If e.KeyCode = Keys.Delete AndAlso (cmdDelete.Enabled And cmdDelete.Visible) Then
             cmdDelete.PerformClick()
             Me.C1TDBMain.Select()
         End If

@@ -469,12 +469,12 @@ Public Class frmControllers
     End Sub
     Private Sub frmControllers_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Try
-            If e.Shift And e.Control And e.KeyValue = Windows.Forms.Keys.Q Then
+            If e.Shift And e.Control And e.KeyCode = Windows.Forms.Keys.Q Then
                 FuncCtrlShiftQ()
             End If
             Try
-                If (e.Control And e.KeyValue = Keys.F) _
-                    OrElse e.KeyValue = Keys.F3 Then
+                If (e.Control And e.KeyCode = Keys.F) _
+                    OrElse e.KeyCode = Keys.F3 Then
                     ' A Find window already on screen is left as it is rather than reopened.
                     If dfrmFind1 Is Nothing Then
                         dfrmFind1 = New dfrmFind

@@ -463,17 +463,17 @@ Public Class frmLeave
     End Sub
 
     Private Sub frmLeave_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
-        If ((e.Shift And e.Control) And (e.KeyValue = Asc("I"))) Then
+        If ((e.Shift And e.Control) And (e.KeyCode = Asc("I"))) Then
             copyRecord()
         End If
 
-        If e.KeyValue = Asc(vbCr) Then
+        If e.KeyCode = Asc(vbCr) Then
             Me.cmdQuery.PerformClick()
         End If
 
         Try
             ' Key value 114 is F3, which works alongside Ctrl+F.
-            If (e.Control And e.KeyValue = Asc("F")) OrElse (e.KeyValue = 114) Then
+            If (e.Control And e.KeyCode = Asc("F")) OrElse (e.KeyCode = 114) Then
                 ' Only one find window is kept. If it is already showing, the key press is
                 ' ignored.
                 If dfrmFind1 Is Nothing Then

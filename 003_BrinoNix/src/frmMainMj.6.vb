@@ -10,7 +10,7 @@ Partial Public Class frmMainMj
     Private Sub frmMainMj_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Plain F1 opens the manual for every operator and is handled before the privilege check.
         ' Shift+F1 falls through to the password branch below.
-        If e.Shift = False AndAlso e.KeyValue = Keys.F1 Then
+        If e.Shift = False AndAlso e.KeyCode = Keys.F1 Then
             Call mnuManual.PerformClick()
             Exit Sub
         End If
@@ -21,7 +21,7 @@ Partial Public Class frmMainMj
         End If
 
         '主窗口的热键处理
-        If e.KeyValue = Keys.F1 And e.Shift Then
+        If e.KeyCode = Keys.F1 And e.Shift Then
             ' Shift+F1 only confirms the password with a message. It changes nothing.
             Try
                 Dim myFrm As dfrmInputPassword
@@ -38,7 +38,7 @@ Partial Public Class frmMainMj
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.KeyValue = Keys.F12 And e.Shift Then
+        ElseIf e.KeyCode = Keys.F12 And e.Shift Then
             Try
                 Dim myFrm As dfrmInputPassword
                 myFrm = New dfrmInputPassword
@@ -69,19 +69,19 @@ Partial Public Class frmMainMj
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.KeyValue = Keys.F7 And e.Shift Then
+        ElseIf e.KeyCode = Keys.F7 And e.Shift Then
             Try
                 Call mnuDelCardRecord.PerformClick()
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.KeyValue = Keys.F8 And e.Shift Then
+        ElseIf e.KeyCode = Keys.F8 And e.Shift Then
             Try
                 Call mnuCommParamSet.PerformClick()
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.Shift And e.Control And e.KeyValue = Keys.K Then
+        ElseIf e.Shift And e.Control And e.KeyCode = Keys.K Then
             Try
                 Dim myFrm As dfrmInputPassword
                 myFrm = New dfrmInputPassword
@@ -112,7 +112,7 @@ Partial Public Class frmMainMj
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.Shift And e.Control And e.KeyValue = Keys.W Then
+        ElseIf e.Shift And e.Control And e.KeyCode = Keys.W Then
             Try
                 Dim myFrm As dfrmInputPassword
                 myFrm = New dfrmInputPassword
@@ -139,7 +139,7 @@ Partial Public Class frmMainMj
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
-        ElseIf e.Shift And e.Control And e.KeyValue = Keys.Q Then
+        ElseIf e.Shift And e.Control And e.KeyCode = Keys.Q Then
             ' Ctrl+Shift+Q has no password. It is passed to every open MDI child whose Name
             ' matches.
             Dim iCount As Integer

@@ -446,14 +446,14 @@ Public Class frmManualCardRecords
     End Sub
 
     Private Sub frmManualCardRecords_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
-        If e.Shift And e.Control And e.KeyValue = Keys.I Then
+        If e.Shift And e.Control And e.KeyCode = Keys.I Then
             copyRecord()
         End If
-        If e.KeyValue = 13 Then
+        If e.KeyCode = 13 Then
             Me.cmdQuery.PerformClick()
         End If
         Try
-            If (e.Control And e.KeyValue = Keys.F) OrElse (e.KeyValue = Keys.F3) Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse (e.KeyCode = Keys.F3) Then
                 ' A single find dialog is reused, and the key is ignored while it is already
                 ' showing.
                 If dfrmFind1 Is Nothing Then

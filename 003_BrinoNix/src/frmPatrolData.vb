@@ -540,7 +540,7 @@ Partial Public Class frmPatrolData
 
     Private Sub frmPatrolData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbof_Group.KeyDown, Me.KeyDown, cbof_ConsumerName.KeyDown
         Try
-            If (e.Control = True And e.KeyValue = Asc("F")) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control = True And e.KeyCode = Asc("F")) OrElse e.KeyCode = Keys.F3 Then
                 If IsNothing(Me.dfrmFind1) Then
                     Me.dfrmFind1 = New dfrmFind
                 ElseIf Me.dfrmFind1.Visible Then

@@ -334,7 +334,7 @@ Public Class frmPatrolRouteDetail
     Private Sub frmPatrolRouteDetail_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' And binds tighter than OrElse, so this reads as Ctrl+F, or F3 alone.
-            If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused; a second Show while it is visible is skipped.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind()

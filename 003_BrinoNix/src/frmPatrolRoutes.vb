@@ -337,7 +337,7 @@ Partial Public Class frmPatrolRoutes
     Private Sub frmPatrolRoutes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' 70 is the key code of F, so this matches Ctrl+F or F3.
-            If (e.Control = True And e.KeyValue = 70) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control = True And e.KeyCode = 70) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 ElseIf dfrmFind1.Visible = True Then

@@ -442,7 +442,7 @@ Public Class frmPatrolStatistic
     Private Sub frmPatrolStatistic_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_ConsumerName.KeyDown, cbof_Group.KeyDown
         Try
             ' Ctrl+F (key value 70) or F3 (114) opens the find dialog.
-            If (e.Control = True And e.KeyValue = 70) OrElse e.KeyValue = 114 Then
+            If (e.Control = True And e.KeyCode = 70) OrElse e.KeyCode = 114 Then
                 ' A single find dialog is reused, and a second request is ignored while it is
                 ' showing.
                 If dfrmFind1 Is Nothing Then

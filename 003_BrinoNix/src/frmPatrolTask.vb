@@ -253,7 +253,7 @@ Public Class frmPatrolTask
     Dim dfrmFind1 As New dfrmFind
     Private Sub frmPatrolTask_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
-            If (e.Control And e.KeyValue = Keys.F) OrElse e.KeyValue = Keys.F3 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' One find dialog is reused. A second shortcut does nothing while it is open.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind()

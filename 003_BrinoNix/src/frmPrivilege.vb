@@ -786,9 +786,9 @@ Public Class frmPrivilege
     Private Sub frmPrivilege_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' In VB, = binds tighter than And, so this reads as Shift And Control And (key is Q).
-            If e.Shift And e.Control And e.KeyValue = System.Windows.Forms.Keys.Q Then FuncCtrlShiftQ()
-            If e.Shift And e.Control And e.KeyValue = System.Windows.Forms.Keys.I Then copyRecord()
-            If (e.Control And e.KeyValue = System.Windows.Forms.Keys.F) OrElse (e.KeyValue = System.Windows.Forms.Keys.F3) Then
+            If e.Shift And e.Control And e.KeyCode = System.Windows.Forms.Keys.Q Then FuncCtrlShiftQ()
+            If e.Shift And e.Control And e.KeyCode = System.Windows.Forms.Keys.I Then copyRecord()
+            If (e.Control And e.KeyCode = System.Windows.Forms.Keys.F) OrElse (e.KeyCode = System.Windows.Forms.Keys.F3) Then
                 ' Only one find window is used; one that is already visible is left as it is.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind

@@ -610,7 +610,7 @@ Public Class frmShiftData
     Private Sub frmCardRecords_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
         Try
             ' VB And binds tighter than Or, so this tests (Ctrl And F) Or F3.
-            If e.Control And e.KeyValue = Keys.F Or e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Keys.F Or e.KeyCode = Keys.F3 Then
                 ' One find window is reused, and a second request is ignored while it is visible.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
@@ -634,7 +634,7 @@ Public Class frmShiftData
         End Try
 
         If e.Shift And e.Control Then
-            If e.KeyValue = Keys.I Then
+            If e.KeyCode = Keys.I Then
                 copyCardRecord()
                 Exit Sub
             End If

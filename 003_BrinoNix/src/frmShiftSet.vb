@@ -263,7 +263,7 @@ Public Class frmShiftSet
     Private Sub frmShiftSet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' And binds tighter than OrElse, so this means Ctrl+F or F3 alone.
-            If e.Control And e.KeyValue = Keys.F OrElse e.KeyValue = Keys.F3 Then
+            If e.Control And e.KeyCode = Keys.F OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 Else

@@ -192,7 +192,7 @@ Public Class frmSystemParam
     End Sub
 
     Private Sub frmSystemParam_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.Shift And e.Control And e.KeyValue = System.Windows.Forms.Keys.W Then
+        If e.Shift And e.Control And e.KeyCode = System.Windows.Forms.Keys.W Then
             Label2.Visible = True
             Me.btnBrowse.Visible = True
             Me.txtDataFileName.Visible = True
