@@ -164,6 +164,18 @@ Public Class FormsJobsTests
         Assert.Equal("wg", log(0)("f_UserName"))
         f.Close()
     End Sub
+
+    ' A hotkey held with Ctrl and Shift reaches the form's own KeyDown handler.
+    <Fact>
+    Public Sub Consumers_CtrlShiftQ_ThroughTheFormsKeyDown_ShowsTheImportCommand()
+        Dim list As New frmConsumers
+        list.Show()
+        Assert.False(list.cmdImportFromExcel.Visible)
+        ' The key as Mono hands it on: its KeyValue keeps the Ctrl and Shift bits.
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.Q)})
+        Assert.True(list.cmdImportFromExcel.Visible)
+        list.Close()
+    End Sub
 End Class
 
 ' Answers on the test's thread what a job shows modally, as its user would: a message box with
@@ -229,15 +241,3 @@ Friend Class Answerer
     End Sub
 End Class
 
-' Issue 20: a hotkey held with Ctrl and Shift reaches the form's own KeyDown handler.
-Partial Public Class FormsJobsTests
-    <Fact>
-    Public Sub Consumers_CtrlShiftQ_ThroughTheFormsKeyDown_ShowsTheImportCommand()
-        Dim list As New frmConsumers
-        list.Show()
-        Assert.False(list.cmdImportFromExcel.Visible)
-        ' The key as Mono hands it on: its KeyValue keeps the Ctrl and Shift bits.
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.Q)})
-        Assert.True(list.cmdImportFromExcel.Visible)
-    End Sub
-End Class
