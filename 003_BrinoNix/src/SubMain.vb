@@ -13,7 +13,12 @@ Partial Module iCCardGlobal
             Dim dlgLogin As New frmPasswordCheck
             dlgLogin.ShowDialog()
             If currentOperatorID = 0 Then Exit Do
-            Application.Run(New frmMainMj)
+            ' Shown modally: a modal loop ends as soon as its window is closed, whereas Mono's
+            ' Application.Run waits for a quit message, which a DoEvents under way (Timer1_Tick's)
+            ' takes when the window is closed from a click that it dispatched.
+            Using frmMain As New frmMainMj
+                frmMain.ShowDialog()
+            End Using
             backupBeforeExitByJustCopy()
             deleteWglog()
             _HideStartProc()
