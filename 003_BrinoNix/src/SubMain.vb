@@ -58,8 +58,8 @@ Partial Module iCCardGlobal
         If getSystemParam(42, "") <> "" Then gPath4Photo = getSystemParam(42, "") & "\"
         If getSystemParam(43, "") <> "" Then gPath4PhotoAvi = getSystemParam(43, "") & "\"
 
-        ' The extended-function password is this installation's own; without one the gate stays shut.
-        gExtendFunctionPassword = wgTools.GetKeyVal("ExtendFunctionPassword")
+        ' The extended-function password also opens the trial-day override: no setting, argument or
+        ' file gives it, so the gate stays shut behind a value that no one knows.
         If gExtendFunctionPassword = "" Then gExtendFunctionPassword = Guid.NewGuid.ToString
 
         gNetControlCurrentPassword = -1

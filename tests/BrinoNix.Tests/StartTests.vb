@@ -15,6 +15,10 @@ Public Class StartTests
 
     <Fact>
     Public Sub Main_RefusesAWrongPassword_LogsIn_ShowsTheMainWindow_AndBacksUpOnExit()
+        ' No setting gives the extended-function password, which also opens the trial-day override.
+        Dim config As String = Path.Combine(WorkFolder, "iCCardCust.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace("<appSettings>", "<appSettings><add key=""ExtendFunctionPassword"" value=""1234""/>"))
+        iCCardGlobal.gExtendFunctionPassword = ""
         Dim ui As New Thread(Sub()
                                  Dim t As New Windows.Forms.Timer With {.Interval = 200}
                                  AddHandler t.Tick, AddressOf drive
@@ -33,6 +37,8 @@ Public Class StartTests
         Assert.True(ui.Join(TimeSpan.FromSeconds(90)), "Main did not return, stage " & stage & ": " & String.Join(", ", seen))
         Assert.Equal({"refused", "main window", "menu", "tree", "status bar"}, seen)
         Assert.True(File.Exists(Path.Combine(WorkFolder, "backup", "iCCard_000.bak")))
+        Assert.NotEqual("1234", iCCardGlobal.gExtendFunctionPassword)
+        Assert.NotEqual("", iCCardGlobal.gExtendFunctionPassword)
     End Sub
 
     ' Tools > Option, OK, Yes (restart) while a DoEvents is under way, as Timer1_Tick's is: the main
