@@ -1,5 +1,6 @@
 Imports Mono.Data.Sqlite
 Imports dbManage
+Imports ServerSetting
 
 ' The jobs of dbManage from its start: login to this machine's server, then from the option menu
 ' read version (with the register-code check), create, backup and restore, and system parameters,
