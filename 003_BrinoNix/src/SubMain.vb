@@ -13,7 +13,12 @@ Partial Module iCCardGlobal
             Dim dlgLogin As New frmPasswordCheck
             dlgLogin.ShowDialog()
             If currentOperatorID = 0 Then Exit Do
-            Application.Run(New frmMainMj)
+            ' Shown modally: a modal loop ends as soon as its window is closed, whereas Mono's
+            ' Application.Run waits for a quit message, which a DoEvents under way (Timer1_Tick's)
+            ' takes when the window is closed from a click that it dispatched.
+            Using frmMain As New frmMainMj
+                frmMain.ShowDialog()
+            End Using
             backupBeforeExitByJustCopy()
             deleteWglog()
             _HideStartProc()
@@ -53,8 +58,8 @@ Partial Module iCCardGlobal
         If getSystemParam(42, "") <> "" Then gPath4Photo = getSystemParam(42, "") & "\"
         If getSystemParam(43, "") <> "" Then gPath4PhotoAvi = getSystemParam(43, "") & "\"
 
-        ' The extended-function password is this installation's own; without one the gate stays shut.
-        gExtendFunctionPassword = wgTools.GetKeyVal("ExtendFunctionPassword")
+        ' The extended-function password also opens the trial-day override: no setting, argument or
+        ' file gives it, so the gate stays shut behind a value that no one knows.
         If gExtendFunctionPassword = "" Then gExtendFunctionPassword = Guid.NewGuid.ToString
 
         gNetControlCurrentPassword = -1
