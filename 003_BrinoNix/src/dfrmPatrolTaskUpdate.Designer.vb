@@ -675,7 +675,7 @@ Partial Class dfrmPatrolTaskUpdate
         Me.cboRoute.Anchor = CType(resources.GetObject("cboRoute.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.cboRoute.BackgroundImage = CType(resources.GetObject("cboRoute.BackgroundImage"), System.Drawing.Image)
         Me.cboRoute.Dock = CType(resources.GetObject("cboRoute.Dock"), System.Windows.Forms.DockStyle)
-        Me.cboRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple
+        Me.cboRoute.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRoute.Enabled = CType(resources.GetObject("cboRoute.Enabled"), Boolean)
         Me.cboRoute.Font = CType(resources.GetObject("cboRoute.Font"), System.Drawing.Font)
         Me.cboRoute.ImeMode = CType(resources.GetObject("cboRoute.ImeMode"), System.Windows.Forms.ImeMode)

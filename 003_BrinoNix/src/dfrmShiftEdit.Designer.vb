@@ -39,6 +39,7 @@ Partial Public Class dfrmShiftEdit
         Me.cbof_shift.Anchor = CType(resources.GetObject("cbof_shift.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.cbof_shift.BackgroundImage = CType(resources.GetObject("cbof_shift.BackgroundImage"), System.Drawing.Image)
         Me.cbof_shift.Dock = CType(resources.GetObject("cbof_shift.Dock"), System.Windows.Forms.DockStyle)
+        Me.cbof_shift.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbof_shift.Enabled = CType(resources.GetObject("cbof_shift.Enabled"), Boolean)
         Me.cbof_shift.Font = CType(resources.GetObject("cbof_shift.Font"), System.Drawing.Font)
         Me.cbof_shift.ImeMode = CType(resources.GetObject("cbof_shift.ImeMode"), System.Windows.Forms.ImeMode)
