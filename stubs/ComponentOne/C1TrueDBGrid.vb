@@ -771,6 +771,7 @@ Namespace C1.Win.C1TrueDBGrid
         Private _springMode As Boolean
         Private _syncing As Boolean
         Private ReadOnly _layout As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
+        Private ReadOnly _layoutOrder As New List(Of String)
         Friend SplitLocked As Boolean
 
         Public Event AfterColUpdate As ColEventHandler
@@ -1065,6 +1066,14 @@ Namespace C1.Win.C1TrueDBGrid
                         f.Grid = Me
                         keep.Add(f)
                     Next
+                    ' The layout's fields first, in its order; the others after them, in the source's order.
+                    Dim ordered As New List(Of C1DataColumn)
+                    For Each field As String In _layoutOrder
+                        Dim f = keep.Find(Function(c) String.Equals(c.DataField, field, StringComparison.OrdinalIgnoreCase))
+                        If f IsNot Nothing AndAlso Not ordered.Contains(f) Then ordered.Add(f)
+                    Next
+                    ordered.AddRange(keep.FindAll(Function(c) Not ordered.Contains(c)))
+                    keep = ordered
                     For Each c In list
                         If c.Added Then keep.Add(c)
                     Next
@@ -1229,7 +1238,8 @@ Namespace C1.Win.C1TrueDBGrid
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             Dim h = HitTest(e.X, e.Y)
             DestinationRow = h.RowIndex
-            DestinationCol = h.ColumnIndex
+            ' The display position (the index in Splits(0).DisplayColumns), as the grid's callers read it.
+            DestinationCol = If(h.ColumnIndex >= 0, MyBase.Columns(h.ColumnIndex).DisplayIndex, h.ColumnIndex)
             MyBase.OnMouseDown(e)
         End Sub
 
@@ -1355,21 +1365,31 @@ Namespace C1.Win.C1TrueDBGrid
             c.Display.Visible = v(2) <> "0"
         End Sub
 
-        ''' <summary>Reads the captions, widths and visibility of the fields saved by SaveLayout; a
+        ''' <summary>Reads the captions, widths and visibility of the fields saved by SaveLayout, and
+        ''' their order, the display order; an unbound grid gets the layout's fields as its columns. A
         ''' missing file leaves the columns as the data source gives them.</summary>
         Public Sub LoadLayout(ByVal fileName As String)
+            fileName = fileName.Replace("\"c, Path.DirectorySeparatorChar)
             If Not File.Exists(fileName) Then Return
             Dim doc As New XmlDocument()
             doc.Load(fileName)
+            _layout.Clear()
+            _layoutOrder.Clear()
             For Each n As XmlElement In doc.SelectNodes("/Layout/Column")
                 _layout(n.GetAttribute("DataField")) = {n.GetAttribute("Caption"), n.GetAttribute("Width"), n.GetAttribute("Visible")}
+                _layoutOrder.Add(n.GetAttribute("DataField"))
+                If _dataSource Is Nothing AndAlso Not _columns.List.Exists(Function(c) String.Equals(c.DataField, n.GetAttribute("DataField"), StringComparison.OrdinalIgnoreCase)) Then
+                    _columns.List.Add(New C1DataColumn With {.DataField = n.GetAttribute("DataField"), .Grid = Me})
+                End If
             Next
             For Each c In _columns.List
                 ApplyLayout(c)
             Next
+            SyncColumns()
         End Sub
 
         Public Sub SaveLayout(ByVal fileName As String)
+            fileName = fileName.Replace("\"c, Path.DirectorySeparatorChar)
             Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(fileName))
             If Not Directory.Exists(dir) Then Directory.CreateDirectory(dir)
             Using w = XmlWriter.Create(fileName, New XmlWriterSettings With {.Indent = True})

@@ -24,6 +24,11 @@ Public Class TestDb
         For Each f As String In {"iCCardCust.config", "iCCard_Default.sql"}
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), Path.Combine(WorkFolder, f))
         Next
+        ' The grid layouts that the screens load (Style\lf*.xml).
+        Directory.CreateDirectory(Path.Combine(WorkFolder, "Style"))
+        For Each f As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Style"))
+            File.Copy(f, Path.Combine(WorkFolder, "Style", Path.GetFileName(f)))
+        Next
         ChDir(WorkFolder)
         iCCardGlobal.g_cnStrAcc = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=iCCard.mdb;User ID=admin;Password=;"
         iCCardGlobal.getSystemParam(9, "")
