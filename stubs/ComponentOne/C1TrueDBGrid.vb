@@ -1010,6 +1010,8 @@ Namespace C1.Win.C1TrueDBGrid
                     MyBase.DataSource = value
                     Try
                         _cm = CType(BindingContext(value), CurrencyManager)
+                        ' Once, though BindingContext may have re-entered this setter.
+                        RemoveHandler _cm.PositionChanged, AddressOf CM_PositionChanged
                         AddHandler _cm.PositionChanged, AddressOf CM_PositionChanged
                     Catch ex As Exception
                         _cm = Nothing
@@ -1165,7 +1167,7 @@ Namespace C1.Win.C1TrueDBGrid
         End Sub
 
         Private Sub CM_PositionChanged(ByVal sender As Object, ByVal e As EventArgs)
-            MoveCurrentCell(_cm.Position)
+            If sender Is _cm Then MoveCurrentCell(_cm.Position)
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)

@@ -20,10 +20,12 @@ Namespace Global.System.Data.OleDb
             Public Kind As Char         ' w word or name, s string, g group, o operator, " " space
             Public IsString As Boolean
             Public Args As List(Of String)
+            Public ArgIsString As List(Of Boolean)
         End Class
 
         Private Shared ReadOnly tokenRx As New Regex("\s+|'(?:[^']|'')*'|\[[^\]]*\]|#[^#]*#|[\p{L}_][\w$]*|\d+(?:\.\d+)?(?:[eE][+-]?\d+)?|<=|>=|<>|!=|\|\||.", RegexOptions.Singleline)
         Private Shared ReadOnly cache As New Dictionary(Of String, String)
+        Private Shared ReadOnly textColumnCache As New Dictionary(Of String, List(Of String))
         Private Shared registered As Boolean
 
         Friend Shared Sub RegisterFunctions()
@@ -62,11 +64,46 @@ Namespace Global.System.Data.OleDb
                 tokens.Add(m.Value)
             Next
             Dim pos As Integer = 0
-            result = Serialize(Parse(tokens, pos, True))
+            Dim items As List(Of Item) = Parse(tokens, pos, True)
+            result = Serialize(items)
             SyncLock cache
                 cache(sql) = result
+                textColumnCache(sql) = TextAliases(items)
             End SyncLock
             Return result
+        End Function
+
+        ''' <summary>The names of the select list's expressions that give text (Jet types them
+        ''' Text whether or not rows come back; SQLite types no expression).</summary>
+        Friend Shared Function TextColumns(ByVal sql As String) As List(Of String)
+            Translate(sql)
+            SyncLock cache
+                Return textColumnCache(sql)
+            End SyncLock
+        End Function
+
+        Private Shared Function TextAliases(ByVal items As List(Of Item)) As List(Of String)
+            Dim names As New List(Of String)
+            Dim inList As Boolean, isText As Boolean, afterAs As Boolean, name As String = ""
+            For Each x As Item In items
+                Dim w As String = x.Text.ToUpperInvariant()
+                If x.Kind = " "c Then Continue For
+                If Not inList Then
+                    inList = w = "SELECT"
+                    Continue For
+                End If
+                If w = "FROM" OrElse (x.Kind = "o"c AndAlso w = ",") Then
+                    If isText AndAlso name <> "" Then names.Add(name)
+                    If w = "FROM" Then Exit For
+                    isText = False : name = ""
+                ElseIf afterAs Then
+                    name = x.Text.Trim("["c, "]"c)
+                ElseIf x.IsString Then
+                    isText = True
+                End If
+                afterAs = w = "AS"
+            Next
+            Return names
         End Function
 
         Private Shared Function Parse(ByVal tokens As List(Of String), ByRef pos As Integer, ByVal top As Boolean) As List(Of Item)
@@ -81,15 +118,19 @@ Namespace Global.System.Data.OleDb
                     it.Kind = "g"c
                     it.Text = "(" & Serialize(inner) & ")"
                     it.Args = New List(Of String)
-                    Dim a As New StringBuilder
+                    it.ArgIsString = New List(Of Boolean)
+                    Dim a As New StringBuilder, argIsString As Boolean
                     For Each x As Item In inner
                         If x.Kind = "o"c AndAlso x.Text = "," Then
                             it.Args.Add(a.ToString()) : a.Clear()
+                            it.ArgIsString.Add(argIsString) : argIsString = False
                         Else
                             a.Append(x.Text)
+                            argIsString = argIsString OrElse x.IsString
                         End If
                     Next
                     it.Args.Add(a.ToString())
+                    it.ArgIsString.Add(argIsString)
                 ElseIf Char.IsWhiteSpace(t(0)) Then
                     it.Kind = " "c
                 ElseIf t(0) = "'"c Then
@@ -165,7 +206,8 @@ Namespace Global.System.Data.OleDb
                 items(i).Text = text
                 items(i).Kind = "g"c
                 items(i).IsString = name <> "ISNULL" AndAlso name <> "CLNG" AndAlso name <> "LEN" AndAlso name <> "LENB" AndAlso
-                    name <> "ISDATE" AndAlso (name <> "IIF" OrElse a.Exists(Function(x) x.TrimStart().StartsWith("'")))
+                    name <> "ISDATE" AndAlso (name <> "IIF" OrElse a.Exists(Function(x) x.TrimStart().StartsWith("'")) OrElse
+                    items(j).ArgIsString.IndexOf(True, 1) > 0)
                 items.RemoveRange(i + 1, j - i)
             End While
             ' a & b: concatenation with Null as ''

@@ -31,15 +31,36 @@ Namespace Global.System.Data.OleDb
             If opened Then conn.Open()
             Try
                 If conn.Excel IsNot Nothing Then Return conn.Excel.Fill(dataSet, srcTable, SelectCommand.CommandText)
+                Dim fresh As Boolean = Not dataSet.Tables.Contains(srcTable)
                 Using cmd = SelectCommand.Prepare(), da As New SqliteDataAdapter(cmd)
-                    Return da.Fill(dataSet, srcTable)
+                    Fill = da.Fill(dataSet, srcTable)
                 End Using
+                If fresh AndAlso SelectCommand.CommandType <> CommandType.StoredProcedure Then
+                    AsText(dataSet.Tables(srcTable), JetSql.TextColumns(SelectCommand.CommandText))
+                End If
             Catch ex As SqliteException
                 Throw New OleDbException(ex.Message, ex)
             Finally
                 If opened Then conn.Close()
             End Try
         End Function
+
+        ' A new table's text expressions, typed by SQLite from the first row or as Object without
+        ' rows, become String columns in their place, as Jet types them.
+        Private Shared Sub AsText(ByVal t As DataTable, ByVal names As List(Of String))
+            For Each name As String In names
+                Dim old As DataColumn = t.Columns(name)
+                If old Is Nothing OrElse old.DataType Is GetType(String) Then Continue For
+                Dim c As DataColumn = t.Columns.Add(Guid.NewGuid().ToString(), GetType(String))
+                For Each r As DataRow In t.Rows
+                    r(c) = r(old)
+                Next
+                c.SetOrdinal(old.Ordinal)
+                t.Columns.Remove(old)
+                c.ColumnName = name
+                t.AcceptChanges()
+            Next
+        End Sub
     End Class
 
 End Namespace

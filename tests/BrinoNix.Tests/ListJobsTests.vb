@@ -1,0 +1,54 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports BrinoNix
+
+' Issue 18 through the list screens: a controller added from the list shows at once, the
+' privileges given are listed.
+<Collection(TestDb.Collection)>
+Public Class ListJobsTests
+    Inherits TestDb
+    Implements IDisposable
+
+    Private ReadOnly ui As New Answerer
+
+    Private Sub cleanUp() Implements IDisposable.Dispose
+        ui.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    Private Shared Function grid(ByVal g As C1.Win.C1TrueDBGrid.C1TrueDBGrid) As DataView
+        Return CType(g.DataSource, DataView)
+    End Function
+
+    <Fact>
+    Public Sub Controllers_ANewController_IsListedAtOnce_AndCanBeEdited()
+        Dim list As New frmControllers
+        ui.Dialog = Sub(f As Form)
+                        Dim d As dfrmController = f
+                        d.txtf_ControllerNO.Text = "1"
+                        d.txtf_ControllerSN.Text = "17123"
+                        d.btnNext.PerformClick()
+                        d.btnOK.PerformClick()
+                    End Sub
+        list.Show()
+        Assert.True(ui.Until(Function() list.C1TDBmain.DataSource IsNot Nothing))
+        list.cmdNew.PerformClick()
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM t_b_Controller"))
+        Assert.True(ui.Until(Function() grid(list.C1TDBmain) IsNot Nothing AndAlso grid(list.C1TDBmain).Count = 1), "the new controller is not listed")
+        Assert.True(list.cmdEdit.Enabled AndAlso list.cmdDelete.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Privileges_GivenAreListed_AndCanBePrinted()
+        Sql("INSERT INTO t_b_Controller (f_ControllerID, f_ControllerNO, f_ControllerSN, f_Enabled) VALUES (1, '1', 17123, 1)")
+        Sql("INSERT INTO t_b_Door (f_DoorID, f_ControllerID, f_DoorNO, f_DoorName) VALUES (1, 1, '1', 'Front')")
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerNO, f_ConsumerName) VALUES (1, 7, 'Ann'), (2, 8, 'Bob')")
+        Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 1), (2, 1, 1)")
+        Dim list As New frmPrivilege
+        list.Show()
+        Assert.True(ui.Until(Function() grid(list.C1TDBMain) IsNot Nothing AndAlso grid(list.C1TDBMain).Count = 2), "the privileges are not listed")
+        Assert.Equal("Ann", grid(list.C1TDBMain)(0)("f_ConsumerName"))
+        Assert.True(list.cmdPrint.Enabled AndAlso list.cmdExportToExcel.Enabled)
+    End Sub
+End Class
