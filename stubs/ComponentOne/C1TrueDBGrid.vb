@@ -770,6 +770,7 @@ Namespace C1.Win.C1TrueDBGrid
         Private _extendRight As Boolean
         Private _springMode As Boolean
         Private _syncing As Boolean
+        Private _addingRow As Integer = -1
         Private ReadOnly _layout As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
         Friend SplitLocked As Boolean
 
@@ -1136,6 +1137,7 @@ Namespace C1.Win.C1TrueDBGrid
         ''' <summary>The current row (view order), the CurrencyManager's position.</summary>
         Public Property Row As Integer
             Get
+                If _addingRow >= 0 Then Return _addingRow
                 If _cm Is Nothing Then Return -1
                 Return _cm.Position
             End Get
@@ -1165,6 +1167,28 @@ Namespace C1.Win.C1TrueDBGrid
             Catch ex As Exception
             End Try
         End Sub
+
+        ''' <summary>While a row is added from the grid's new row, that row is the current row, as
+        ''' the form's ListChanged handlers of the added row read it; the cell that the DataGridView
+        ''' entered in its new row then stands in the data row that took that row's place.</summary>
+        Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+            Dim added As Integer = e.Row.Index, col As Integer = If(CurrentCell Is Nothing, -1, CurrentCell.ColumnIndex)
+            _addingRow = added
+            Try
+                MyBase.OnUserAddedRow(e)
+            Finally
+                _addingRow = -1
+            End Try
+            If col >= 0 AndAlso added < Rows.Count AndAlso CurrentCell.OwningRow IsNot Rows(added) Then
+                GetType(DataGridView).GetField("currentCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Me, Rows(added).Cells(col))
+            End If
+        End Sub
+
+        ''' <summary>The CurrencyManager's move to the row being added would add it again.</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            If _addingRow >= 0 Then Return False
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
 
         Private Sub CM_PositionChanged(ByVal sender As Object, ByVal e As EventArgs)
             If sender Is _cm Then MoveCurrentCell(_cm.Position)

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' Issue 18 through the list screens: a controller added from the list shows at once, the
-' privileges given are listed.
+' privileges given are listed, and a patrol route is given its spots in the route's own grid. and a patrol route is given its spots in the route's own grid.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests
     Inherits TestDb
@@ -50,5 +50,36 @@ Public Class ListJobsTests
         Assert.True(ui.Until(Function() grid(list.C1TDBMain) IsNot Nothing AndAlso grid(list.C1TDBMain).Count = 2), "the privileges are not listed")
         Assert.Equal("Ann", grid(list.C1TDBMain)(0)("f_ConsumerName"))
         Assert.True(list.cmdPrint.Enabled AndAlso list.cmdExportToExcel.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PatrolRoute_IsSavedWithTwoSpots_ChosenInItsGrid()
+        Sql("INSERT INTO t_b_Controller (f_ControllerID, f_ControllerNO, f_ControllerSN, f_Enabled) VALUES (1, '1', 17123, 1)")
+        Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName) VALUES (1, '1', 'Front'), (1, '2', 'Back')")
+        Sql("INSERT INTO t_b_Reader (f_ReaderID, f_ControllerID, f_ReaderNO, f_ReaderName, f_Patrol) VALUES (11, 1, '11', 'In', 1), (12, 1, '12', 'In', 1)")
+        Dim f As New dfrmPatrolRouteSet
+        f.Show()
+        Dim g As C1.Win.C1TrueDBGrid.C1TrueDBGrid = f.C1TDBMain
+        Assert.True(ui.Until(Function() grid(g) IsNot Nothing AndAlso f.txtRouteName.Text <> ""))
+        Dim col As Integer = CType(g, DataGridView).Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = "f_ReaderID").Index
+        ' As the user does: a click on the new row, a spot chosen in it, twice.
+        For Each reader As Long In {12L, 11L}
+            Dim r As Integer = g.NewRowIndex
+            If g.CurrentCell IsNot Nothing AndAlso g.CurrentCell.RowIndex < grid(g).Count AndAlso IsDBNull(grid(g)(g.CurrentCell.RowIndex)("f_ReaderID")) Then r = g.CurrentCell.RowIndex
+            Dim cell As Drawing.Rectangle = g.GetCellDisplayRectangle(col, r, False)
+            For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+                GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g,
+                    {New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)})
+            Next
+            Application.DoEvents()
+            g.BeginEdit(True)
+            CType(g.EditingControl, ComboBox).SelectedValue = reader
+            g.EndEdit()
+            Application.DoEvents()
+        Next
+        Assert.Empty(ui.Seen)
+        f.cmdOK.PerformClick()
+        Assert.Equal(DialogResult.OK, f.DialogResult)
+        Assert.Equal("1:12 2:11", Sql("SELECT group_concat(f_Sn || ':' || f_ReaderID, ' ') FROM (SELECT * FROM t_b_Patrol_RouteDetail ORDER BY f_Sn)"))
     End Sub
 End Class
