@@ -10,10 +10,11 @@ Public Class OptionTests
     Implements IDisposable
 
     Private ReadOnly ui As New Answerer
+    Private ReadOnly segmentsWere As Boolean = gbControlTimeSegEnabled
 
     Private Sub cleanUp() Implements IDisposable.Dispose
         ui.Dispose()
-        getFunctionOption()
+        gbControlTimeSegEnabled = segmentsWere
         MyBase.Dispose()
     End Sub
 
