@@ -2,8 +2,9 @@
 ' does not implement. A database connection hands on to SQLite through Mono.Data.Sqlite: the
 ' "Data Source" of the Jet connection string names the SQLite file (iCCard.mdb keeps its name);
 ' Provider, User ID, Password and the Jet database password are accepted and ignored, since SQLite
-' has none. When the file iCCard.mdb is missing it is created from the schema iCCard_Default.sql,
-' looked for next to the executable, then in the working folder. A connection string whose
+' has none. When the program's own database, iCCard.mdb in the working folder, is missing it is
+' created from the schema iCCard_Default.sql, looked for next to the executable, then in the working
+' folder; another missing file fails, as in Jet. A connection string whose
 ' Extended Properties name Excel opens the workbook through NPOI instead (see OleDbExcel.vb).
 Imports System.Data
 Imports System.Data.Common
@@ -43,8 +44,11 @@ Namespace Global.System.Data.OleDb
                 Return
             End If
             Try
-                If Not File.Exists(fileName) AndAlso String.Equals(Path.GetFileName(fileName), "iCCard.mdb", StringComparison.OrdinalIgnoreCase) Then
+                If File.Exists(fileName) Then
+                ElseIf String.Equals(fileName.Replace("." & Path.DirectorySeparatorChar, ""), "iCCard.mdb", StringComparison.OrdinalIgnoreCase) Then
                     CreateFromSchema(fileName)
+                Else
+                    Throw New OleDbException("Could not find file '" & Path.GetFullPath(fileName) & "'.", Nothing)
                 End If
                 JetSql.RegisterFunctions()
                 Sqlite = New SqliteConnection("Data Source=" & fileName & ";FailIfMissing=True")

@@ -290,12 +290,20 @@ Namespace SQLDMO
         End Sub
     End Class
 
-    ''' <summary>Restores a database by copying the file in Files ("[path]") over its file.</summary>
+    ''' <summary>Restores a database by copying the file in Files ("[path]") over its file; a file
+    ''' that is not a backup of a database (a database file) is refused, the database kept.</summary>
     Public Class Restore
         Public Property Database As String
         Public Property Files As String
         Public Sub SQLRestore(ByVal server As SQLServer)
             server.Connected()
+            Dim head(15) As Byte
+            Using f As FileStream = File.OpenRead(FilePath(Files))
+                f.Read(head, 0, head.Length)
+            End Using
+            If Text.Encoding.ASCII.GetString(head) <> "SQLite format 3" & ChrW(0) Then
+                Throw New Exception("The media family on device '" & FilePath(Files) & "' is incorrectly formed. SQL Server cannot process this media family. RESTORE DATABASE is terminating abnormally.")
+            End If
             File.Copy(FilePath(Files), server.DataFile(Database), True)
         End Sub
     End Class

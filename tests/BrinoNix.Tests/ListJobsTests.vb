@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' Issue 18 through the list screens: a controller added from the list shows at once, the
-' privileges given are listed, and a patrol route is given its spots in the route's own grid. and a patrol route is given its spots in the route's own grid.
+' privileges given are listed, and a patrol route is given its spots in the route's own grid.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests
     Inherits TestDb

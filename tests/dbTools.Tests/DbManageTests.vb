@@ -86,15 +86,20 @@ Public Class DbManageTests
     End Sub
 
     <Fact>
-    Public Sub Backup_ThenRestore_BringsTheDatabaseBack()
+    Public Sub Backup_ThenRestore_BringsTheDatabaseBack_AndATextFileIsRefused()
         createValnevia()
         Dim bak As String = Path.Combine(WorkFolder, "valnevia.bak")
+        File.WriteAllText("notes.txt", "not a backup")
         Add(Of frmDbOtion)(Sub(f) f.btnOptionBackupRestore.PerformClick())
         Add(Of frmDBBackupRest)(Sub(f)
                                     f.txtDbName.Text = "valnevia"
                                     f.txtDataFileName.Text = bak
                                     f.btnDBBackup.PerformClick()
                                     setParam(10, "999")
+                                    f.txtDataFileName.Text = Path.Combine(WorkFolder, "notes.txt")
+                                    f.btnDBRestore.PerformClick()
+                                    Assert.Equal("999", param(10))
+                                    f.txtDataFileName.Text = bak
                                     f.btnDBRestore.PerformClick()
                                     f.btnClose.PerformClick()
                                 End Sub)

@@ -12,20 +12,27 @@ Public Class ServerSettingTests
     End Function
 
     <Fact>
-    Public Sub TestConnect_SucceedsOnTheDatabaseFromTheSchema_AndFailsOnAWrongFile()
+    Public Sub TestConnect_SucceedsOnTheDatabaseFromTheSchema_AndFailsOnAWrongFileOrAFolderWithout()
         File.WriteAllText("wrong.mdb", "not a database")
         Run(Sub()
                 Dim frm As frmServerMDBSetting = shown()
                 frm.TabControl1.SelectedTab = frm.TabPage2
+                frm.txtFile.Text = Path.Combine(WorkFolder, "backup", "iCCard.mdb")
+                frm.btnTestConnect.PerformClick()
+                frm.txtFile.Text = "iCCard.mdb"
+                frm.btnTestConnect.PerformClick()
                 frm.txtFile.Text = Path.Combine(WorkFolder, "iCCard.mdb")
                 frm.btnTestConnect.PerformClick()
                 frm.txtFile.Text = Path.Combine(WorkFolder, "wrong.mdb")
                 frm.btnTestConnect.PerformClick()
                 frm.Close()
             End Sub)
-        Assert.Equal(2, Messages.Count)
-        Assert.Contains("Successfully!", Messages(0))
-        Assert.Contains("Failed!", Messages(1))
+        Assert.Equal(4, Messages.Count)
+        Assert.Contains("Failed!", Messages(0))
+        Assert.False(File.Exists(Path.Combine(WorkFolder, "backup", "iCCard.mdb")))
+        Assert.Contains("Successfully!", Messages(1))
+        Assert.Contains("Successfully!", Messages(2))
+        Assert.Contains("Failed!", Messages(3))
     End Sub
 
     <Fact>
