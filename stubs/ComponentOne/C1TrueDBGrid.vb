@@ -771,6 +771,8 @@ Namespace C1.Win.C1TrueDBGrid
         Private _springMode As Boolean
         Private _syncing As Boolean
         Private _addingRow As Integer = -1
+        Private _moving As Boolean
+        Private _blockAdd As Boolean
         Private ReadOnly _layout As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
         Friend SplitLocked As Boolean
 
@@ -1139,7 +1141,8 @@ Namespace C1.Win.C1TrueDBGrid
             Get
                 If _addingRow >= 0 Then Return _addingRow
                 If _cm Is Nothing Then Return -1
-                Return _cm.Position
+                ' Not past the end while a row added last is being removed.
+                Return Math.Min(_cm.Position, _cm.Count - 1)
             End Get
             Set(ByVal value As Integer)
                 If _cm Is Nothing OrElse value < 0 OrElse value >= _cm.Count Then Return
@@ -1172,6 +1175,7 @@ Namespace C1.Win.C1TrueDBGrid
         ''' the form's ListChanged handlers of the added row read it; the cell that the DataGridView
         ''' entered in its new row then stands in the data row that took that row's place.</summary>
         Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+            If _blockAdd Then Return
             Dim added As Integer = e.Row.Index, col As Integer = If(CurrentCell Is Nothing, -1, CurrentCell.ColumnIndex)
             _addingRow = added
             Try
@@ -1184,10 +1188,20 @@ Namespace C1.Win.C1TrueDBGrid
             End If
         End Sub
 
-        ''' <summary>The CurrencyManager's move to the row being added would add it again.</summary>
+        ''' <summary>The CurrencyManager's move to the row being added would add it again, and so
+        ''' would the DataGridView's own move to the new row while it moves elsewhere (when it
+        ''' cancels a row added and left untouched).</summary>
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             If _addingRow >= 0 Then Return False
-            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Dim outer As Boolean = _moving, blocked As Boolean = _blockAdd
+            _blockAdd = _moving AndAlso rowIndex = NewRowIndex
+            _moving = True
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                _moving = outer
+                _blockAdd = blocked
+            End Try
         End Function
 
         Private Sub CM_PositionChanged(ByVal sender As Object, ByVal e As EventArgs)

@@ -77,6 +77,12 @@ Public Class ListJobsTests
             g.EndEdit()
             Application.DoEvents()
         Next
+        ' The row added after the last spot is left untouched, by a click on the first spot.
+        Dim first As Drawing.Rectangle = g.GetCellDisplayRectangle(col, 0, False)
+        For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g,
+                {New MouseEventArgs(MouseButtons.Left, 1, first.X + first.Width \ 2, first.Y + first.Height \ 2, 0)})
+        Next
         Assert.Empty(ui.Seen)
         f.cmdOK.PerformClick()
         Assert.Equal(DialogResult.OK, f.DialogResult)
