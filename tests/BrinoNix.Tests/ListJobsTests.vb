@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' Issue 18 through the list screens: a controller added from the list shows at once, the
-' privileges given are listed, and a patrol route is given its spots in the route's own grid. and a patrol route is given its spots in the route's own grid.
+' privileges given are listed, and a patrol route is given its spots in the route's own grid.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests
     Inherits TestDb
@@ -76,6 +76,12 @@ Public Class ListJobsTests
             CType(g.EditingControl, ComboBox).SelectedValue = reader
             g.EndEdit()
             Application.DoEvents()
+        Next
+        ' The row added after the last spot is left untouched, by a click on the first spot.
+        Dim first As Drawing.Rectangle = g.GetCellDisplayRectangle(col, 0, False)
+        For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g,
+                {New MouseEventArgs(MouseButtons.Left, 1, first.X + first.Width \ 2, first.Y + first.Height \ 2, 0)})
         Next
         Assert.Empty(ui.Seen)
         f.cmdOK.PerformClick()
