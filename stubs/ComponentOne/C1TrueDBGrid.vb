@@ -397,6 +397,7 @@ Namespace C1.Win.C1TrueDBGrid
             Dim c = _dc.Col
             If c Is Nothing Then Return
             c.Visible = _visible
+            c.MinimumWidth = 2
             c.Width = _width
             Dim g = _dc.Grid
             c.ReadOnly = Not Editable OrElse TypeOf c Is DataGridViewCheckBoxColumn
@@ -1109,7 +1110,12 @@ Namespace C1.Win.C1TrueDBGrid
                     If c.Display.Visible Then last = c
                 End If
             Next
-            If _extendRight AndAlso Not _springMode AndAlso last IsNot Nothing Then last.Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            If _extendRight AndAlso Not _springMode AndAlso last IsNot Nothing Then
+                ' The last column takes the room that is left, and never less than its own width.
+                last.Display.Apply()
+                last.Col.MinimumWidth = Math.Max(last.Col.Width, 2)
+                last.Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            End If
         End Sub
 
         Private Function RowView(ByVal row As Integer) As Object
