@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports BrinoNix
 Imports C1.Win.C1TrueDBGrid
 
-' Issue 17: the grid layouts (Style\lf*.xml) that the screens load give the columns' captions,
+' The grid layouts (Style\lf*.xml) that the screens load give the columns' captions,
 ' visibility and display order, which the screens' own column indexes assume.
 <Collection(TestDb.Collection)>
 Public Class GridLayoutTests

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports BrinoNix
 
-' Issue 18 through the list screens: a controller added from the list shows at once, the
+' Through the list screens: a controller added from the list shows at once, the
 ' privileges given are listed, and a patrol route is given its spots in the route's own grid.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests

@@ -13,15 +13,11 @@ Public Class StartTests
     Private stage As Integer
     Private deadline As Date
 
-    <Fact>
-    Public Sub Main_RefusesAWrongPassword_LogsIn_ShowsTheMainWindow_AndBacksUpOnExit()
-        ' No setting gives the extended-function password, which also opens the trial-day override.
-        Dim config As String = Path.Combine(WorkFolder, "iCCardCust.config")
-        File.WriteAllText(config, File.ReadAllText(config).Replace("<appSettings>", "<appSettings><add key=""ExtendFunctionPassword"" value=""1234""/>"))
-        iCCardGlobal.gExtendFunctionPassword = ""
+    ' Runs Sub Main on a thread of its own, the driver's timer answering its windows, until it returns.
+    Private Sub runMain(ByVal driver As EventHandler)
         Dim ui As New Thread(Sub()
                                  Dim t As New Windows.Forms.Timer With {.Interval = 200}
-                                 AddHandler t.Tick, AddressOf drive
+                                 AddHandler t.Tick, driver
                                  t.Start()
                                  Try
                                      iCCardGlobal.Main()
@@ -35,6 +31,15 @@ Public Class StartTests
         ui.IsBackground = True
         ui.Start()
         Assert.True(ui.Join(TimeSpan.FromSeconds(90)), "Main did not return, stage " & stage & ": " & String.Join(", ", seen))
+    End Sub
+
+    <Fact>
+    Public Sub Main_RefusesAWrongPassword_LogsIn_ShowsTheMainWindow_AndBacksUpOnExit()
+        ' No setting gives the extended-function password, which also opens the trial-day override.
+        Dim config As String = Path.Combine(WorkFolder, "iCCardCust.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace("<appSettings>", "<appSettings><add key=""ExtendFunctionPassword"" value=""1234""/>"))
+        iCCardGlobal.gExtendFunctionPassword = ""
+        runMain(AddressOf drive)
         Assert.Equal({"refused", "main window", "menu", "tree", "status bar"}, seen)
         Assert.True(File.Exists(Path.Combine(WorkFolder, "backup", "iCCard_000.bak")))
         Assert.NotEqual("1234", iCCardGlobal.gExtendFunctionPassword)
@@ -46,22 +51,7 @@ Public Class StartTests
     ' backup of that exit written, and ends after the next exit.
     <Fact>
     Public Sub Main_RestartsAfterTheOptions_AlsoWhenClosedInsideADoEvents_AndEndsAfterTheNextExit()
-        Dim ui As New Thread(Sub()
-                                 Dim t As New Windows.Forms.Timer With {.Interval = 200}
-                                 AddHandler t.Tick, AddressOf driveRestart
-                                 t.Start()
-                                 Try
-                                     iCCardGlobal.Main()
-                                 Catch ex As Exception
-                                     seen.Add(ex.ToString)
-                                 End Try
-                                 t.Stop()
-                             End Sub)
-        deadline = Now.AddSeconds(60)
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.IsBackground = True
-        ui.Start()
-        Assert.True(ui.Join(TimeSpan.FromSeconds(90)), "Main did not return, stage " & stage & ": " & String.Join(", ", seen))
+        runMain(AddressOf driveRestart)
         Assert.Equal({"options", "login again with the backup", "main window again"}, seen)
     End Sub
 
