@@ -1198,8 +1198,9 @@ Namespace C1.Win.C1TrueDBGrid
             Finally
                 _addingRow = -1
             End Try
+            ' currentCell is the field of Mono's DataGridView, which this stand-in runs on.
             If col >= 0 AndAlso added < Rows.Count AndAlso CurrentCell.OwningRow IsNot Rows(added) Then
-                GetType(DataGridView).GetField("currentCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Me, Rows(added).Cells(col))
+                GetType(DataGridView).GetField("currentCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.SetValue(Me, Rows(added).Cells(col))
             End If
         End Sub
 
