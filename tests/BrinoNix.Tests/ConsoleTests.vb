@@ -97,6 +97,16 @@ Public Class ConsoleTests
         Return File.ReadAllText(stateFile)
     End Function
 
+    ' Upload's options dialog answered with one choice ticked, and OK.
+    Private Sub answerUploadWith(ByVal choice As Func(Of dfrmUploadOption, CheckBox))
+        answerWith = Sub(f As Form)
+                         If TypeOf f Is dfrmUploadOption Then
+                             choice(CType(f, dfrmUploadOption)).Checked = True
+                             CType(f, dfrmUploadOption).btnOK.PerformClick()
+                         End If
+                     End Sub
+    End Sub
+
     <Fact>
     Public Sub DoorInfo_ShowsTheControllersFirmwareAndClock()
         startConsole("clockOffset " & CLng(New Date(2031, 2, 3, 4, 5, 6).Subtract(Now).TotalSeconds))
@@ -117,12 +127,7 @@ Public Class ConsoleTests
     Public Sub Upload_PutsTheDatabasesPrivilegesIntoTheController()
         Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 1)")
         startConsole("")
-        answerWith = Sub(f As Form)
-                         If TypeOf f Is dfrmUploadOption Then
-                             CType(f, dfrmUploadOption).chkPrivilege.Checked = True
-                             CType(f, dfrmUploadOption).btnOK.PerformClick()
-                         End If
-                     End Sub
+        answerUploadWith(Function(o) o.chkPrivilege)
         frm.cmdUpload.PerformClick()
         Assert.Contains("card 1234567 door 1 begin - end 2030-06-30 seg 1 pin 123456 ", state())
     End Sub
@@ -172,12 +177,7 @@ Public Class ConsoleTests
     <Fact>
     Public Sub Upload_AWrongCommunicationPasswordIsRefused_TheRightOneUploads()
         Sql("INSERT INTO t_d_Privilege (f_ConsumerID, f_DoorID, f_ControlSegID) VALUES (1, 1, 1)")
-        answerWith = Sub(f As Form)
-                         If TypeOf f Is dfrmUploadOption Then
-                             CType(f, dfrmUploadOption).chkPrivilege.Checked = True
-                             CType(f, dfrmUploadOption).btnOK.PerformClick()
-                         End If
-                     End Sub
+        answerUploadWith(Function(o) o.chkPrivilege)
         gNetControlCurrentPassword = 1111
         startConsole("", False, "2222")
         Dim before As String = state()
@@ -196,12 +196,7 @@ Public Class ConsoleTests
         startConsole("")
         Sql("INSERT INTO t_b_Reader (f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 'R1-B', 'Gate door out')")
         Sql("INSERT INTO t_b_ReaderPassword (f_Password, f_BAll, f_ReaderID) VALUES (123456, 0, 1), (654321, 0, 2)")
-        answerWith = Sub(f As Form)
-                         If TypeOf f Is dfrmUploadOption Then
-                             CType(f, dfrmUploadOption).chkBasicConfigure.Checked = True
-                             CType(f, dfrmUploadOption).btnOK.PerformClick()
-                         End If
-                     End Sub
+        answerUploadWith(Function(o) o.chkBasicConfigure)
         frm.cmdUpload.PerformClick()
         Assert.Contains("config 08 01 0140E201", state())
         Assert.Contains("config 08 02 02F1FB09", state())

@@ -13,6 +13,16 @@ Public Class StartTests
     Private stage As Integer
     Private deadline As Date
 
+    ' Past the deadline: closes the dialogs and the main window so that Main returns.
+    Private Function gaveUp(ByVal forms As Form(), ByVal main As frmMainMj) As Boolean
+        If Now <= deadline Then Return False
+        For Each f As Form In forms.Reverse
+            If f.Modal Then f.Close()
+        Next
+        If main IsNot Nothing Then main.mnuExit.PerformClick()
+        Return True
+    End Function
+
     ' Runs Sub Main on a thread of its own, the driver's timer answering its windows, until it returns.
     Private Sub runMain(ByVal driver As EventHandler)
         Dim ui As New Thread(Sub()
@@ -62,13 +72,7 @@ Public Class StartTests
         Dim options As dfrmOptionalNew = forms.OfType(Of dfrmOptionalNew).FirstOrDefault(Function(f) f.Visible)
         Dim box As Form = forms.FirstOrDefault(Function(f) f.GetType.Name.Contains("MessageBox"))
         Try
-            If Now > deadline Then
-                For Each f As Form In forms.Reverse
-                    If f.Modal Then f.Close()
-                Next
-                If main IsNot Nothing Then main.mnuExit.PerformClick()
-                Return
-            End If
+            If gaveUp(forms, main) Then Return
             Select Case stage
                 Case 0, 4
                     If login Is Nothing Then Return
@@ -116,14 +120,7 @@ Public Class StartTests
         Dim main As frmMainMj = forms.OfType(Of frmMainMj).FirstOrDefault(Function(f) f.Visible)
         Dim box As Form = forms.FirstOrDefault(Function(f) f.GetType.Name.Contains("MessageBox"))
         Try
-            If Now > deadline Then
-                ' Give up: close the dialogs and the main window so that Main returns.
-                For Each f As Form In forms.Reverse
-                    If f.Modal Then f.Close()
-                Next
-                If main IsNot Nothing Then main.mnuExit.PerformClick()
-                Return
-            End If
+            If gaveUp(forms, main) Then Return
             Select Case stage
                 Case 0
                     If login Is Nothing Then Return
