@@ -457,8 +457,8 @@ Partial Public Class frmMainMj
 
     ''' <summary>
     ''' If getOperatorPrivilege returns False, nothing is hidden. With onlyFullControlEnabled
-    ''' the entry needs fControl nonzero. Otherwise either fControl or fModify keeps it. fQuery
-    ''' is never consulted, so query-only rights still hide the entry.
+    ''' the entry needs fControl nonzero. Otherwise either fControl or fModify (the Read right)
+    ''' keeps it.
     ''' </summary>
     Private Sub _delOneForm(ByVal formName As String, ByVal ctrl As Object, Optional ByVal onlyFullControlEnabled As Boolean = False)
         Dim fControl As Integer, fModify As Integer, fQuery As Integer
@@ -473,7 +473,7 @@ Partial Public Class frmMainMj
                         delwgTreeNode(formName)
                     End If
                 Else
-                    ' This hides the entry only when both control and modify rights are zero.
+                    ' This hides the entry only when both full control and read rights are zero.
                     If fControl = 0 And fModify = 0 Then
                         ctrl.Visible = False
                         delwgTreeNode(formName)
@@ -516,7 +516,7 @@ Partial Public Class frmMainMj
             _delOneForm("frmTotalControl", Me.mnuTotalControl)
             _delOneForm("frmDoorInfo", Me.mnuDoorInfo)
             ' The entries passed True stay visible only with full control rights, while the
-            ' rest also stay visible with modify rights.
+            ' rest also stay visible with read rights.
             _delOneForm("frmAdjustTime", Me.mnuAdjustTime, True)
             _delOneForm("frmSend", Me.mnuSend, True)
             _delOneForm("frmWatch", Me.mnuWatch)

@@ -234,22 +234,22 @@ Partial Module iCCardGlobal
 #Region "Operators"
     ''' <summary>
     ''' Reads the rights of operatorID on one function (t_s_OperatorMode.f_FunctionEName, or
-    ''' f_FunctionName when functionName is given): fullControl = f_FullControl, modify =
-    ''' f_Write, query = f_Read. False when the operator has no row for it.
+    ''' f_FunctionName when functionName is given): fullControl = f_FullControl, query =
+    ''' f_Read, modify = f_Write. False when the operator has no row for it.
     ''' </summary>
-    Public Function getOperatorPrivilege(ByRef fullControl As Integer, ByRef modify As Integer, ByRef query As Integer, ByVal operatorID As Integer, ByVal functionEName As String, ByVal functionName As String) As Boolean
+    Public Function getOperatorPrivilege(ByRef fullControl As Integer, ByRef query As Integer, ByRef modify As Integer, ByVal operatorID As Integer, ByVal functionEName As String, ByVal functionName As String) As Boolean
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim found As Boolean = False
         Try
-            Dim cmd As New OleDbCommand("SELECT f_FullControl, f_Write, f_Read FROM t_s_OperatorMode WHERE f_OperatorID = ? AND " & IIf(functionName <> "", "f_FunctionName", "f_FunctionEName") & " = ?", cn)
+            Dim cmd As New OleDbCommand("SELECT f_FullControl, f_Read, f_Write FROM t_s_OperatorMode WHERE f_OperatorID = ? AND " & IIf(functionName <> "", "f_FunctionName", "f_FunctionEName") & " = ?", cn)
             cmd.Parameters.AddWithValue("@f_OperatorID", operatorID)
             cmd.Parameters.AddWithValue("@f_Function", IIf(functionName <> "", functionName, functionEName))
             cn.Open()
             Dim rdr As OleDbDataReader = cmd.ExecuteReader()
             If rdr.Read() Then
                 fullControl = CInt("0" & wgTools.SetObjToStr(rdr(0)))
-                modify = CInt("0" & wgTools.SetObjToStr(rdr(1)))
-                query = CInt("0" & wgTools.SetObjToStr(rdr(2)))
+                query = CInt("0" & wgTools.SetObjToStr(rdr(1)))
+                modify = CInt("0" & wgTools.SetObjToStr(rdr(2)))
                 found = True
             End If
             rdr.Close()

@@ -11,9 +11,12 @@ Public Class FormsJobsTests
     Implements IDisposable
 
     Private ReadOnly ui As New Answerer
+    Private ReadOnly optionsWere As Boolean() = {gbShift, gbAntiBack}
 
     Private Sub cleanUp() Implements IDisposable.Dispose
         ui.Dispose()
+        gbShift = optionsWere(0)
+        gbAntiBack = optionsWere(1)
         currentOperatorID = 0
         currentOperatorPriority = ""
         MyBase.Dispose()
@@ -135,9 +138,52 @@ Public Class FormsJobsTests
         Dim main As New frmMainMj
         main.GetType.GetMethod("_privilegeLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing)
         ' Without full control the manager loses the full-control commands, keeps those he may
-        ' modify, and is no super manager.
+        ' read, and is no super manager.
         Assert.Equal({False, True, False}, {main.mnuWarn.Visible, main.mnuShiftRule.Visible, main.cmdOperatorManage.Visible})
         main.Dispose()
+    End Sub
+
+    ' Issue 25: Read and Full control ticked off in the Rights grid take the entry from the menu
+    ' and the tree at the operator's next login; Full control alone keeps it.
+    <Fact>
+    Public Sub Operator_WithNeitherReadNorFullControl_LosesTheEntry_AtLogin()
+        Sql("UPDATE t_s_FunctionOption SET f_Value = 1 WHERE f_No IN (27, 28)")
+        getFunctionOption()
+        Dim list As New dfrmOperators
+        list.Show()
+        ui.Dialog = Sub(f As Form)
+                        Dim g As DataGridView = CType(f, dfrmOperatorMode).C1TDBMain2
+                        Dim rights As DataView = CType(g.DataSource, DataView)
+                        ' Each right ticked off: function and column.
+                        For Each right As String() In {"dfrmControllerOtherSet_1 f_Read", "dfrmShiftRule f_Read", "dfrmShiftRule f_FullControl"}.Select(Function(x) x.Split(" "c))
+                            Dim row As Integer = Enumerable.Range(0, rights.Count).First(Function(i) CStr(rights(i)("f_FunctionEName")) = right(0))
+                            g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = right(1)).Index)
+                            If g.BeginEdit(True) Then
+                                g.EditingControl.Text = "0"
+                                g.EndEdit()
+                            End If
+                        Next
+                        CType(f, dfrmOperatorMode).btnOK.PerformClick()
+                    End Sub
+        Dim operators As DataView = grid(list.C1TDBMain)
+        list.C1TDBMain.BindingContext(operators).Position = Enumerable.Range(0, operators.Count).First(Function(i) CStr(operators(i)("f_OperatorName")) = "t2")
+        list.btnOperatorMode.PerformClick()
+
+        login("t2", "123")
+        Dim main As New frmMainMj
+        main.Show()
+        Assert.True(WaitFor(Function() main.TreeView1.Nodes.Count > 0), "the tree was not built")
+        Dim entries As New List(Of Object)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(nodes As TreeNodeCollection)
+                                                        For Each n As TreeNode In nodes
+                                                            If TypeOf n Is frmMainMj.wgTreeNodeWithName Then entries.Add(CType(n, frmMainMj.wgTreeNodeWithName).formName)
+                                                            walk(n.Nodes)
+                                                        Next
+                                                    End Sub
+        walk(main.TreeView1.Nodes)
+        Assert.Equal({False, True}, {main.mnuShiftRule.Visible, main.mnuAntiBack.Visible})
+        Assert.Equal({False, True}, {entries.Contains("dfrmShiftRule"), entries.Contains("dfrmControllerOtherSet_1")})
+        main.Close()
     End Sub
 
     <Fact>

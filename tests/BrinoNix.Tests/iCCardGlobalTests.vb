@@ -26,17 +26,17 @@ Public Class iCCardGlobalTests
     End Sub
 
     <Fact>
-    Public Sub OperatorPrivilege_ReadsFullControlWriteAndRead_OfTheOperatorsFunction()
+    Public Sub OperatorPrivilege_ReadsFullControlReadAndWrite_OfTheOperatorsFunction()
         Dim wg As Integer = CInt(Sql("SELECT f_OperatorID FROM t_s_Operator WHERE f_OperatorName = ?", "wg"))
-        Dim setRights As String = "UPDATE t_s_OperatorMode SET f_FullControl = 0, f_Write = ?, f_Read = 1 WHERE f_OperatorID = ? AND f_FunctionEName = ?"
+        Dim setRights As String = "UPDATE t_s_OperatorMode SET f_FullControl = 0, f_Read = ?, f_Write = 1 WHERE f_OperatorID = ? AND f_FunctionEName = ?"
         Sql(setRights, 0, wg, "dfrmWarnSet")
         Sql(setRights, 1, wg, "frmShiftSet")
-        Dim full, modify, query As Integer
-        Assert.True(iCCardGlobal.getOperatorPrivilege(full, modify, query, wg, "dfrmWarnSet", ""))
-        Assert.Equal({0, 0, 1}, {full, modify, query})
-        Assert.True(iCCardGlobal.getOperatorPrivilege(full, modify, query, wg, "frmShiftSet", ""))
-        Assert.Equal({0, 1, 1}, {full, modify, query})
-        Assert.False(iCCardGlobal.getOperatorPrivilege(full, modify, query, wg, "noSuchFunction", ""))
+        Dim full, query, modify As Integer
+        Assert.True(iCCardGlobal.getOperatorPrivilege(full, query, modify, wg, "dfrmWarnSet", ""))
+        Assert.Equal({0, 0, 1}, {full, query, modify})
+        Assert.True(iCCardGlobal.getOperatorPrivilege(full, query, modify, wg, "frmShiftSet", ""))
+        Assert.Equal({0, 1, 1}, {full, query, modify})
+        Assert.False(iCCardGlobal.getOperatorPrivilege(full, query, modify, wg, "noSuchFunction", ""))
     End Sub
 
     <Fact>
