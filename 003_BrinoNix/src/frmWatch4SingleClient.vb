@@ -618,7 +618,9 @@ Public Class frmWatch4SingleClient
     ''' byte 6 its key, the door, profile or index, 0 for the controller's own options): 01 door
     ''' control and delay, 02 time profile, 03 control holiday, 04 anti-passback and interlock,
     ''' 05 first card, 06 multi-card, 07 password, 08 keypad password (its reader, 0 for every reader,
-    ''' then the password).
+    ''' then the password), 09 alarms (the four flags, open-door timeout, duress password), 0A
+    ''' extension-board port (trigger source, events, timeout in tenths of a second), 0B arming
+    ''' (alarm-output timeout, arm and disarm delays, mode).
     ''' </summary>
     Private Function _uploadConfigure(ByVal drController As DataRow, ByVal bConfigure As Boolean, ByVal bTimeSegment As Boolean) As Long
         Dim items As New ArrayList
@@ -652,7 +654,15 @@ Public Class frmWatch4SingleClient
                         bit += 1
                     Next
                     items.Add("0400" & bytToStr(CLng("0" & SetObjToStr(r("f_AntiBack")))) & bytToStr(interlock) & bytToStr(CLng("0" & SetObjToStr(r("f_AntiBackOption4Reader")))))
+                    items.Add("0900" & bytToStr(CLng("0" & SetObjToStr(r("f_DoorInvalidOpen")))) & bytToStr(CLng("0" & SetObjToStr(r("f_DoorOpenTooLong")))) & bytToStr(CLng("0" & SetObjToStr(r("f_ForceWarn")))) & bytToStr(CLng("0" & SetObjToStr(r("f_InvalidCardWarn")))) & _
+                        intToStr4(CLng("0" & getSystemParam(wgParamTypes.OpenDoorTimeout, ""))) & Mid(lngToStr8(CLng("0" & getSystemParam(wgParamTypes.ThreatPassword, ""))), 1, 6))
                 End If
+                For Each r As DataRow In _fillTable(_paramCommand("SELECT * FROM t_b_ControllerExtensionBoard WHERE f_ExtensionBoardNo = 1 AND f_ControllerID = ? ORDER BY f_Port", cn, controllerID)).Rows
+                    items.Add("0A" & bytToStr(CLng(r("f_Port"))) & intToStr4(CLng(r("f_TriggerSource"))) & intToStr4(CLng(r("f_TriggerEvents"))) & Mid(lngToStr8(CLng(r("f_Timeout") * 10)), 1, 6))
+                Next
+                For Each r As DataRow In _fillTable(_paramCommand("SELECT * FROM t_b_Arm WHERE f_ControllerID = ?", cn, controllerID)).Rows
+                    items.Add("0B00" & Mid(lngToStr8(CLng(r("f_AlarmTimeout"))), 1, 6) & bytToStr(CLng(r("f_ArmTimeout"))) & bytToStr(CLng(r("f_DisarmTimeout"))) & bytToStr(CLng(r("f_ArmMode"))))
+                Next
                 dt = _fillTable(New OleDbCommand("SELECT * FROM t_a_Holiday WHERE f_Type = '4' ORDER BY f_NO", cn))
                 Dim n As Integer = 0
                 For Each r As DataRow In dt.Rows

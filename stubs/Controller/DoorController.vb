@@ -92,7 +92,7 @@ Public Class DoorController
                 Save()
                 data = Mid(frame, 11, 52)
             Case "0511"         ' a configuration item (inferred): byte 5 the item, byte 6 its key, the rest its data
-                ' (items 01-08 of the program's upload, such as 08 a keypad password: reader, password)
+                ' (items 01-0B of the program's upload, such as 08 a keypad password: reader, password)
                 Config(Mid(frame, 11, 2) & " " & Mid(frame, 13, 2)) = Mid(frame, 15, 48)
                 Save()
                 data = Mid(frame, 11, 52)

@@ -203,6 +203,29 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
+    Public Sub Upload_PutsTheAlarmSettingsIntoTheControllers()
+        startConsole("", False, "0", "")
+        ' As the Warning screen, the extension-board and the arming dialogs store them.
+        Sql("UPDATE t_b_Controller SET f_DoorInvalidOpen = 1 WHERE f_ControllerID = 1")
+        Sql("UPDATE t_b_Controller SET f_DoorOpenTooLong = 1, f_ForceWarn = 1, f_InvalidCardWarn = 1 WHERE f_ControllerID = 2")
+        setSystemParam(wgParamTypes.ThreatPassword, "24680", "")
+        setSystemParam(wgParamTypes.OpenDoorTimeout, "30", "")
+        Sql("INSERT INTO t_b_ControllerExtensionBoard (f_ControllerID, f_ExtensionBoardNo, f_Port, f_TriggerSource, f_TriggerEvents, f_Timeout) VALUES (2, 1, 1, 1, 17, 10), (1, 1, 2, 16, 14336, 300)")
+        Sql("INSERT INTO t_b_Arm (f_ControllerID, f_AlarmTimeout, f_ArmTimeout, f_DisarmTimeout, f_ArmMode) VALUES (1, 300, 30, 30, 126)")
+        answerUploadWith(Function(o) o.chkBasicConfigure)
+        frm.cmdUpload.PerformClick()
+        Dim state2 As String = File.ReadAllText(Path.Combine(WorkFolder, "controller", SN2 & ".state"))
+        Assert.Contains("config 09 00 010000001E00686000", state())
+        Assert.Contains("config 09 00 000101011E00686000", state2)
+        Assert.Contains("config 0A 02 10000038B80B00", state())
+        Assert.Contains("config 0A 01 01001100640000", state2)
+        Assert.Contains("config 0B 00 2C01001E1E7E", state())
+        Sql("UPDATE t_b_Controller SET f_DoorInvalidOpen = 0 WHERE f_ControllerID = 1")
+        frm.cmdUpload.PerformClick()
+        Assert.Contains("config 09 00 000000001E00686000", state())
+    End Sub
+
+    <Fact>
     Public Sub GetRecords_StoresSwipesOfTheSameSecondOnTwoControllers()
         startConsole("record 1 card 1234567 door 1 status 00 time 2024-06-01 08:00:05", False, "0", _
                      "record 1 card 7654321 door 1 status 00 time 2024-06-01 08:00:00" & vbLf & "record 2 card 1234567 door 1 status 00 time 2024-06-01 08:00:05")
