@@ -84,7 +84,7 @@ Partial Public Class frmMainMj
             If (iCCardGlobal.getOperatorPrivilege(operPriI, operPriS, operPriII, iCCardGlobal.currentOperatorID, "dfrmGetRecordTaskList", "") AndAlso operPriI = 0) Then
                 iCCardGlobal.gbAutoGetRecord = False
             End If
-            If (iCCardGlobal.getOperatorPrivilege(operPriI, operPriS, operPriII, iCCardGlobal.currentOperatorID, "strPrivilege_dfrmUploadPrivilegeTaskList", "") AndAlso operPriI = 0) Then
+            If (iCCardGlobal.getOperatorPrivilege(operPriI, operPriS, operPriII, iCCardGlobal.currentOperatorID, "dfrmUploadPrivilegeTaskList", "") AndAlso operPriI = 0) Then
                 iCCardGlobal.gbAutoUploadPrivilege = False
             End If
         Catch ex As Exception

@@ -81,6 +81,9 @@ Public Class frmWatch4SingleClient
         cmdStop.Visible = bDispWatch
         cmdPersonsInside.Visible = bDispWatch
         cmdLocate.Visible = bDispWatch
+        ' Remote open needs full control of its right, as the main window's Adjust Time and Upload do.
+        Dim fullControl, query, modify As Integer
+        If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmRemoteOpenDoor", "") AndAlso fullControl = 0 Then bDispOpenDoor = False
         cmdOpenDoor.Visible = bDispOpenDoor
         cmdDoorControlSet.Visible = bDispDirectControlCommand
         bStarting = False

@@ -649,8 +649,15 @@ INSERT INTO t_b_MealSetup(f_ID,f_Value,f_BeginHMS,f_EndHMS,f_ParamVal) VALUES
 -- operators: the only default set in the code is dfrmDbmanage "restore defaults" (no 'admin' literal exists anywhere)
 INSERT INTO t_s_Operator(f_OperatorName,f_Password,f_Privilege) VALUES
  ('t1','123','操作员'),('t2','123','管理员'),('t3','123','高级管理员'),('abc','123','高级管理员'),('wg','1234','高级管理员');
--- permission template rows (f_OperatorID = 0); only serial numbers 71..83 are known from the code
+-- permission template rows (f_OperatorID = 0): 1..27 the functions frmMainMj._privilegeLoad and the screens read, in its order; 71..83 those of the upgrade code
 INSERT INTO t_s_OperatorMode(f_OperatorID,f_FunctionEName,f_FunctionName,f_Read,f_Write,f_FullControl,f_Type,f_SerialNo,f_Note) VALUES
+ (0,'frmControllers',NULL,1,1,1,0,1,NULL),(0,'frmGroups',NULL,1,1,1,0,2,NULL),(0,'frmConsumers',NULL,1,1,1,0,3,NULL),(0,'frmControlSegs',NULL,1,1,1,0,4,NULL),
+ (0,'frmPrivilege',NULL,1,1,1,0,5,NULL),(0,'dfrmWorkShedule',NULL,1,1,1,0,6,NULL),(0,'dfrmHolidaySet',NULL,1,1,1,0,7,NULL),(0,'frmLeave',NULL,1,1,1,0,8,NULL),
+ (0,'frmManualCardRecords',NULL,1,1,1,0,9,NULL),(0,'frmTotalControl',NULL,1,1,1,0,10,NULL),(0,'frmDoorInfo',NULL,1,1,1,0,11,NULL),(0,'frmAdjustTime',NULL,1,1,1,0,12,NULL),
+ (0,'frmSend',NULL,1,1,1,0,13,NULL),(0,'frmWatch',NULL,1,1,1,0,14,NULL),(0,'frmGetCardRecords',NULL,1,1,1,0,15,NULL),(0,'frmCardRecords',NULL,1,1,1,0,16,NULL),
+ (0,'frmAttendenceData',NULL,1,1,1,0,17,NULL),(0,'dfrmCardLostRegister',NULL,1,1,1,0,18,NULL),(0,'dfrmInputPassword',NULL,1,1,1,0,19,NULL),(0,'dfrmOperators',NULL,1,1,1,2,20,NULL),
+ (0,'dfrmDbCompact',NULL,1,1,1,0,21,NULL),(0,'dfrmDbDelCardRecord',NULL,1,1,1,0,22,NULL),(0,'dfrmOption',NULL,1,1,1,0,23,NULL),(0,'dfrmDbmanage',NULL,1,1,1,0,24,NULL),
+ (0,'dfrmHolidayType',NULL,1,1,1,0,25,NULL),(0,'frmAttStatistic',NULL,1,1,1,0,26,NULL),(0,'frmPatrolRoutes',NULL,1,1,1,0,27,NULL),
  (0,'dfrmShiftRule',NULL,1,1,1,0,71,NULL),(0,'frmShiftSet',NULL,1,1,1,0,72,NULL),(0,'frmShiftData',NULL,1,1,1,0,73,NULL),
  (0,'frmRemoteOpenDoor',NULL,1,1,1,0,74,NULL),(0,'dfrmWarnSet',NULL,1,1,1,1,75,NULL),(0,'dfrmControllerPassword',NULL,1,1,1,2,76,NULL),
  (0,'dfrmControllerOtherSet_1',NULL,1,1,1,1,77,NULL),(0,'dfrmControllerOtherSet_2',NULL,1,1,1,1,78,NULL),

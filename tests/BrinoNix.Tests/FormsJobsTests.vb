@@ -143,19 +143,17 @@ Public Class FormsJobsTests
         main.Dispose()
     End Sub
 
-    ' Issue 25: Read and Full control ticked off in the Rights grid take the entry from the menu
-    ' and the tree at the operator's next login; Full control alone keeps it.
-    <Fact>
-    Public Sub Operator_WithNeitherReadNorFullControl_LosesTheEntry_AtLogin()
-        Sql("UPDATE t_s_FunctionOption SET f_Value = 1 WHERE f_No IN (27, 28)")
-        getFunctionOption()
+    ' Ticks off each right ("EName column") in the operator's Rights grid, as Tools > Operators,
+    ' Rights and OK do; returns the functions that the grid lists.
+    Private Function setRights(ByVal operatorName As String, ByVal ParamArray rightsOff As String()) As String()
+        Dim listed As String() = {}
         Dim list As New dfrmOperators
         list.Show()
         ui.Dialog = Sub(f As Form)
                         Dim g As DataGridView = CType(f, dfrmOperatorMode).C1TDBMain2
                         Dim rights As DataView = CType(g.DataSource, DataView)
-                        ' Each right ticked off: function and column.
-                        For Each right As String() In {"dfrmControllerOtherSet_1 f_Read", "dfrmShiftRule f_Read", "dfrmShiftRule f_FullControl"}.Select(Function(x) x.Split(" "c))
+                        listed = Enumerable.Range(0, rights.Count).Select(Function(i) CStr(rights(i)("f_FunctionName"))).ToArray
+                        For Each right As String() In rightsOff.Select(Function(x) x.Split(" "c))
                             Dim row As Integer = Enumerable.Range(0, rights.Count).First(Function(i) CStr(rights(i)("f_FunctionEName")) = right(0))
                             g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = right(1)).Index)
                             If g.BeginEdit(True) Then
@@ -166,14 +164,17 @@ Public Class FormsJobsTests
                         CType(f, dfrmOperatorMode).btnOK.PerformClick()
                     End Sub
         Dim operators As DataView = grid(list.C1TDBMain)
-        list.C1TDBMain.BindingContext(operators).Position = Enumerable.Range(0, operators.Count).First(Function(i) CStr(operators(i)("f_OperatorName")) = "t2")
+        list.C1TDBMain.BindingContext(operators).Position = Enumerable.Range(0, operators.Count).First(Function(i) CStr(operators(i)("f_OperatorName")) = operatorName)
         list.btnOperatorMode.PerformClick()
+        Return listed
+    End Function
 
-        login("t2", "123")
+    ' Logs the operator in and opens the main window; returns it and the forms its tree names.
+    Private Function mainWindowOf(ByVal name As String, ByVal password As String, ByVal entries As List(Of Object)) As frmMainMj
+        login(name, password)
         Dim main As New frmMainMj
         main.Show()
         Assert.True(WaitFor(Function() main.TreeView1.Nodes.Count > 0), "the tree was not built")
-        Dim entries As New List(Of Object)
         Dim walk As Action(Of TreeNodeCollection) = Sub(nodes As TreeNodeCollection)
                                                         For Each n As TreeNode In nodes
                                                             If TypeOf n Is frmMainMj.wgTreeNodeWithName Then entries.Add(CType(n, frmMainMj.wgTreeNodeWithName).formName)
@@ -181,9 +182,40 @@ Public Class FormsJobsTests
                                                         Next
                                                     End Sub
         walk(main.TreeView1.Nodes)
+        Return main
+    End Function
+
+    ' Issue 25: Read and Full control ticked off in the Rights grid take the entry from the menu
+    ' and the tree at the operator's next login; Full control alone keeps it.
+    <Fact>
+    Public Sub Operator_WithNeitherReadNorFullControl_LosesTheEntry_AtLogin()
+        Sql("UPDATE t_s_FunctionOption SET f_Value = 1 WHERE f_No IN (27, 28)")
+        getFunctionOption()
+        setRights("t2", "dfrmControllerOtherSet_1 f_Read", "dfrmShiftRule f_Read", "dfrmShiftRule f_FullControl")
+        Dim entries As New List(Of Object)
+        Dim main As frmMainMj = mainWindowOf("t2", "123", entries)
         Assert.Equal({False, True}, {main.mnuShiftRule.Visible, main.mnuAntiBack.Visible})
         Assert.Equal({False, True}, {entries.Contains("dfrmShiftRule"), entries.Contains("dfrmControllerOtherSet_1")})
         main.Close()
+    End Sub
+
+    ' Issue 29: an operator's Rights list the main screens; Personnel with neither right leaves
+    ' the menu and the tree, Controllers with Read alone opens with no command that changes it.
+    <Fact>
+    Public Sub Operator_Rights_OfPersonnelAndControllers_HideOneAndMakeTheOtherViewOnly()
+        Dim listed As String() = setRights("t1", "frmConsumers f_Read", "frmConsumers f_FullControl", "frmControllers f_FullControl")
+        Assert.Contains("Personnel", listed)
+        Assert.Contains("Controllers", listed)
+        Dim entries As New List(Of Object)
+        Dim main As frmMainMj = mainWindowOf("t1", "123", entries)
+        Assert.Equal({False, True}, {main.mnuConsumers.Visible, main.mnuControllers.Visible})
+        Assert.Equal({False, True}, {entries.Contains("frmConsumers"), entries.Contains("frmControllers")})
+        main.Close()
+        Dim list As New frmControllers
+        list.Show()
+        Assert.True(ui.Until(Function() list.C1TDBmain.DataSource IsNot Nothing))
+        Assert.Equal({False, False, False}, {list.cmdNew.Visible, list.cmdEdit.Visible, list.cmdDelete.Visible})
+        list.Close()
     End Sub
 
     <Fact>
