@@ -169,12 +169,18 @@ Public Class FormsJobsTests
         Return listed
     End Function
 
-    ' Logs the operator in and opens the main window; returns it and the forms its tree names.
-    Private Function mainWindowOf(ByVal name As String, ByVal password As String, ByVal entries As List(Of Object)) As frmMainMj
+    ' Logs the operator in and opens the main window, once its tree is built.
+    Private Function mainWindowOf(ByVal name As String, ByVal password As String) As frmMainMj
         login(name, password)
         Dim main As New frmMainMj
         main.Show()
         Assert.True(WaitFor(Function() main.TreeView1.Nodes.Count > 0), "the tree was not built")
+        Return main
+    End Function
+
+    ' The forms that the main window's tree names.
+    Private Shared Function treeEntries(ByVal main As frmMainMj) As List(Of Object)
+        Dim entries As New List(Of Object)
         Dim walk As Action(Of TreeNodeCollection) = Sub(nodes As TreeNodeCollection)
                                                         For Each n As TreeNode In nodes
                                                             If TypeOf n Is frmMainMj.wgTreeNodeWithName Then entries.Add(CType(n, frmMainMj.wgTreeNodeWithName).formName)
@@ -182,7 +188,7 @@ Public Class FormsJobsTests
                                                         Next
                                                     End Sub
         walk(main.TreeView1.Nodes)
-        Return main
+        Return entries
     End Function
 
     ' Issue 25: Read and Full control ticked off in the Rights grid take the entry from the menu
@@ -192,8 +198,8 @@ Public Class FormsJobsTests
         Sql("UPDATE t_s_FunctionOption SET f_Value = 1 WHERE f_No IN (27, 28)")
         getFunctionOption()
         setRights("t2", "dfrmControllerOtherSet_1 f_Read", "dfrmShiftRule f_Read", "dfrmShiftRule f_FullControl")
-        Dim entries As New List(Of Object)
-        Dim main As frmMainMj = mainWindowOf("t2", "123", entries)
+        Dim main As frmMainMj = mainWindowOf("t2", "123")
+        Dim entries As List(Of Object) = treeEntries(main)
         Assert.Equal({False, True}, {main.mnuShiftRule.Visible, main.mnuAntiBack.Visible})
         Assert.Equal({False, True}, {entries.Contains("dfrmShiftRule"), entries.Contains("dfrmControllerOtherSet_1")})
         main.Close()
@@ -206,8 +212,8 @@ Public Class FormsJobsTests
         Dim listed As String() = setRights("t1", "frmConsumers f_Read", "frmConsumers f_FullControl", "frmControllers f_FullControl")
         Assert.Contains("Personnel", listed)
         Assert.Contains("Controllers", listed)
-        Dim entries As New List(Of Object)
-        Dim main As frmMainMj = mainWindowOf("t1", "123", entries)
+        Dim main As frmMainMj = mainWindowOf("t1", "123")
+        Dim entries As List(Of Object) = treeEntries(main)
         Assert.Equal({False, True}, {main.mnuConsumers.Visible, main.mnuControllers.Visible})
         Assert.Equal({False, True}, {entries.Contains("frmConsumers"), entries.Contains("frmControllers")})
         main.Close()
