@@ -365,6 +365,10 @@ Partial Public Class frmMainMj
                         If TypeOf node Is wgTreeNodeWithName Then
                             If CType(node, wgTreeNodeWithName).formName = ename Then
                                 node.Remove()
+                                ' Collapsing and expanding the parent again lays the rows out anew: Mono's
+                                ' TreeView otherwise keeps a blank row where the node was, and clicks
+                                ' below it land one entry lower.
+                                If ParentNode.IsExpanded Then ParentNode.Collapse() : ParentNode.Expand()
                                 Exit Sub
                             End If
                         End If
@@ -374,6 +378,7 @@ Partial Public Class frmMainMj
                                 If TypeOf node2 Is wgTreeNodeWithName Then
                                     If CType(node2, wgTreeNodeWithName).formName = ename Then
                                         node2.Remove()
+                                        If node.IsExpanded Then node.Collapse() : node.Expand()
                                         Exit Sub
                                     End If
                                 End If

@@ -206,16 +206,22 @@ Public Class FormsJobsTests
     End Sub
 
     ' Issue 29: an operator's Rights list the main screens; Personnel with neither right leaves
-    ' the menu and the tree, Controllers with Read alone opens with no command that changes it.
+    ' the menu and the tree, leaving no gap in the tree (issue 32: the options loaded as at the
+    ' program's start make the tree taller than its view), Controllers with Read alone opens with
+    ' no command that changes it.
     <Fact>
     Public Sub Operator_Rights_OfPersonnelAndControllers_HideOneAndMakeTheOtherViewOnly()
         Dim listed As String() = setRights("t1", "frmConsumers f_Read", "frmConsumers f_FullControl", "frmControllers f_FullControl")
         Assert.Contains("Personnel", listed)
         Assert.Contains("Controllers", listed)
+        getFunctionOption()
         Dim main As frmMainMj = mainWindowOf("t1", "123")
         Dim entries As List(Of Object) = treeEntries(main)
         Assert.Equal({False, True}, {main.mnuConsumers.Visible, main.mnuControllers.Visible})
         Assert.Equal({False, True}, {entries.Contains("frmConsumers"), entries.Contains("frmControllers")})
+        Dim department As TreeNode = main.TreeView1.Nodes(0).Nodes(1), cardLost As TreeNode = main.TreeView1.Nodes(0).Nodes(2)
+        Assert.Equal(department.Bounds.Bottom, cardLost.Bounds.Top)
+        Assert.Same(cardLost, main.TreeView1.GetNodeAt(cardLost.Bounds.Left + 1, cardLost.Bounds.Top + 1))
         main.Close()
         Dim list As New frmControllers
         list.Show()
