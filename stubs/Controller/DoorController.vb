@@ -1,8 +1,7 @@
 ' Stand-in for a door controller (a device that can't be had here): the state of one controller
-' (serial number) and its answers to the 34-byte frames that the program builds
-' (shared/specs/protocol.md section 2). Frames are handled as the program writes them, upper-case
-' hex of 68 characters, with 004's wgTools for the checksum, the little-endian fields and the
-' packed dates.
+' (serial number) and its answers to the 34-byte frames that the program builds. Frames are
+' handled as the program writes them, upper-case hex of 68 characters, with BrinoNixComm's wgTools
+' for the checksum, the little-endian fields and the packed dates.
 
 Public Class DoorController
     Public Class Privilege

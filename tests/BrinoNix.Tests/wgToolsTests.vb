@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Threading
 Imports BrinoNix
 
-' The 004 rules that the controller jobs rest on: the frame, dates, SQL values, card numbers,
+' The BrinoNixComm rules that the controller jobs rest on: the frame, dates, SQL values, card numbers,
 ' the serial speed and the channel picked from the port text.
 Public Class wgToolsTests
 
