@@ -2,7 +2,8 @@ Imports System.Data.OleDb
 Partial Public Class dfrmPrivilegeUpdate
     Inherits System.Windows.Forms.Form
 
-    ' The upload helpers that dfrmPrivilegeUpdate.6/.7 call, as dfrmCardLostRegister holds them.
+    ' The upload helpers that dfrmPrivilegeUpdate.UploadAdded/.AddDeleteAndUpload call, as
+    ' dfrmCardLostRegister holds them.
     ' Status of the last uploadAdded_V50.
     Private retVal As Long
 
