@@ -35,31 +35,31 @@ namespace JPGVIEWLib
         /// Parameters are passed to the delegate unchanged and in the same order, so their meaning
         /// is defined only by the control.
         /// </summary>
-        public void AddDurationOK(int a, string b)
+        public void AddDurationOK(int bOK, string szFName)
         {
             // Reads the field twice, so a handler cleared between the check and the call on
             // another thread would cause a NullReferenceException.
             if (m_AddDurationOKDelegate != null)
             {
-                m_AddDurationOKDelegate(a, b);
+                m_AddDurationOKDelegate(bOK, szFName);
                 return;
             }
         }
 
-        public void CreateAVIFileStatus(int a, string b)
+        public void CreateAVIFileStatus(int bAviOK, string szFileName)
         {
             if (m_CreateAVIFileStatusDelegate != null)
             {
-                m_CreateAVIFileStatusDelegate(a, b);
+                m_CreateAVIFileStatusDelegate(bAviOK, szFileName);
                 return;
             }
         }
 
-        public void CreateAVIStatus(int a)
+        public void CreateAVIStatus(int bOK)
         {
             if (m_CreateAVIStatusDelegate != null)
             {
-                m_CreateAVIStatusDelegate(a);
+                m_CreateAVIStatusDelegate(bOK);
                 return;
             }
         }
@@ -95,29 +95,29 @@ namespace JPGVIEWLib
         /// The two shorts and two ints arrive in the control's own order and are forwarded as is;
         /// no coordinate conversion happens here.
         /// </summary>
-        public void MouseUp(short a, short b, int c, int d)
+        public void MouseUp(short Button, short Shift, int x, int y)
         {
             if (m_MouseUpDelegate != null)
             {
-                m_MouseUpDelegate(a, b, c, d);
+                m_MouseUpDelegate(Button, Shift, x, y);
                 return;
             }
         }
 
-        public void MouseDown(short a, short b, int c, int d)
+        public void MouseDown(short Button, short Shift, int x, int y)
         {
             if (m_MouseDownDelegate != null)
             {
-                m_MouseDownDelegate(a, b, c, d);
+                m_MouseDownDelegate(Button, Shift, x, y);
                 return;
             }
         }
 
-        public void MouseMove(short a, short b, int c, int d)
+        public void MouseMove(short Button, short Shift, int x, int y)
         {
             if (m_MouseMoveDelegate != null)
             {
-                m_MouseMoveDelegate(a, b, c, d);
+                m_MouseMoveDelegate(Button, Shift, x, y);
                 return;
             }
         }
