@@ -31,10 +31,10 @@ namespace JPGVIEWLib {
         /// would be lost.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tmp0 = null;
+            System.Runtime.InteropServices.UCOMIConnectionPoint connectionPoint = null;
             // Identifies the control's outgoing event interface. It is passed by ref because
             // FindConnectionPoint takes it that way.
-            System.Guid tmp1 = new System.Guid(new byte[] {
+            System.Guid eventsInterfaceId = new System.Guid(new byte[] {
                         68,
                         149,
                         112,
@@ -53,8 +53,8 @@ namespace JPGVIEWLib {
                         245});
             // If the container has no connection point for this interface, the add that triggered
             // Init fails before any helper is created.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmp1, out tmp0);
-            m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tmp0));
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // A fresh list is started here, because the last remove leaves the field null.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
