@@ -3,7 +3,7 @@ Imports System.Threading
 Imports System.Windows.Forms
 Imports BrinoNix
 
-' Issue 12: the rules of the attendance engine, run as dfrmShiftAttReportCreate and
+' The rules of the attendance engine, run as dfrmShiftAttReportCreate and
 ' comCreateAttendenceData run it, then the attendance, shift, meal and meeting screens.
 ' Ann (101) works shifts, Bob (102) the fixed duty times (08:30-17:30, 5 minutes of grace); both
 ' are in Sales. Reader 1 is the gate, reader 2 another door.

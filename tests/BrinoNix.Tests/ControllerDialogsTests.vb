@@ -6,7 +6,7 @@ Imports System.Threading
 Imports System.Windows.Forms
 Imports BrinoNix
 
-' The controller dialogs of issue 10, each job through its screen's own code: the network search
+' The controller dialogs, each job through its screen's own code: the network search
 ' lists the controller stand-in and adds it, a door-open password is stored and marked for upload,
 ' first-card users chosen for a door are stored, a protected command refuses a wrong password, and
 ' the console opens its door settings, who-is-inside and locate screens with the database's data.

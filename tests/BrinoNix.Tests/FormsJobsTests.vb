@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports BrinoNix
 
-' Issue 11 through the screens of the main window: consumers and their cards, time profiles,
+' Jobs done through the screens of the main window: consumers and their cards, time profiles,
 ' operators and their rights, the scheduled collection times and the operation log.
 <Collection(TestDb.Collection)>
 Public Class FormsJobsTests
@@ -191,7 +191,7 @@ Public Class FormsJobsTests
         Return entries
     End Function
 
-    ' Issue 25: Read and Full control ticked off in the Rights grid take the entry from the menu
+    ' Read and Full control ticked off in the Rights grid take the entry from the menu
     ' and the tree at the operator's next login; Full control alone keeps it.
     <Fact>
     Public Sub Operator_WithNeitherReadNorFullControl_LosesTheEntry_AtLogin()
@@ -205,8 +205,8 @@ Public Class FormsJobsTests
         main.Close()
     End Sub
 
-    ' Issue 29: an operator's Rights list the main screens; Personnel with neither right leaves
-    ' the menu and the tree, leaving no gap in the tree (issue 32: the options loaded as at the
+    ' An operator's Rights list the main screens; Personnel with neither right leaves
+    ' the menu and the tree, leaving no gap in the tree (the options loaded as at the
     ' program's start make the tree taller than its view), Controllers with Read alone opens with
     ' no command that changes it.
     <Fact>

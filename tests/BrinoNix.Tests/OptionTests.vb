@@ -2,7 +2,7 @@ Imports System.Linq
 Imports System.Windows.Forms
 Imports BrinoNix
 
-' Issue 21: Tools > Extended Function, behind its password, switches an option on through the
+' Tools > Extended Function, behind its password, switches an option on through the
 ' option grid and OK; after the restart the main window shows the option's menu.
 <Collection(TestDb.Collection)>
 Public Class OptionTests
