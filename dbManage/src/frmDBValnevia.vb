@@ -116,13 +116,13 @@ Partial Public Class frmDBValnevia
                 ' started from the folder that holds them.
                 Dim fileName As String = CurDir() & "\valnevia-Default.sql"
                 If (Len(Dir(fileName)) > 0) Then
-                    sText = subMain2.ReadTextFile(fileName)
+                    sText = BrinoNix.wgTools.ReadTextFile(fileName)
                     ' The schema script must run before the data script, because the data goes
                     ' into the tables it creates.
                     goSQLServer.ExecuteImmediate(sText)
                     fileName = CurDir() & "\valnevia-DefaultData.sql"
                     If (Len(Dir(fileName)) > 0) Then
-                        sText = subMain2.ReadTextFile(fileName)
+                        sText = BrinoNix.wgTools.ReadTextFile(fileName)
                         goSQLServer.ExecuteImmediate(sText)
                     Else
                         ' At this point the database and schema already exist and bDbExisted is
@@ -159,13 +159,13 @@ Partial Public Class frmDBValnevia
                 Dim fileName As String = CurDir() & "\valnevia-Upgrade.sql"
                 If (Len(Dir(fileName)) > 0) Then
 
-                    sText = subMain2.ReadTextFile(fileName)
+                    sText = BrinoNix.wgTools.ReadTextFile(fileName)
                     ' The upgrade script runs before the upgrade data script. If the data file is
                     ' missing, the first script has already been applied.
                     goSQLServer.ExecuteImmediate(sText)
                     fileName = CurDir() & "\valnevia-UpgradeData.sql"
                     If (Len(Dir(fileName)) > 0) Then
-                        sText = subMain2.ReadTextFile(fileName)
+                        sText = BrinoNix.wgTools.ReadTextFile(fileName)
                         goSQLServer.ExecuteImmediate(sText)
                     Else
                         MsgBox("failed to Create database: valnevia-UpgradeData.sql not exist. ", MsgBoxStyle.Critical)

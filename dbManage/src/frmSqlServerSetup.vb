@@ -450,7 +450,7 @@ CheckDbExist:
                 ' built state.
                 sqlSvr.ExecuteImmediate(sqlCmd)
 
-                sqlCmd = subMain2.ReadTextFile(defaultSqlFile)
+                sqlCmd = BrinoNix.wgTools.ReadTextFile(defaultSqlFile)
                 ' This replaces every case-sensitive occurrence of iCCard in the bundled script,
                 ' not only the database name. Any table or object name containing that text is
                 ' renamed too. With the default name the script runs unchanged.
