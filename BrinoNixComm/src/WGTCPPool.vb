@@ -59,11 +59,11 @@ Public Class WGTCPPool
     ''' </summary>
     Private Function findIPPORT(ByVal ipaddr As String, ByVal port As String) As Object
         Dim retIndex As Integer = -1
-        Dim ipADpOrt = ipaddr + ":" & port
+        Dim ipAndPort = ipaddr + ":" & port
         Try
-            retIndex = arrIPAndPort.IndexOf(ipADpOrt)
+            retIndex = arrIPAndPort.IndexOf(ipAndPort)
             If retIndex < 0 Then
-                arrIPAndPort.Add(ipADpOrt)
+                arrIPAndPort.Add(ipAndPort)
                 If arrIPAndPort.Count > tcpClientArr.Length Then '扩充缓冲
                     ' ReDim Preserve takes an upper bound, so the first growth turns 32 elements
                     ' into 65.
@@ -77,7 +77,7 @@ Public Class WGTCPPool
                     Next
                 End If
                 ' After Add, the key sits at Count - 1.
-                retIndex = arrIPAndPort.IndexOf(ipADpOrt)
+                retIndex = arrIPAndPort.IndexOf(ipAndPort)
             End If
         Catch ex As Exception
 

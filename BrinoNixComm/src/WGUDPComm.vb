@@ -14,7 +14,7 @@ Public Class WGUDPComm
         Try
             Dim i As Integer
             Dim recLenth As Integer
-            Dim protocolHeader As Long
+            Dim blockCheckSum As Long
             Dim checkSum As Long
             Dim retVal As Long
 
@@ -78,14 +78,14 @@ Public Class WGUDPComm
                             onereceive = onereceive + Hex(UDPListenMsg(i)).ToString.PadLeft(2, ctrl)
                         Next
                         '计算校验和
-                        protocolHeader = 0
+                        blockCheckSum = 0
                         For i = 1 To 520
-                            protocolHeader = UDPListenMsg(i) + protocolHeader
+                            blockCheckSum = UDPListenMsg(i) + blockCheckSum
                         Next
                         ' Only the first 524 bytes are checked: sum of bytes 1..520 mod 65536
                         ' against 521 (low) and 522 (high); the sum can reach 520*255 = 132600, so
                         ' the mod matters.
-                        If protocolHeader Mod 65536 <> (UDPListenMsg(522) * 256 + UDPListenMsg(521)) Then
+                        If blockCheckSum Mod 65536 <> (UDPListenMsg(522) * 256 + UDPListenMsg(521)) Then
                             retVal = -14
                         Else
                             SyncLock UDPQueue.SyncRoot

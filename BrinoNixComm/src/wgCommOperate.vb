@@ -334,9 +334,9 @@ Public Class wgCommOperate
 
     Public Sub retryTcpconnect()
         Try
-            Dim lLWLeng As Integer = WGTCPPool.restartWatch.Length
-            If lLWLeng > 0 Then
-                For i As Integer = 0 To lLWLeng - 1
+            Dim slotCount As Integer = WGTCPPool.restartWatch.Length
+            If slotCount > 0 Then
+                For i As Integer = 0 To slotCount - 1
                     ' Entries equal to 1 are left as they are; every other entry is set to 0
                     ' atomically.
                     If Not WGTCPPool.restartWatch(i) = 1 Then
@@ -351,8 +351,8 @@ Public Class wgCommOperate
 
     Public Sub restartWatchTcpconnect()
         Try
-            Dim lLWLeng As Integer = WGTCPPool.restartWatch.Length
-            For i As Integer = 0 To lLWLeng - 1
+            Dim slotCount As Integer = WGTCPPool.restartWatch.Length
+            For i As Integer = 0 To slotCount - 1
                 ' Unlike retryTcpconnect, this clears every entry, including those equal to 1,
                 ' with plain writes.
                 WGTCPPool.restartWatch(i) = 0
