@@ -61,7 +61,7 @@ Public Class comMjUpdate
     End Function
 
     Private Shared Function getSoftwareRar() As String
-        Dim versionDate As String = ""
+        Dim downloadedFile As String = ""
         Dim lfilename As String
         Try
             Dim webClient As New System.Net.WebClient
@@ -70,13 +70,13 @@ Public Class comMjUpdate
             webClient.DownloadFile(downweb & "mjsoftsp.bin", lfilename)
             Dim lf As New FileInfo(lfilename)
             If lf.Exists Then
-                versionDate = lfilename
+                downloadedFile = lfilename
             End If
             curDownloadFileName = ""
         Catch ex As Exception
 
         End Try
-        Return versionDate
+        Return downloadedFile
     End Function
 
     Public Shared Function checkNewMjSoftwareVer() As String

@@ -23,13 +23,13 @@ Partial Module iCCardGlobal
         Dim rdPeople As OleDbDataReader
         Dim dbVer As Integer
         Dim newVer As Integer
-        Dim backupAccess As Boolean
+        Dim restoreMaxLocks As Boolean
         Dim OldMaxLocksPerFile As String
         Dim i As Integer
         ' Raising this number needs a matching "If dbVer <= newVer - 1" step before the version
         ' write. A database stored with a higher number makes the program exit.
         newVer = 33
-        backupAccess = False
+        restoreMaxLocks = False
         Dim LocalMachineKey As Microsoft.Win32.RegistryKey
         ' Empty means the value could not be read, and then nothing is restored at the end.
         OldMaxLocksPerFile = "" '原来的值需要放到退出时的值
@@ -156,9 +156,9 @@ Partial Module iCCardGlobal
                     ' never lowered, and a missing or non-numeric value is left alone.
                     If regVal < 10000000 Then
                         LocalMachineKey.SetValue("MaxLocksPerFile", 10000000)
-                        ' backupAccess is set only here. It tells the end of the method to put the
+                        ' restoreMaxLocks is set only here. It tells the end of the method to put the
                         ' old registry value back.
-                        backupAccess = True
+                        restoreMaxLocks = True
                     End If
 
                 End If
@@ -662,7 +662,7 @@ Partial Module iCCardGlobal
                     Try
                         ' All columns are added inside one Try. If one of them already exists,
                         ' every name after it in the list is skipped too.
-                        Dim strFiel() As String = _
+                        Dim fieldNames() As String = _
                                {" f_WorkNo" _
                                , " f_Title" _
                                , " f_Culture" _
@@ -691,9 +691,9 @@ Partial Module iCCardGlobal
                         ' The trailing Nothing entry is skipped because Nothing compares equal to
                         ' "" in Visual Basic. The leading space in each name is only padding
                         ' inside the SQL text.
-                        For i = 0 To strFiel.Length - 1
-                            If strFiel(i) <> "" Then
-                                strSql = "ALTER TABLE t_b_Consumer  ADD COLUMN  " & strFiel(i) & " TEXT (50) NULL "
+                        For i = 0 To fieldNames.Length - 1
+                            If fieldNames(i) <> "" Then
+                                strSql = "ALTER TABLE t_b_Consumer  ADD COLUMN  " & fieldNames(i) & " TEXT (50) NULL "
                                 cmdSql = New OleDb.OleDbCommand(strSql, cnData)
                                 cmdSql.ExecuteNonQuery()
                             End If
@@ -3229,7 +3229,7 @@ Partial Module iCCardGlobal
             ' Restores MaxLocksPerFile only when this method raised it, the old value was read at
             ' the start, and the old value differs from the current one. This runs after the
             ' connection is closed.
-            If backupAccess Then
+            If restoreMaxLocks Then
                 LocalMachineKey = Microsoft.Win32.Registry.LocalMachine
                 LocalMachineKey = LocalMachineKey.OpenSubKey("SOFTWARE\Microsoft\Jet\4.0\Engines\Jet 4.0", True)
                 '原来的值与当前值不同时才改回来

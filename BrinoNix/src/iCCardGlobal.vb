@@ -22,7 +22,7 @@ Partial Friend Module iCCardGlobal
             '如果是SQL Server数据库，则使用SQL的备份
             If wgTools.isSqlServer Then Return
             _displayStartProc(resStr.GetString("strExitting"))
-            Dim giTick1000 As Boolean
+            Dim deleteRecordsOnExit As Boolean
             Try
                 '将窗体的提示消息强制显示出来
                 dprocStart.Refresh()
@@ -49,9 +49,9 @@ Partial Friend Module iCCardGlobal
 
             '退出时是否删除记录
             If getSystemParam(37, "") = "1" Then
-                giTick1000 = True
+                deleteRecordsOnExit = True
             Else
-                giTick1000 = False
+                deleteRecordsOnExit = False
             End If
             ' Without this flag no file is copied. The splash form is still shown and hidden.
             If gbZipBeforeExit Then
