@@ -45,7 +45,7 @@ Partial Public Class frmDBValnevia
     '创建数据库
     Private Function createDatabase(ByVal databaseName As String) As Boolean
         Dim goDB As SQLDMO.Database   '数据库对象
-        Dim oDBFF As SQLDMO.DBFile    '数据库文件对象
+        Dim dataFile As SQLDMO.DBFile    '数据库文件对象
         Dim goLogFile As SQLDMO.LogFile  '日志文件对象
         Dim success As Boolean = False
         Select Case databaseName
@@ -53,22 +53,22 @@ Partial Public Class frmDBValnevia
             Case ""
             Case Else
                 goDB = New SQLDMO.DatabaseClass
-                oDBFF = New SQLDMO.DBFileClass
+                dataFile = New SQLDMO.DBFileClass
                 goLogFile = New SQLDMO.LogFileClass
                 Try
                     '设定数据库对象
                     goDB.Name = databaseName
                     '设定数据库文件对象
-                    oDBFF.Name = databaseName
+                    dataFile.Name = databaseName
                     ' The files go under the server's own data root, e.g. "valnevia" gives
                     ' <SQLDataRoot>\DATA\valnevia.mdf and valneviaLog.ldf.
-                    oDBFF.PhysicalName = goSQLServer.Registry.SQLDataRoot & "\DATA\" & _
+                    dataFile.PhysicalName = goSQLServer.Registry.SQLDataRoot & "\DATA\" & _
                         databaseName & ".mdf"
-                    oDBFF.PrimaryFile = True
-                    oDBFF.Size = 2   '文件大小设定为2MB
-                    oDBFF.FileGrowthType = SQLDMO.SQLDMO_GROWTH_TYPE.SQLDMOGrowth_MB   '递增单位为MB
-                    oDBFF.FileGrowth = 1 '每次增加1MB
-                    goDB.FileGroups.Item("PRIMARY").DBFiles.Add(oDBFF)
+                    dataFile.PrimaryFile = True
+                    dataFile.Size = 2   '文件大小设定为2MB
+                    dataFile.FileGrowthType = SQLDMO.SQLDMO_GROWTH_TYPE.SQLDMOGrowth_MB   '递增单位为MB
+                    dataFile.FileGrowth = 1 '每次增加1MB
+                    goDB.FileGroups.Item("PRIMARY").DBFiles.Add(dataFile)
                     '设定日志文件对象
                     goLogFile.Name = databaseName & "Log"
                     goLogFile.PhysicalName = goSQLServer.Registry.SQLDataRoot & "\DATA\" & _
@@ -82,7 +82,7 @@ Partial Public Class frmDBValnevia
                     MsgBox(Err.Description)
                 Finally
                     goDB = Nothing
-                    oDBFF = Nothing
+                    dataFile = Nothing
                     goLogFile = Nothing
                     ' The result is set in Finally, so it is False whenever any step above threw
                     ' and the database was not added.

@@ -85,7 +85,7 @@ Public Class frmSystemParam
         End Try
     End Sub
 
-    Private Sub frmReadDBVersion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSystemParam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strCn As Object
 
         ' A non-empty dbConnection value replaces the built-in connection string. This must happen
