@@ -263,7 +263,7 @@ Public Class WGTCPPool
                     If sCommand.Length >= 524 * 2 Then
                         tcpStream.Write(WriteBuf, 0, 524)
                     Else
-                        tcpStream.Write(WriteBuf, 0, 34)
+                        tcpStream.Write(WriteBuf, 0, conFrameLength)
                     End If
                 Catch ex As Exception
 
@@ -377,7 +377,7 @@ Public Class WGTCPPool
                     countBytes += 1
                     ' After this loop, readLen2 must be exactly 34, 68 or 524 for a reply to be
                     ' checked. Any other count leaves the result at -13.
-                    If countBytes > 10000 OrElse readLen2 >= 34 Then
+                    If countBytes > 10000 OrElse readLen2 >= conFrameLength Then
                         Exit While
                     End If
 
@@ -385,19 +385,19 @@ waitNext:
                     Thread.Sleep(delayTest)
                 End While
 
-                If readLen2 = 34 * 2 Then
+                If readLen2 = conFrameLength * 2 Then
 
-                    For i = 0 To 34 - 1
-                        ReadBuf(i) = ReadBuf(34 + i)
+                    For i = 0 To conFrameLength - 1
+                        ReadBuf(i) = ReadBuf(conFrameLength + i)
                     Next
-                    readLen2 = readLen2 - 34
+                    readLen2 = readLen2 - conFrameLength
                 End If
 
                 ' A 34-byte reply must start with 0x7E and end with 13. Bytes 31 and 32 hold the
                 ' sum of bytes 1 to 30, low byte first. Example: a sum of 0x0123 gives byte 31 =
                 ' 0x23 and byte 32 = 0x01. The largest sum is 30 × 255 = 7650, which fits in 16
                 ' bits, so no mask is needed here.
-                If readLen2 = 34 Then
+                If readLen2 = conFrameLength Then
 
                     Dim recChkStr As String = "", cHead As Char = "0"
                     For i = 0 To 33
@@ -408,7 +408,7 @@ waitNext:
                     recString = recChkStr
 
                     '检校true 命令和帧头 帧尾
-                    If ReadBuf(33) <> 13 Or ReadBuf(0) <> conFrameStart Then
+                    If ReadBuf(33) <> conFrameEnd Or ReadBuf(0) <> conFrameStart Then
 
                         returncode = -14 '非法帧尾
                         Try
@@ -453,7 +453,7 @@ waitNext:
                             recChkStr &= Hex(ReadBuf(i)).ToString.PadLeft(2, cHead)
                         Next
                         recString += recChkStr
-                        If ReadBuf(523) <> 13 Or ReadBuf(0) <> conFrameStart Then
+                        If ReadBuf(523) <> conFrameEnd Or ReadBuf(0) <> conFrameStart Then
 
                             returncode = -14 '非法帧尾
 

@@ -255,7 +255,7 @@ Public Class WGUDPComm
     End Function
     Private tmax As Long = 0
     Public Function msToTicks(ByVal ms As Long) As Long
-        msToTicks = ms * 1000 * 10
+        msToTicks = ms * TimeSpan.TicksPerMillisecond
     End Function
     Public Sub New()
         Try

@@ -196,7 +196,7 @@ Public Class wgTools
 
 #Region "msToTicks "
     Public Shared Function msToTicks(ByVal ms As Long) As Long
-        Dim tickVal As Long = ms * 1000 * 10
+        Dim tickVal As Long = ms * TimeSpan.TicksPerMillisecond
         Return tickVal
     End Function
 #End Region
