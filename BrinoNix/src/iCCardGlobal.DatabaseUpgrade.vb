@@ -3217,9 +3217,7 @@ Partial Module iCCardGlobal
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
 
         Finally
-            ' State 0 is ConnectionState.Closed, so any other state means the connection is still
-            ' open.
-            If cnData.State <> 0 Then
+            If cnData.State <> ConnectionState.Closed Then
                 cnData.Close()
             End If
 

@@ -30,10 +30,10 @@ Partial Module iCCardGlobal
             ' The text line is: timestamp, tab, operatorID.operatorName.message; entryType does
             ' not appear in it.
             strDetail = CStr(currentOperatorID) & "." & currentOperatorName & "." & strMsg
-            strDetail = Format(Now, "yyyy-MM-dd H-mm-ss") & Chr(9) & strDetail
+            strDetail = Format(Now, "yyyy-MM-dd H-mm-ss") & vbTab & strDetail
             If Not rawData Is Nothing Then
                 ' rawData is appended as ASCII text after a tab and a colon.
-                strDetail = strDetail & Chr(9) & ":" & System.Text.Encoding.ASCII.GetString(rawData)
+                strDetail = strDetail & vbTab & ":" & System.Text.Encoding.ASCII.GetString(rawData)
             End If
 
             WriteTextFile(Application.StartupPath & "\iCCard_Log.log", strDetail)
@@ -172,7 +172,7 @@ Partial Module iCCardGlobal
             returnValue = cmd.ExecuteNonQuery()
             returnValue = 1
         Catch ex As Exception
-            wgDebugWrite(strSQL & Chr(13) & Chr(10) & ex.ToString)
+            wgDebugWrite(strSQL & vbCrLf & ex.ToString)
         Finally
             If Conn.State <> ConnectionState.Closed Then
                 Conn.Close()
@@ -194,7 +194,7 @@ Partial Module iCCardGlobal
             returnValue = cmd.ExecuteScalar()
         Catch ex As Exception
             ' The failing SQL is logged together with the error.
-            wgDebugWrite(strSQL & Chr(13) & Chr(10) & ex.ToString)
+            wgDebugWrite(strSQL & vbCrLf & ex.ToString)
         Finally
             If Conn.State <> ConnectionState.Closed Then
                 Conn.Close()
