@@ -305,14 +305,14 @@ Public Class frmServerMDBSetting
         Select Case sCultureInfo
             Case "zh-CHS"
                 Dim iRet As Integer = MsgBox("确定恢复为软件最初默认设置?", MsgBoxStyle.OkCancel, MSGTITLE)
-                ' 1 is MsgBoxResult.Ok; Cancel or closing the box aborts.
-                If iRet <> 1 Then Exit Sub
+                ' Cancel or closing the box aborts.
+                If iRet <> MsgBoxResult.Ok Then Exit Sub
             Case "zh-CHT"
                 Dim iRet As Integer = MsgBox("確定恢復為軟件最初默認設置?", MsgBoxStyle.OkCancel, MSGTITLE)
-                If iRet <> 1 Then Exit Sub
+                If iRet <> MsgBoxResult.Ok Then Exit Sub
             Case Else
                 Dim iRet As Integer = MsgBox("Are you sure to restore to default ?", MsgBoxStyle.OkCancel, MSGTITLE)
-                If iRet <> 1 Then Exit Sub
+                If iRet <> MsgBoxResult.Ok Then Exit Sub
         End Select
         ' With the path cleared first, the branch below always stores an empty connection string.
         txtFile.Text = ""

@@ -57,9 +57,8 @@ Public Class frmDBBackupRest
 
             ' Clean up
             oBack = Nothing
-            ' 64 shows the information icon; the title is taken late-bound from the clicked
-            ' button's text.
-            MsgBox("OK", 64, sender.text)
+            ' The title is taken late-bound from the clicked button's text.
+            MsgBox("OK", MsgBoxStyle.Information, sender.text)
         Catch Exp As Exception
             MsgBox(Exp.Message)
         Finally
@@ -166,7 +165,7 @@ Public Class frmDBBackupRest
 
             ' Clean up
             oResR = Nothing
-            MsgBox("OK", 64, sender.text)
+            MsgBox("OK", MsgBoxStyle.Information, sender.text)
         Catch Exp As Exception
             MsgBox(Exp.Message)
         Finally
