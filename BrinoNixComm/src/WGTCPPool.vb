@@ -120,13 +120,11 @@ Public Class WGTCPPool
                         tcp.NoDelay = True
                         Try
 
-                            Dim connected As Boolean
                             Dim connectData As New WGTCPPool.MainData
-                            connected = False
                             connectData.tcp = tcp
                             connectData.ipaddr = ipaddr
                             connectData.port = port
-                            connectData.connect = connected
+                            connectData.connect = False
                             connectData.tcpIndex = tcpClientIndex
                             ' If queueing fails, connect stays False and the loop below runs out,
                             ' returning -13.
@@ -147,7 +145,7 @@ Public Class WGTCPPool
                             Next
                         Catch ex As System.Net.Sockets.SocketException
                             ' Socket error codes are negated so that every failure is below zero.
-                            returnCode = -CInt(ex.ErrorCode)
+                            returnCode = -ex.ErrorCode
                         Catch ex As Exception
                             returnCode = -13
                         End Try
