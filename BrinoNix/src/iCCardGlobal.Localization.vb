@@ -175,7 +175,6 @@ Partial Friend Module iCCardGlobal
         ' Reuses the open window, and builds a new one only when none exists or it was closed.
         ' ByRef hands the new form back to the caller.
         If photoavi Is Nothing OrElse photoavi.IsDisposed Then
-            photoavi = Nothing
             photoavi = New dfrmPhotoAvi
         End If
         photoavi.Show()

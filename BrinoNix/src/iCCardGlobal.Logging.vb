@@ -169,7 +169,7 @@ Partial Module iCCardGlobal
                 Conn.Open()
             End If
             cmd = New OleDbCommand(strSQL, Conn)
-            returnValue = cmd.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
             returnValue = 1
         Catch ex As Exception
             wgDebugWrite(strSQL & vbCrLf & ex.ToString)
