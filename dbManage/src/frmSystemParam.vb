@@ -156,19 +156,14 @@ Public Class frmSystemParam
     End Sub
 
     Private Sub runSql()
-        Dim strFilePath, strSql As String
+        Dim strSql As String
         Dim Path As String
         Dim curCursor As Cursor = Cursor.Current
 
         Cursor.Current = Cursors.WaitCursor
 
         Try
-            strFilePath = Me.txtDataFileName.Text
-
-            Dim dataFile As String
-
-            dataFile = strFilePath
-            Path = dataFile
+            Path = Me.txtDataFileName.Text
 
             ' Dir returns an empty string when no normal file matches the path.
             If Len(Dir(Path, FileAttribute.Normal)) > 0 Then
