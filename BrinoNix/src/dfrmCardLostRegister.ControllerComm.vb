@@ -33,7 +33,7 @@ Partial Public Class dfrmCardLostRegister
         Dim sendCmd As String
         Dim show As String
         Dim byteCount As Integer = 0
-        Dim iReturn As Integer = -1
+        Dim iReturn As Integer
 
         Dim strIPAddr As String = ""
         Dim ipPort As String = ""

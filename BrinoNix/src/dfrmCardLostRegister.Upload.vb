@@ -422,7 +422,6 @@ finally_line:
             If currentCtrlSn = 0 Then
 
                 maxTotalSends = 0
-                sendTotals = 0
                 sendTotals = 1
 
 

@@ -237,8 +237,7 @@ Partial Public Class dfrmCardLostRegister
             Me.txtLostCardNO.BackColor = Color.White
             Me.txtNewCardNo.Text = ""
             Me.lstOptionalUsers.SelectedIndex = -1
-            Dim tmpForm As Object = Me
-            Call replaceStr4Control(tmpForm, True)
+            Call replaceStr4Control(Me, True)
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Me.startSlowThread = New Thread(AddressOf Me.startSlow)
             ' The worker thread gets the configured UI culture, so resource strings looked up

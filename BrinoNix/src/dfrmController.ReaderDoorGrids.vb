@@ -45,7 +45,6 @@ Partial Public Class dfrmController
         Dim r2 As DataRow
 
         Dim readerNum As Integer = 5
-        dtReader = Nothing
         dtReader = New DataTable("t_b_Reader")
 
         dc = New DataColumn
@@ -130,7 +129,6 @@ Partial Public Class dfrmController
         Dim i As Integer
 
 
-        dtDoor = Nothing
         dtDoor = New DataTable("t_b_Door")
 
         dcDoor = New DataColumn

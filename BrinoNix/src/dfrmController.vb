@@ -105,7 +105,6 @@ Partial Public Class dfrmController
                 If gbMoreCards = False Then
                     nudCards.Value = 0
                 End If
-                sSQL = ""
                 sSQL = " INSERT INTO [t_b_Controller]( "
                 sSQL = sSQL & " [f_ControllerNO], [f_ControllerSN], [f_Enabled], [f_ControllerName], [f_ComPort] "
                 sSQL = sSQL & ",[f_AntiBack],[f_InterLock12], [f_InterLock34], [f_DoorInvalidOpen], [f_DoorOpenTooLong], [f_ForceWarn],[f_MoreCards],[f_Note], [f_IP], [f_PORT] "

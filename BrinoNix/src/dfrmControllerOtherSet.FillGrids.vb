@@ -53,7 +53,6 @@ Partial Public Class dfrmControllerOtherSet
             ' The working table and the backup are separate copies, so edits in the grid never
             ' reach the backup.
             dtAntiback = dtAntibackBackup.Copy()
-            dtAntibackBackup = Nothing
             dtAntibackBackup = dtAntiback.Copy()
             dvAntiback = New DataView(dtAntiback)
             C1TDBAntiBack.DataSource = dvAntiback
@@ -182,7 +181,6 @@ Partial Public Class dfrmControllerOtherSet
                     RowAdjust += 1
                 End If
             Next
-            dtInterLockBackUp = Nothing
             ' The backup is rebuilt from the filtered table so it matches dtInterLock row for row.
             ' btnOK_Click compares the two tables by index and relies on this.
             dtInterLockBackUp = dtInterLock.Copy()
@@ -475,10 +473,8 @@ Partial Public Class dfrmControllerOtherSet
             cmdD = New OleDbCommand(strExecD, cntD)
             cmdD.ExecuteNonQuery()
             Dim retVal As Integer
-            retVal = 0
 
             Try
-                retVal = 1
                 retVal = 2
                 For i2 = 0 To dtInterLock.Rows.Count - 1
                     For ix2 = 0 To dtInterLock.Columns.Count - 1

@@ -21,7 +21,6 @@ Public Class dfrmDirectory
         Try
 
             checkAddDelFunc = False
-            str = dirname
             str = dirname & "\" & Now.Ticks.ToString
             wgTools.WriteTextFile(str, Now.ToString)
             fi = New FileInfo(str)

@@ -431,7 +431,6 @@ Public Class dfrmLocate
             Loop
             dr.Close()
             ProgressBar1.Value = Math.Min(80, ProgressBar1.Maximum)
-            minStr = ""
 
             minStr = wgTools.SetObjToStr(dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_GroupName"))
             minStr &= IIf(minStr = "", "", "  ") & dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_ConsumerName")
