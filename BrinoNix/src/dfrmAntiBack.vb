@@ -9,7 +9,7 @@ Public Class dfrmAntiBack
     ''' Set this before the form loads, because the load query and the save update both select by
     ''' it.
     ''' </summary>
-    Public ControllerSN As String = CStr(0)
+    Public ControllerSN As String = "0"
 
     ''' <summary>
     ''' These values are written to f_AntiBackOption4Reader and matched by exact equality when

@@ -309,7 +309,7 @@ Public Class dfrmCameraManage
 						sSql += " Values( " & CStr(dfrmSelectWebCamera1.retId)
 						sSql = sSql & "," & dvReader(cmReader.Position)("f_ReaderID")
 						' Every new link is stored with f_Type 0.
-						sSql = sSql & "," & CStr(0)
+						sSql = sSql & ",0"
 						sSql += ")"
 					End If
 

@@ -127,7 +127,7 @@ Partial Public Class dfrmCardLostRegister
 
                 Next
                 ' The trailing 0 closes the list without a dangling comma, for example "3,7,0".
-                s4Controller = s4Controller & CStr(0)
+                s4Controller = s4Controller & "0"
 
 
                 s4User = ""
@@ -144,7 +144,7 @@ Partial Public Class dfrmCardLostRegister
                         s4User = s4User & dtSelectedUsers.Rows(i)("f_ConsumerID") & ","
                     Next
 
-                    s4User = s4User & CStr(0)
+                    s4User = s4User & "0"
                 End If
 
             Catch exp2 As Exception

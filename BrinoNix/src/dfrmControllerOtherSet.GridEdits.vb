@@ -184,7 +184,7 @@ Partial Public Class dfrmControllerOtherSet
                     If Not C1DockingTab1.SelectedTab Is Nothing Then
                         For Each obj As Object In C1DockingTab1.SelectedTab.Controls
                             If TypeOf (obj) Is C1.Win.C1TrueDBGrid.C1TrueDBGrid Then
-                                dfrmFind1.setObjtoFind(CType(obj, C1.Win.C1TrueDBGrid.C1TrueDBGrid))
+                                dfrmFind1.setObjtoFind(obj)
                                 dfrmFind1.Show()
                                 Exit For
                             End If

@@ -447,7 +447,7 @@ Partial Public Class dfrmExtBoard
                     sSql = sSql & " VALUES( " & controllerID
                     sSql = sSql & ",1"
                     sSql = sSql & "," & port
-                    sSql = sSql & "," & CLng(16)
+                    sSql = sSql & "," & 16
                     ' 14336 = 56 * 256, so the low event byte is 0 and the high byte is 56.
                     sSql = sSql & "," & 14336
                     sSql = sSql & "," & timeout
@@ -455,7 +455,7 @@ Partial Public Class dfrmExtBoard
                 Else
                     sSql = " UPDATE [t_b_ControllerExtensionBoard] "
                     sSql = sSql & " SET "
-                    sSql = sSql & "   f_TriggerSource = " & CLng(16)
+                    sSql = sSql & "   f_TriggerSource = " & 16
                     sSql = sSql & ",  f_TriggerEvents = " & 14336
                     sSql = sSql & ",  f_Timeout = " & timeout
                     sSql = sSql & "   WHERE  f_ExtensionBoardNo = 1 AND f_ControllerID= " & controllerID

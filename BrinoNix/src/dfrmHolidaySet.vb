@@ -84,7 +84,7 @@ Public Class dfrmHolidaySet
                 dr = dt.Rows(intRow)
                 Value1 = dr.Item("f_NO")
                 Select Case Value1
-                    Case CInt(1)
+                    Case 1
                         Value2 = dr.Item("f_Value")
                         Select Case Value2
                             Case "0"
@@ -96,7 +96,7 @@ Public Class dfrmHolidaySet
                             Case Else
                                 optSatWork0.Checked = True
                         End Select
-                    Case CInt(2)
+                    Case 2
                         Value2 = dr.Item("f_Value")
                         Select Case Value2
                             Case "0"
@@ -243,7 +243,7 @@ Public Class dfrmHolidaySet
             ' deleted.
             If C1TDBMain.SelectedRows.Count > 0 Then
                 For intRow = 0 To C1TDBMain.SelectedRows.Count - 1
-                    strSQL = CStr(" DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain.Item(C1TDBMain.SelectedRows(intRow), "f_NO"))
+                    strSQL = " DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain.Item(C1TDBMain.SelectedRows(intRow), "f_NO")
                     ' runSql returning "1" is treated as success, and any other result as failure.
                     If runSql(strSQL) <> "1" Then
                         MsgBox(resStr.GetString("strDeleteFailed"), MsgBoxStyle.OKOnly Or MsgBoxStyle.Exclamation, MSGTITLE)
@@ -252,7 +252,7 @@ Public Class dfrmHolidaySet
                 Next
             Else
                 If C1TDBMain.Row >= 0 Then
-                    strSQL = CStr(" DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain.Item(C1TDBMain.Row, "f_NO"))
+                    strSQL = " DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain.Item(C1TDBMain.Row, "f_NO")
                     If runSql(strSQL) <> "1" Then
                         MsgBox(resStr.GetString("strDeleteFailed"), MsgBoxStyle.OKOnly Or MsgBoxStyle.Exclamation, MSGTITLE)
                     End If
@@ -372,7 +372,7 @@ Public Class dfrmHolidaySet
             ' Same rules as the holiday delete, applied to the extra-workday grid.
             If C1TDBMain2.SelectedRows.Count > 0 Then
                 For intRow = 0 To C1TDBMain2.SelectedRows.Count - 1
-                    strSQL = CStr(" DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain2.Item(C1TDBMain2.SelectedRows(intRow), "f_NO"))
+                    strSQL = " DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain2.Item(C1TDBMain2.SelectedRows(intRow), "f_NO")
                     If runSql(strSQL) <> "1" Then
                         MsgBox(resStr.GetString("strDeleteFailed"), MsgBoxStyle.OKOnly Or MsgBoxStyle.Exclamation, MSGTITLE)
                         Exit For
@@ -380,7 +380,7 @@ Public Class dfrmHolidaySet
                 Next
             Else
                 If C1TDBMain2.Row >= 0 Then
-                    strSQL = CStr(" DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain2.Item(C1TDBMain2.Row, "f_NO"))
+                    strSQL = " DELETE FROM t_a_Holiday WHERE [f_NO]= " & C1TDBMain2.Item(C1TDBMain2.Row, "f_NO")
                     If runSql(strSQL) <> "1" Then
                         MsgBox(resStr.GetString("strDeleteFailed"), MsgBoxStyle.OKOnly Or MsgBoxStyle.Exclamation, MSGTITLE)
                     End If

@@ -490,7 +490,7 @@ Public Class dfrmLocate
                     minStr = minStr & vbCrLf
                     minStr = minStr & resStr.GetString("strStay") & ":  "
 
-                    tspSpan = CDate(Now).Subtract(r(0).Item("f_ReadDate"))
+                    tspSpan = Now.Subtract(r(0).Item("f_ReadDate"))
                     ' Swipes up to two days ahead of now can be accepted, so this span can be
                     ' negative. That case is flagged instead of printing a duration.
                     If tspSpan.TotalSeconds < 0 Then
