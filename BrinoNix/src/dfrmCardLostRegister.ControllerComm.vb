@@ -311,17 +311,17 @@ Partial Public Class dfrmCardLostRegister
 
         ' The state is -1 while unchecked, 0 when refused and 1 when allowed. sn must be in
         ' arrControlSN, or IndexOf returns -1 and the array access throws.
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then
             Me.checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
             bJudged = True
         End If
         ' If the check could not finish (open or first exchange failed), the state stays -1 and no
         ' command is sent.
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = -1 Then
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then
             Return False
         End If
 
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1 Then
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE Then
             ' An allowed controller is checked again after 100 seconds. Abs means a clock moved
             ' backwards also triggers the check.
             If Math.Abs(Me.arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)).Subtract(Now).TotalSeconds) > 100 Then
@@ -329,7 +329,7 @@ Partial Public Class dfrmCardLostRegister
             End If
         End If
 
-        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 0 Then
+        If Me.arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE Then
             receiveStatus = CStr(-90)
             ' Only the call that ran the first check shows the message. A refusal found by the
             ' 100-second recheck is silent.
@@ -386,7 +386,7 @@ Partial Public Class dfrmCardLostRegister
                     ' grants access without the password exchange.
                     iFirmwareVersion = CLng("&H" & Mid$(szrBuffer, ix + 6, 2)) 'first byte
                     If iFirmwareVersion < &HB Then
-                        arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1
+                        arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                         arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)) = Now
 
                     Else
@@ -430,13 +430,13 @@ Partial Public Class dfrmCardLostRegister
                             ' 0 and 2^48-1 (all six bytes zero or all set) are both accepted as a
                             ' controller with no password set.
                             If sysPassword = 0 OrElse sysPassword = 281474976710655 Then
-                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1   'first time hasn't set password yet
+                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE   'first time hasn't set password yet
                                 arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)) = Now
                             ElseIf sysPassword = gNetControlCurrentPassword OrElse sysPassword = gNetControlOldPassword Then
-                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 1
+                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                                 arrControlAllowAccessStartTime(Me.arrControlSN.IndexOf(sn)) = Now
                             Else
-                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = 0
+                                arrControlAllowAccess(Me.arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE
 
                                 wgLog(sn & ".p" & Hex(Now.Ticks).ToString.PadLeft(16, "0"c) & Hex(sysPassword * CLng(&H162E)).ToString.Length.ToString.PadLeft(2, "0"c) & Hex(sysPassword * CLng(&H162E)).ToString & Hex(Now.Ticks).PadRight(16, "0"c), EventLogEntryType.Information, Nothing)
 

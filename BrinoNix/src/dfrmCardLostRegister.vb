@@ -104,7 +104,7 @@ Partial Public Class dfrmCardLostRegister
                 ' Index 0 is written before the resize, so both arrays must already hold at least
                 ' one element. When no enabled controller is found, they keep this single -1
                 ' entry.
-                Me.arrControlAllowAccess(0) = -1
+                Me.arrControlAllowAccess(0) = ALLOWACCESS_NOT_CONNECTED
                 Me.arrControlAllowAccessStartTime(0) = Now
 
                 If Me.arrControlSN.Count > 0 Then
@@ -114,7 +114,7 @@ Partial Public Class dfrmCardLostRegister
                     ReDim arrControlAllowAccessStartTime(Me.arrControlSN.Count - 1)
 
                     For i = 0 To Me.arrControlSN.Count - 1
-                        Me.arrControlAllowAccess(i) = -1
+                        Me.arrControlAllowAccess(i) = ALLOWACCESS_NOT_CONNECTED
                         Me.arrControlAllowAccessStartTime(i) = Now
 
                     Next

@@ -643,10 +643,10 @@ Public Class dfrmLeaveAdd
 
     Private Sub dfrmLeaveAdd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, cbof_Group.KeyDown
         Try
-            ' The find window opens on Ctrl+F (key value 70) or F3 (key value 114). KeyPreview
-            ' lets the form see these keys first.
-            If (e.Control And e.KeyCode = 70) _
-           OrElse e.KeyCode = 114 Then
+            ' The find window opens on Ctrl+F or F3. KeyPreview lets the form see these keys
+            ' first.
+            If (e.Control And e.KeyCode = Keys.F) _
+           OrElse e.KeyCode = Keys.F3 Then
 
                 ' One find window is reused. A second press while it is open does nothing.
                 If dfrmFind1 Is Nothing Then
