@@ -94,13 +94,13 @@ Public Class dfrmHolidayControlSet
             C1TDBMain.DataSource = dtHoliday
             _tdbStyle()
             C1TDBMain.AllowUpdate = False
-            Dim accessLevel, accessScope, currentOperatorGroupID As Integer
-            If getOperatorPrivilege(accessLevel, accessScope, currentOperatorGroupID, _
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, _
                 currentOperatorID, "dfrmHolidaySet", "") Then
                 ' Both buttons are hidden only when the privilege lookup succeeds and the operator
-                ' has a level of 0 or less with a positive scope. If the lookup fails, the buttons
-                ' keep their designer visibility.
-                If accessLevel <= 0 And accessScope > 0 Then
+                ' has no full control but may read. If the lookup fails, the buttons keep their
+                ' designer visibility.
+                If fullControl <= 0 And query > 0 Then
                     btnAddHoliday.Visible = False
                     btnDelHoliday.Visible = False
                 End If

@@ -158,7 +158,7 @@ Public Class dfrmHolidaySet
         End Try
     End Sub
     Private Sub frmHolidaySet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim lngBound As Integer, lngLongAgo As Integer, lngPrivType As Integer
+        Dim fullControl As Integer, query As Integer, modify As Integer
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             _dataTableLoad()
@@ -178,15 +178,15 @@ Public Class dfrmHolidaySet
             C1TDBMain2.AllowUpdate = False
 
             If getOperatorPrivilege( _
-                                     lngBound, _
-                                     lngLongAgo, _
-                                     lngPrivType, _
+                                     fullControl, _
+                                     query, _
+                                     modify, _
                                      currentOperatorID, _
                                      "dfrmHolidaySet", _
                                      "") = True Then
                 ' In this privilege case the dialog becomes view-only. If getOperatorPrivilege
                 ' returns False, no restriction is applied here.
-                If lngBound <= 0 AndAlso lngLongAgo > 0 Then
+                If fullControl <= 0 AndAlso query > 0 Then
                     btnAddHoliday.Visible = False
                     btnAddNeedWork.Visible = False
                     btnDelHoliday.Visible = False

@@ -73,14 +73,14 @@ Public Class dfrmHolidayType
 
 
         '权限设置
-        Dim moduleControl As Integer
-        Dim menuControl As Integer
-        Dim functionControl As Integer
+        Dim fullControl As Integer
+        Dim query As Integer
+        Dim modify As Integer
 
-        If iCCardGlobal.getOperatorPrivilege(moduleControl, menuControl, functionControl, iCCardGlobal.currentOperatorID, "dfrmHolidayType", "") Then
+        If iCCardGlobal.getOperatorPrivilege(fullControl, query, modify, iCCardGlobal.currentOperatorID, "dfrmHolidayType", "") Then
             ' Editing is hidden only for this privilege combination. If the lookup fails, all
             ' commands stay visible.
-            If moduleControl <= 0 AndAlso menuControl > 0 Then
+            If fullControl <= 0 AndAlso query > 0 Then
                 cmdDelete.Visible = False
                 cmdEdit.Visible = False
                 cmdNew.Visible = False
