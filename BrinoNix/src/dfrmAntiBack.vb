@@ -257,12 +257,12 @@ Public Class dfrmAntiBack
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim lPi As Long = 0
+        Dim lAntiBackMode As Long = 0
         Dim lOptionReader As Long = 0
 
         Try
 
-            Dim iRecordsAffected As Long = 0
+            Dim iAntiBackOn As Long = 0
             Dim oledbConn As New OleDb.OleDbConnection(g_cnStrAcc)
             If oledbConn.State = ConnectionState.Closed Then
                 oledbConn.Open()
@@ -272,7 +272,7 @@ Public Class dfrmAntiBack
             ' earlier one.
             If C1DockingTab1.TabPages(0).Visible Then
                 If (chkSingle1.Checked) Then
-                    lPi = 1
+                    lAntiBackMode = 1
                     lOptionReader = RD13_24
                 End If
             End If
@@ -281,23 +281,23 @@ Public Class dfrmAntiBack
                 ' Both of the first two boxes together save as mode 1 with RD13_24. Either box
                 ' alone saves RD1_2 or RD3_4.
                 If (chkTwo1.Checked And chkTwo2.Checked) Then
-                    lPi = 1
+                    lAntiBackMode = 1
                     lOptionReader = RD13_24
                 Else
                     If (chkTwo1.Checked) Then
-                        lPi = 1
+                        lAntiBackMode = 1
                         lOptionReader = RD1_2
                     End If
 
                     If (chkTwo2.Checked) Then
-                        lPi = 1
+                        lAntiBackMode = 1
                         lOptionReader = RD3_4
                     End If
 
                     ' The handlers keep this box exclusive of the first two, so it does not
                     ' compete with them here.
                     If (chkTwo3.Checked) Then
-                        lPi = 2
+                        lAntiBackMode = 2
                         lOptionReader = RD13_24
                     End If
                 End If
@@ -305,33 +305,33 @@ Public Class dfrmAntiBack
 
             If C1DockingTab1.TabPages(2).Visible Then
                 If (chkFour1.Checked And chkFour2.Checked) Then
-                    lPi = 1
+                    lAntiBackMode = 1
                     lOptionReader = RD13_24
                 Else
                     If (chkFour1.Checked) Then
-                        lPi = 1
+                        lAntiBackMode = 1
                         lOptionReader = RD1_2
                     End If
 
                     If chkFour2.Checked Then
-                        lPi = 1
+                        lAntiBackMode = 1
                         lOptionReader = RD3_4
                     End If
 
                     ' Boxes 3 to 5 exclude all the others through their handlers. Among these
                     ' checks, the last checked one wins.
                     If (chkFour3.Checked) Then
-                        lPi = 2
+                        lAntiBackMode = 2
                         lOptionReader = RD13_24
                     End If
 
                     If chkFour4.Checked Then
-                        lPi = 3
+                        lAntiBackMode = 3
                         lOptionReader = RD1_23
                     End If
 
                     If (chkFour5.Checked) Then
-                        lPi = 4
+                        lAntiBackMode = 4
                         lOptionReader = RD1_234
                     End If
 
@@ -340,15 +340,15 @@ Public Class dfrmAntiBack
 
             ' This runs even when nothing is selected, so turning the switch off stores 0 in both
             ' fields.
-            Dim strSql As String = "UPDATE t_b_Controller  SET f_AntiBack =" & lPi & ", f_AntiBackOption4Reader = " & lOptionReader & " Where f_ControllerSN = " + wgTools.PrepareStr(ControllerSN, False, "")
+            Dim strSql As String = "UPDATE t_b_Controller  SET f_AntiBack =" & lAntiBackMode & ", f_AntiBackOption4Reader = " & lOptionReader & " Where f_ControllerSN = " + wgTools.PrepareStr(ControllerSN, False, "")
 
 
-            ' This is not the ExecuteNonQuery count. It is 1 only when a nonzero mode was chosen.
-            If lPi = 0 Then
+            ' 1 only when a nonzero mode was chosen.
+            If lAntiBackMode = 0 Then
 
-                iRecordsAffected = 0
+                iAntiBackOn = 0
             Else
-                iRecordsAffected = 1
+                iAntiBackOn = 1
             End If
 
             Dim objCmd As New OleDb.OleDbCommand(strSql, oledbConn)
@@ -359,7 +359,7 @@ Public Class dfrmAntiBack
 
             ' Yes means anti-passback was saved as on, No means it was saved as off, and Cancel
             ' means an exception occurred.
-            If (iRecordsAffected > 0) Then
+            If (iAntiBackOn > 0) Then
                 Me.DialogResult = Windows.Forms.DialogResult.Yes
             Else
                 Me.DialogResult = Windows.Forms.DialogResult.No

@@ -230,7 +230,7 @@ Public Class dfrmCameraManage
 		Dim cmd As OleDbCommand
 		Dim sSql As String
 		Dim dr As OleDbDataReader
-		Dim VideoIP As Integer = 0
+		Dim watchDoorDelay As Integer = 0
 		Dim cn As New OleDbConnection(g_cnStrAcc)
 		Try
 			sSql = " SELECT * FROM t_a_SystemParam  WHERE [f_NO]=23 "
@@ -238,10 +238,10 @@ Public Class dfrmCameraManage
 			If cn.State <> ConnectionState.Open Then cn.Open()
 			dr = cmd.ExecuteReader(CommandBehavior.SingleRow)
 			If dr.Read Then
-				VideoIP = CInt(dr.Item("f_Value"))
+				watchDoorDelay = CInt(dr.Item("f_Value"))
 			End If
 			dr.Close()
-			If VideoIP = 300 Then
+			If watchDoorDelay = 300 Then
 				sSql = " update t_a_SystemParam set f_Value= " & PrepareStr(100, False, "") & " WHERE [f_NO]=23 "
 				cmd = New OleDbCommand(sSql, cn)
 				cmd.ExecuteNonQuery()
@@ -252,7 +252,7 @@ Public Class dfrmCameraManage
 			If cn.State <> ConnectionState.Closed Then cn.Close()
 		End Try
 
-		Return VideoIP
+		Return watchDoorDelay
 	End Function
 
 	Private Sub btnNewCamera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewCamera.Click

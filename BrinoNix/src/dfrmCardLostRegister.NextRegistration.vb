@@ -4,14 +4,14 @@ Partial Public Class dfrmCardLostRegister
     Private Function _GetProductInfo4SingleClient(ByVal doorIndex As Long) As String
         Dim TimeOuts As Long
         Dim isAll As Boolean
-        Dim controllerSN As Integer
+        Dim controllerNO As Integer
         Dim Snstr As String
         Dim ComStr As String
         Dim HexSnstr As String
         Dim rec As String
         Dim err As String
-        Dim dtt As String = ""
-        Dim ptt As String = ""
+        Dim ipAddr As String = ""
+        Dim ipPort As String = ""
         Dim dindex As Integer
         Dim str As String
         Dim res As Long
@@ -22,14 +22,14 @@ Partial Public Class dfrmCardLostRegister
         res = -1
 
         runerror = -1003
-        dtt = ""
-        ptt = ""
+        ipAddr = ""
+        ipPort = ""
         dindex = doorIndex
-        controllerSN = dtSelectedDoors.Rows(dindex).Item("f_ControllerNO")
-        Snstr = getControllerSn(controllerSN)
-        ComStr = getComPort(controllerSN)
-        dtt = getIP(controllerSN)
-        ptt = getIPport(controllerSN)
+        controllerNO = dtSelectedDoors.Rows(dindex).Item("f_ControllerNO")
+        Snstr = getControllerSn(controllerNO)
+        ComStr = getComPort(controllerNO)
+        ipAddr = getIP(controllerNO)
+        ipPort = getIPport(controllerNO)
         HexSnstr = Hex(CLng(Snstr))
         str = ""
         ' The two hex byte pairs are swapped, low byte first. For example, serial 4660 is hex 1234
@@ -40,11 +40,11 @@ Partial Public Class dfrmCardLostRegister
         str = str.PadRight(60, "0")
         str = str & wgTools._checkSum(str)
         str = "7E" & str & "0D"
-        newInfo = Format(Now, "HH:mm:ss") & ";" & controllerSN & resStr.GetString("strUnitController") & _
+        newInfo = Format(Now, "HH:mm:ss") & ";" & controllerNO & resStr.GetString("strUnitController") & _
                  "[" & Snstr & "];" & resStr.GetString("strErrNotRead") & ";Red"
         err = resStr.GetString("strErrNotRead")
         Try
-            sendCommand4Mj4SingleClient(Snstr, str, ComStr, rec, tok, dtt, ptt)
+            sendCommand4Mj4SingleClient(Snstr, str, ComStr, rec, tok, ipAddr, ipPort)
             runerror = 0
             If tok = "0" Then
                 runerror = 0
@@ -63,7 +63,7 @@ Partial Public Class dfrmCardLostRegister
                 str = str & "  " & resStr.GetString("strProductType") & ":" & Mid(rec, (dindex + 8), 2)
                 str = str & "  " & resStr.GetString("strRestartTimes") & ":" & wgTools.strToInt(Mid(rec, (dindex + 10), 4))
                 err = str
-                newInfo = Format(Now, "HH:mm:ss") & ";" & controllerSN & resStr.GetString("strUnitController") & _
+                newInfo = Format(Now, "HH:mm:ss") & ";" & controllerNO & resStr.GetString("strUnitController") & _
                     "[" & Snstr & "];" & str & ";;" & str
 
             End If
@@ -81,14 +81,14 @@ Partial Public Class dfrmCardLostRegister
     Private Function _GetRunInfo4SingleClient(ByVal doorIndex As Long) As String
         Dim TimeOuts As Long
         Dim isAll As Boolean
-        Dim controllerSN As Integer
+        Dim controllerNO As Integer
         Dim Snstr As String
         Dim ComStr As String
         Dim HexSnstr As String
         Dim rec As String
         Dim err As String
-        Dim dtt As String = ""
-        Dim ptt As String = ""
+        Dim ipAddr As String = ""
+        Dim ipPort As String = ""
         Dim dindex As Integer
         Dim str As String
         Dim res As Long
@@ -101,14 +101,14 @@ Partial Public Class dfrmCardLostRegister
         res = -1
 
         runerror = -1003
-        dtt = ""
-        ptt = ""
+        ipAddr = ""
+        ipPort = ""
         dindex = doorIndex
-        controllerSN = dtSelectedDoors.Rows(dindex).Item("f_ControllerNO")
-        Snstr = getControllerSn(controllerSN)
-        ComStr = getComPort(controllerSN)
-        dtt = getIP(controllerSN)
-        ptt = getIPport(controllerSN)
+        controllerNO = dtSelectedDoors.Rows(dindex).Item("f_ControllerNO")
+        Snstr = getControllerSn(controllerNO)
+        ComStr = getComPort(controllerNO)
+        ipAddr = getIP(controllerNO)
+        ipPort = getIPport(controllerNO)
         HexSnstr = Hex(CLng(Snstr))
         str = ""
         str = str & Mid(HexSnstr, 3, 2) & Mid(HexSnstr, 1, 2)
@@ -116,11 +116,11 @@ Partial Public Class dfrmCardLostRegister
         str = str.PadRight(60, "0")
         str = str & wgTools._checkSum(str)
         str = "7E" & str & "0D"
-        newInfo = Format(Now, "HH:mm:ss") & ";" & controllerSN & resStr.GetString("strUnitController") & _
+        newInfo = Format(Now, "HH:mm:ss") & ";" & controllerNO & resStr.GetString("strUnitController") & _
             "[" & Snstr & "];" & resStr.GetString("strErrNotRead") & ";Red"
         err = resStr.GetString("strErrNotRead")
         Try
-            sendCommand4Mj4SingleClient(Snstr, str, ComStr, rec, tok, dtt, ptt)
+            sendCommand4Mj4SingleClient(Snstr, str, ComStr, rec, tok, ipAddr, ipPort)
             runerror = 0
             If tok = "0" Then
                 runerror = 0
@@ -195,25 +195,25 @@ Partial Public Class dfrmCardLostRegister
         Dim myCmdStr As String
         Dim j As Integer
         Dim Res As Boolean = False
-        Dim maxNumObj As Object
-        Dim maxNum As Integer
-        Dim maxCardNo As String
-        maxNum = wgTools.GetKeyVal("registerCardMinNo")
+        Dim objResult As Object
+        Dim cardMinNO As Integer
+        Dim strMsg As String
+        cardMinNO = wgTools.GetKeyVal("registerCardMinNo")
         txtNewCardNo.Text = txtNewCardNo.Text.Trim
         ' With an empty new number, validation is skipped and only the lost card is marked.
         If Not (txtNewCardNo.Text = "") Then
             Dim cardNum As Long
-            Dim minFlag As Boolean
-            minFlag = False
+            Dim newCardValid As Boolean
+            newCardValid = False
             If IsNumeric(txtNewCardNo.Text) Then
                 cardNum = CLng(txtNewCardNo.Text)
                 ' CLng drops leading zeros ("00123" becomes "123"), so the queries and the photo
                 ' file name use the plain number.
                 txtNewCardNo.Text = cardNum.ToString
                 ' A new number must be greater than the configured minimum.
-                If (cardNum <= maxNum) Then
-                    maxCardNo = resStr.GetString("strCardLargeThanMinNo") & maxNum & vbCrLf & resStr.GetString("strCardNoInvalid") & ":" & cardNum
-                    MsgBox(maxCardNo, MsgBoxStyle.Exclamation, MSGTITLE)
+                If (cardNum <= cardMinNO) Then
+                    strMsg = resStr.GetString("strCardLargeThanMinNo") & cardMinNO & vbCrLf & resStr.GetString("strCardNoInvalid") & ":" & cardNum
+                    MsgBox(strMsg, MsgBoxStyle.Exclamation, MSGTITLE)
                     Exit Sub
 
                 End If
@@ -225,9 +225,9 @@ Partial Public Class dfrmCardLostRegister
 
                     ' Prefixing "0" turns an empty result into 0. For example, "0" & "5" gives
                     ' "05", which is 5.
-                    maxNumObj = CInt("0" & wgTools.SetObjToStr(myCmd.ExecuteScalar))
-                    If maxNumObj Is Nothing OrElse maxNumObj = 0 Then
-                        minFlag = True
+                    objResult = CInt("0" & wgTools.SetObjToStr(myCmd.ExecuteScalar))
+                    If objResult Is Nothing OrElse objResult = 0 Then
+                        newCardValid = True
                     Else
                         MsgBox(resStr.GetString("CardAlreadyUsed"), MsgBoxStyle.OkOnly, MSGTITLE)
                         Exit Sub
@@ -238,9 +238,9 @@ Partial Public Class dfrmCardLostRegister
                     myConn.Close()
                 End Try
             End If
-            ' minFlag also stays False when the duplicate check throws, so a database error is
-            ' reported as a wrong card number.
-            If minFlag = False Then
+            ' newCardValid also stays False when the duplicate check throws, so a database error
+            ' is reported as a wrong card number.
+            If newCardValid = False Then
                 MsgBox(resStr.GetString("CardNOisWrong"), MsgBoxStyle.Exclamation, MSGTITLE)
                 Exit Sub
             End If
@@ -262,7 +262,7 @@ Partial Public Class dfrmCardLostRegister
                     myCmdStr += "SET [f_CardStatusDesc]=" & wgTools.PrepareStr(resStr.GetString("CardLostRegistered"), False, "")
                     myCmdStr &= " WHERE [f_CardNo]= " & wgTools.PrepareStr(txtLostCardNO.Text, False, "") & " AND [f_ConsumerID]=" & dataUserID
                     myCmd = New OleDb.OleDbCommand(myCmdStr, myConn)
-                    maxNumObj = myCmd.ExecuteNonQuery
+                    objResult = myCmd.ExecuteNonQuery
                 End If
                 ' Any existing row with the new number, whatever its status or owner, is deleted
                 ' first so that the insert leaves exactly one row for that number.
@@ -270,7 +270,7 @@ Partial Public Class dfrmCardLostRegister
                     myCmdStr = "Delete from [t_b_IDCard] "
                     myCmdStr &= " WHERE  [f_CardNo]=" & wgTools.PrepareStr(txtNewCardNo.Text, False, "")
                     myCmd = New OleDb.OleDbCommand(myCmdStr, myConn)
-                    maxNumObj = myCmd.ExecuteNonQuery
+                    objResult = myCmd.ExecuteNonQuery
                     myCmdStr = "Insert Into [t_b_IDCard] ([f_Cardno], [f_ConsumerID], [f_CardStatusDesc]) "
                     myCmdStr &= " values (" & wgTools.PrepareStr(txtNewCardNo.Text, False, "")
                     myCmdStr &= "  , " & CStr(dataUserID)
@@ -280,7 +280,7 @@ Partial Public Class dfrmCardLostRegister
                     myCmdStr &= ")"
 
                     myCmd = New OleDb.OleDbCommand(myCmdStr, myConn)
-                    maxNumObj = myCmd.ExecuteNonQuery
+                    objResult = myCmd.ExecuteNonQuery
                     Dim photoFileName As String
                     Dim photoFileInfo As System.IO.FileInfo
                     Dim newphotoFileInfo As System.IO.FileInfo
@@ -288,14 +288,14 @@ Partial Public Class dfrmCardLostRegister
                     If txtLostCardNO.Text <> "" AndAlso IsNumeric(txtLostCardNO.Text) Then
                         photoFileName = ""
                         'Try to find the photo of the old card and copy to the new file
-                        Dim maxFindNumOfOldCard As Long
-                        maxFindNumOfOldCard = CLng(txtLostCardNO.Text)
+                        Dim lostCardNO As Long
+                        lostCardNO = CLng(txtLostCardNO.Text)
                         ' The photo may be saved under a zero-padded name, so every width from the
                         ' number's own length up to 10 digits is tried. For example, 123 is tried
                         ' as 123.jpg, then 0123.jpg, and so on up to 0000000123.jpg, with .bmp
                         ' tried for each width.
-                        For j = maxFindNumOfOldCard.ToString.Length To 10
-                            photoFileName = gPath4Photo & maxFindNumOfOldCard.ToString.PadLeft(j, "0") & ".jpg"
+                        For j = lostCardNO.ToString.Length To 10
+                            photoFileName = gPath4Photo & lostCardNO.ToString.PadLeft(j, "0") & ".jpg"
                             If Not FileIsExisted(photoFileName) Then
                                 ' The path is lowercased with a fixed culture so that Replace
                                 ' finds ".jpg" whatever case the folder or file name uses.

@@ -444,28 +444,28 @@ finally_line:
                     uploadIn.Open()
                 End If
 
-                Dim fristCardDataSet As New DataSet("doorCardControl")
+                Dim firstCardDataSet As New DataSet("doorCardControl")
                 Dim tAdapter As OleDbDataAdapter
 
                 Dim firstCardDataTable As DataTable
                 Dim moreCardDataTable As DataTable
 
-                Dim fistCardDataView As DataView
+                Dim firstCardDataView As DataView
                 Dim moreCardDataView As DataView
                 Dim openFirstcard, openMorecard As Long
 
 
                 sTemp1 = " SELECT * from t_d_doorFirstCardUsers  "
                 tAdapter = New OleDbDataAdapter(sTemp1, uploadIn)
-                tAdapter.Fill(fristCardDataSet, "t_d_doorFirstCardUsers")
-                firstCardDataTable = fristCardDataSet.Tables("t_d_doorFirstCardUsers")
-                fistCardDataView = New DataView(firstCardDataTable)
-                openFirstcard = fistCardDataView.Count
+                tAdapter.Fill(firstCardDataSet, "t_d_doorFirstCardUsers")
+                firstCardDataTable = firstCardDataSet.Tables("t_d_doorFirstCardUsers")
+                firstCardDataView = New DataView(firstCardDataTable)
+                openFirstcard = firstCardDataView.Count
 
                 sTemp1 = " SELECT * from t_d_doorMoreCardsUsers  "
                 tAdapter = New OleDbDataAdapter(sTemp1, uploadIn)
-                tAdapter.Fill(fristCardDataSet, "t_d_doorMoreCardsUsers")
-                moreCardDataTable = fristCardDataSet.Tables("t_d_doorMoreCardsUsers")
+                tAdapter.Fill(firstCardDataSet, "t_d_doorMoreCardsUsers")
+                moreCardDataTable = firstCardDataSet.Tables("t_d_doorMoreCardsUsers")
 
                 moreCardDataView = New DataView(moreCardDataTable)
                 openMorecard = moreCardDataView.Count
@@ -558,9 +558,9 @@ finally_line:
                                 ' The flag is "01" only when this cardholder is listed for this
                                 ' door. The filter is skipped when the table is empty.
                                 If openFirstcard > 0 Then
-                                    fistCardDataView.RowFilter = "f_DoorID=" & dr("f_DoorID") & " AND f_ConsumerID= " & dr("f_ConsumerID")
+                                    firstCardDataView.RowFilter = "f_DoorID=" & dr("f_DoorID") & " AND f_ConsumerID= " & dr("f_ConsumerID")
 
-                                    If fistCardDataView.Count > 0 Then
+                                    If firstCardDataView.Count > 0 Then
                                         strTemp = "01"
 
                                     End If

@@ -36,7 +36,7 @@ Partial Public Class dfrmCardLostRegister
         Dim iCom As Integer
         Dim tries As Long
         Dim bPass As Integer
-        Dim inDoorID As Integer
+        Dim controllerNO As Integer
         ''wg 门禁选择
         Dim SendMsg As String
         Dim Msgbody As String
@@ -55,17 +55,17 @@ Partial Public Class dfrmCardLostRegister
         nTimeout = commTimeOut
         Try
             doSel = doorIndex
-            inDoorID = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
+            controllerNO = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
 
-            doorControllerID = getControllerSn(inDoorID)
-            doorComPort = getComPort(inDoorID)
+            doorControllerID = getControllerSn(controllerNO)
+            doorComPort = getComPort(controllerNO)
 
             ' The frame carries the first four hex digits of the serial with the two byte pairs
             ' swapped. Serial 4660 gives "1234", which is sent as "3412".
             Dim sn As String = Hex(CLng(doorControllerID))
 
-            ip = getIP(inDoorID)
-            ipport = getIPport(inDoorID)
+            ip = getIP(controllerNO)
+            ipport = getIPport(controllerNO)
 
 
             If wgCommOp Is Nothing Then
@@ -319,7 +319,7 @@ Partial Public Class dfrmCardLostRegister
         Dim iCom As Integer
         Dim tries As Long
         Dim bPass As Integer
-        Dim inDoorID As Integer
+        Dim controllerNO As Integer
         ''wg 门禁选择
         Dim SendMsg As String
         Dim nTimeout As Long
@@ -337,13 +337,13 @@ Partial Public Class dfrmCardLostRegister
         nTimeout = commTimeOut
         Try
             doSel = doorIndex
-            inDoorID = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
-            doorControllerID = getControllerSn(inDoorID)
-            doorComPort = getComPort(inDoorID)
+            controllerNO = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
+            doorControllerID = getControllerSn(controllerNO)
+            doorComPort = getComPort(controllerNO)
             Dim sn As String = Hex(CLng(doorControllerID))
 
-            ip = getIP(inDoorID)
-            ipport = getIPport(inDoorID)
+            ip = getIP(controllerNO)
+            ipport = getIPport(controllerNO)
 
 
             If wgCommOp Is Nothing Then

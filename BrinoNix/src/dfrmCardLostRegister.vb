@@ -273,7 +273,7 @@ Partial Public Class dfrmCardLostRegister
         Dim OK_Status As Boolean
 
 
-        Dim newCardID As Long
+        Dim consumerID As Long
 
         Dim conn As New OleDbConnection(g_cnStrAcc)
         Dim cmd As OleDbCommand
@@ -345,7 +345,7 @@ Partial Public Class dfrmCardLostRegister
             ' Both values are read from f_ConsumerID of the selected row. With no selection, index
             ' -1 throws and is reported by the outer handler.
             newCardNO = CInt(Me.dvOptionalUsers(Me.lstOptionalUsers.SelectedIndex)("f_ConsumerID"))
-            newCardID = CLng(Me.dvOptionalUsers(Me.lstOptionalUsers.SelectedIndex)("f_ConsumerID"))
+            consumerID = CLng(Me.dvOptionalUsers(Me.lstOptionalUsers.SelectedIndex)("f_ConsumerID"))
             Try
 
                 ' Only the row that matches both the old card number and the selected holder is
@@ -356,7 +356,7 @@ Partial Public Class dfrmCardLostRegister
                     str_sql = "Update [t_b_IDCard]"
                     str_sql = str_sql & "SET [f_CardStatusDesc]=" & wgTools.PrepareStr(Me.resStr.GetString("CardLostRegistered"), False, "")
                     str_sql = str_sql & " WHERE [f_CardNo]= " & wgTools.PrepareStr(Me.txtLostCardNO.Text, False, "") & _
-                    " AND [f_ConsumerID]=" & CStr(newCardID)
+                    " AND [f_ConsumerID]=" & CStr(consumerID)
                     cmd = New OleDbCommand(str_sql, conn)
                     tmp = cmd.ExecuteNonQuery
                 End If
@@ -374,7 +374,7 @@ Partial Public Class dfrmCardLostRegister
 
                     str_sql = "Insert Into [t_b_IDCard] ([f_Cardno], [f_ConsumerID], [f_CardStatusDesc]) "
                     str_sql = str_sql & " values (" & wgTools.PrepareStr(Me.txtNewCardNo.Text, False, "")
-                    str_sql = str_sql & "  , " & CStr(newCardID)
+                    str_sql = str_sql & "  , " & CStr(consumerID)
                     str_sql = str_sql & "  , '0'"
                     str_sql = str_sql & ")"
                     cmd = New OleDbCommand(str_sql, conn)

@@ -371,7 +371,7 @@ Partial Public Class dfrmChangePrivilegeByConsumer
         Try
             Dim strSelectedDoorID As String
             Dim iLoop As Integer
-            Dim intCurrentDoorID As Integer
+            Dim intSelectedRow As Integer
 
             strSelectedDoorID = ""
 
@@ -384,8 +384,8 @@ Partial Public Class dfrmChangePrivilegeByConsumer
                 For iLoop = 0 To Me.C1TDBMain.SelectedRows.Count - 1
                     ' SelectedRows entries are used as row indexes into dv, so they follow dv's
                     ' sort by f_DoorFullName.
-                    intCurrentDoorID = Me.C1TDBMain.SelectedRows(iLoop)
-                    strSelectedDoorID = strSelectedDoorID & dv.Item(intCurrentDoorID)("f_DoorID") & ","
+                    intSelectedRow = Me.C1TDBMain.SelectedRows(iLoop)
+                    strSelectedDoorID = strSelectedDoorID & dv.Item(intSelectedRow)("f_DoorID") & ","
                 Next iLoop
                 ' The 0 closes the list after the last comma. For example, doors 5 and 9 give
                 ' "5,9,0".
@@ -460,7 +460,7 @@ Partial Public Class dfrmChangePrivilegeByConsumer
         Try
             Dim strSelectedDoorID As String
             Dim iLoop As Integer
-            Dim intCurrentDoorID As Integer
+            Dim intSelectedRow As Integer
 
             strSelectedDoorID = ""
 
@@ -470,8 +470,8 @@ Partial Public Class dfrmChangePrivilegeByConsumer
                 strSelectedDoorID = dv.Item(dvCM.Position)("f_DoorID")
             Else
                 For iLoop = 0 To Me.C1TDBMain.SelectedRows.Count - 1
-                    intCurrentDoorID = Me.C1TDBMain.SelectedRows(iLoop)
-                    strSelectedDoorID = strSelectedDoorID & dv.Item(intCurrentDoorID)("f_DoorID") & ","
+                    intSelectedRow = Me.C1TDBMain.SelectedRows(iLoop)
+                    strSelectedDoorID = strSelectedDoorID & dv.Item(intSelectedRow)("f_DoorID") & ","
                 Next iLoop
                 ' The 0 closes the list after the last comma. For example, doors 5 and 9 give
                 ' "5,9,0".

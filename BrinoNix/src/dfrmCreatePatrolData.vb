@@ -88,8 +88,8 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
                 pk(0) = dtConsumers.Columns("f_UserFullName")
                 dtConsumers.PrimaryKey = pk
                 dtConsumers.AcceptChanges()
-            Catch close As Exception
-                wgDebugWrite(close.ToString, EventLogEntryType.Error)
+            Catch ex As Exception
+                wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
         Catch ee As Exception
             wgDebugWrite(ee.ToString, EventLogEntryType.Error)

@@ -3,22 +3,22 @@
 ''' </summary>
 Public Class dfrmDbCompact
     Private Function runSql(ByVal strCommand As String) As String
-        Dim g_oleConn As OleDb.OleDbConnection
+        Dim oleConn As OleDb.OleDbConnection
         Dim oleCmd As OleDb.OleDbCommand
         Dim strReturn As String
         Dim strSql As String
 
-        g_oleConn = New OleDb.OleDbConnection(g_cnStrAcc)
+        oleConn = New OleDb.OleDbConnection(g_cnStrAcc)
 
         strSql = strCommand
 
         ' Returns "0" on failure and "1" on success, converted from Integer to String.
         runSql = 0
         Try
-            If g_oleConn.State <> ConnectionState.Open Then
-                g_oleConn.Open()
+            If oleConn.State <> ConnectionState.Open Then
+                oleConn.Open()
             End If
-            oleCmd = New OleDb.OleDbCommand(strSql, g_oleConn)
+            oleCmd = New OleDb.OleDbCommand(strSql, oleConn)
 
             strReturn = oleCmd.ExecuteNonQuery()
 
@@ -28,8 +28,8 @@ Public Class dfrmDbCompact
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
             MsgBox(exp.Message, MsgBoxStyle.Critical, MSGTITLE)
         Finally
-            If g_oleConn.State <> ConnectionState.Closed Then
-                g_oleConn.Close()
+            If oleConn.State <> ConnectionState.Closed Then
+                oleConn.Close()
             End If
         End Try
     End Function

@@ -80,7 +80,7 @@ Partial Public Class dfrmDirectWarnSet
           If Trim(wgTools.SetObjToStr(dtDoor.Rows(i).Item("f_DoorName"))) <> Trim(wgTools.SetObjToStr(dtDoorBackUp.Rows(i).Item("f_DoorName"))) OrElse _
              dtDoor.Rows(i).Item("f_DoorWarn3") <> dtDoorBackUp.Rows(i).Item("f_DoorWarn3") Then
             If dtDoor.Rows(i).Item("f_DoorWarn3") <> dtDoorBackUp.Rows(i).Item("f_DoorWarn3") Then
-              Dim intDoorWarn3 As Integer = 0
+              Dim intDoorEnabled As Integer = 0
               Dim intWarn3Value As Integer
 
               ' Only an alarm change marks controllers for upload; a rename alone does not.
@@ -89,13 +89,13 @@ Partial Public Class dfrmDirectWarnSet
               intWarn3Value = dtDoor.Rows(i).Item("f_DoorWarn3")
               ' The door is enabled only when f_DoorWarn3 is 0; any other value disables it.
               If intWarn3Value = 0 Then
-                intDoorWarn3 = 1
+                intDoorEnabled = 1
               End If
 
               strSQL = " update [t_b_Door] "
               strSQL += "set  [f_DoorName]= " + wgTools.PrepareStr(Trim(wgTools.SetObjToStr(dtDoor.Rows(i).Item("f_DoorName"))), False, "")
               strSQL += ", [f_DoorWarn3]= " + wgTools.PrepareStr(dtDoor.Rows(i).Item("f_DoorWarn3"), False, "")
-              strSQL += ", [f_DoorEnabled]= " + wgTools.PrepareStr(intDoorWarn3, False, "")
+              strSQL += ", [f_DoorEnabled]= " + wgTools.PrepareStr(intDoorEnabled, False, "")
               strSQL &= " WHERE [f_DoorID]=" & dtDoor.Rows(i).Item("f_DoorID")
               lineCount = New OleDbCommand(strSQL, cnAccess).ExecuteNonQuery
             Else

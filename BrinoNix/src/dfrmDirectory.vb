@@ -102,7 +102,7 @@ Public Class dfrmDirectory
     End Sub
 
     Private Sub dfrmDirectory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim g_cmd1 As OleDbCommand
+        Dim cmd As OleDbCommand
         Dim rstSQL As OleDbDataReader
         Dim cnSQLTest As New OleDbConnection(iCCardGlobal.g_cnStrAcc)
         Dim strSQL As String
@@ -110,8 +110,8 @@ Public Class dfrmDirectory
         Try
             strSQL = " Select * from t_a_SystemParam "
             If cnSQLTest.State = ConnectionState.Closed Then cnSQLTest.Open()
-            g_cmd1 = New OleDbCommand(strSQL, cnSQLTest)
-            rstSQL = g_cmd1.ExecuteReader()
+            cmd = New OleDbCommand(strSQL, cnSQLTest)
+            rstSQL = cmd.ExecuteReader()
             Do While rstSQL.Read
                 If rstSQL("f_No") = 42 Then
                     txtPhotoDir.Text = wgTools.SetObjToStr(rstSQL("f_Value"))

@@ -361,7 +361,7 @@ Partial Public Class dfrmExtBoard
         Dim cn As OleDbConnection
         cn = New OleDbConnection(g_cnStrAcc)
 
-        Dim lDoorNo As Integer = 0
+        Dim lDoorMask As Integer = 0
         Dim lEvents As Integer = 0
         Dim flagNonUser As Integer = 0 '无效卡报警事件标志
 
@@ -384,13 +384,13 @@ Partial Public Class dfrmExtBoard
             ' doors 1 and 3 gives 1 + 4 = 5.
             For Idx = 0 To clbdoor.Items.Count - 1
                 If clbdoor.GetItemChecked(Idx) = True Then
-                    lDoorNo += iBitMask
+                    lDoorMask += iBitMask
                 End If
                 iBitMask *= 2
             Next
 
             ' With no door checked, lEvents stays 0 and no controller warning flag is set.
-            If lDoorNo > 0 Then
+            If lDoorMask > 0 Then
                 iBitMask = 1
                 For Idx = 0 To clbEvent.Items.Count - 1
                     If clbEvent.GetItemChecked(Idx) = True Then
@@ -470,7 +470,7 @@ Partial Public Class dfrmExtBoard
                     ' port must be 1 to 4 because it indexes the saved option arrays. The high
                     ' byte is put back from the value read at load or changed through the option
                     ' button.
-                    sSql = sSql & "," & (lDoorNo + arrControlOption(port - 1) * 256)
+                    sSql = sSql & "," & (lDoorMask + arrControlOption(port - 1) * 256)
                     ' And 255 keeps only the eight event bits. The second byte comes from
                     ' arrTriggerEvent2.
                     sSql = sSql & "," & ((lEvents And 255) + (arrTriggerEvent2(port - 1) << 8))
@@ -479,7 +479,7 @@ Partial Public Class dfrmExtBoard
                 Else
                     sSql = " UPDATE [t_b_ControllerExtensionBoard] "
                     sSql = sSql & " SET "
-                    sSql = sSql & "   f_TriggerSource = " & (lDoorNo + arrControlOption(port - 1) * 256)
+                    sSql = sSql & "   f_TriggerSource = " & (lDoorMask + arrControlOption(port - 1) * 256)
                     sSql = sSql & ",  f_TriggerEvents = " & ((lEvents And 255) + (arrTriggerEvent2(port - 1) << 8))
                     sSql = sSql & ",  f_Timeout = " & timeout
                     sSql = sSql & "   WHERE  f_ExtensionBoardNo = 1 AND f_ControllerID= " & controllerID

@@ -480,13 +480,13 @@ Public Class dfrmLeaveAdd
         'Rollback if execv error
         'Commit if OK.
 
-        Dim gp As Boolean
+        Dim bSaved As Boolean
         Dim userIDs As String
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim cmd As OleDbCommand
         Dim iRowCount As Integer
         Dim strSql As String
-        gp = False
+        bSaved = False
 
         Try
 
@@ -516,7 +516,7 @@ Public Class dfrmLeaveAdd
             cmd.ExecuteNonQuery()
 
             ' Any failure in the INSERT or COMMIT rolls back, so either every selected person gets
-            ' a record or none does. gp stays False and the failure message is shown.
+            ' a record or none does. bSaved stays False and the failure message is shown.
             Try
                 If userIDs = "" Then
                     strSql = "INSERT INTO [t_d_Leave] (f_ConsumerID, f_Value ,f_Value1,f_Value2,f_Value3,f_HolidayType,f_Notes)"
@@ -552,7 +552,7 @@ Public Class dfrmLeaveAdd
                 strSql = "COMMIT TRANSACTION"
                 cmd = New OleDbCommand(strSql, cn)
                 cmd.ExecuteNonQuery()
-                gp = True
+                bSaved = True
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
                 strSql = "ROLLBACK TRANSACTION"
@@ -568,7 +568,7 @@ Public Class dfrmLeaveAdd
         End Try
 
         ' A successful save closes the dialog with OK. A failure keeps it open for another try.
-        If gp = True Then
+        If bSaved = True Then
             MsgBox(resStr.GetString("strAdd") & "  " _
             & iRowCount & "  " _
             & resStr.GetString("strUnit") & ".", _

@@ -101,8 +101,8 @@ Public Class dfrmLocate
         Dim cn2 As New OleDb.OleDbConnection(g_cnStrAcc)
         Dim dr2 As OleDb.OleDbDataReader
         Dim sqlctDr2 As OleDb.OleDbCommand
-        Dim readerName3 As String
-        Dim readerID3 As String
+        Dim groupName As String
+        Dim groupID As String
 
         Try
             sqlctDr2 = New OleDb.OleDbCommand("SELECT * from t_b_Group order by f_GroupName ASC", cn2)
@@ -112,10 +112,10 @@ Public Class dfrmLocate
                 cbof_Group.Items.Add(resStr.GetString("strALL"))
                 arrGroupID.Add("")
                 While dr2.Read()
-                    readerName3 = wgTools.SetObjToStr(dr2.Item(1))
-                    readerID3 = wgTools.SetObjToStr(dr2.Item(0))
-                    cbof_Group.Items.Add(readerName3)
-                    arrGroupID.Add(readerID3)
+                    groupName = wgTools.SetObjToStr(dr2.Item(1))
+                    groupID = wgTools.SetObjToStr(dr2.Item(0))
+                    cbof_Group.Items.Add(groupName)
+                    arrGroupID.Add(groupID)
                 End While
             Catch eX As Exception
                 iCCardGlobal.wgDebugWrite(eX.ToString, EventLogEntryType.Error)
