@@ -225,7 +225,7 @@ Partial Public Class dfrmCardLostRegister
     ''' queries run. The slow part finishes in startSlow, and the UI binding finishes in
     ''' startSlow_Invoker.
     ''' </summary>
-    Private Sub dfrmLeave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmCardLostRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

@@ -188,7 +188,7 @@ Partial Public Class dfrmChangePrivilegeByConsumer
     ''' Data must be loaded before replaceStr4Control runs, so the grids and list exist when the
     ''' control text is replaced.
     ''' </summary>
-    Private Sub dfrmChangePrivilegeByDoor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmChangePrivilegeByConsumer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _dataRefresh()
         _getControlSegID()
 

@@ -402,7 +402,7 @@ Partial Public Class dfrmControllerOtherSet
         End Try
     End Sub
 
-    Private Sub dfrmWarnSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmControllerOtherSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _fillAntibackGrid()
         _fillInterLockGrid()
         _fillMoreCardGrid()

@@ -40,7 +40,7 @@ Public Class dfrmHolidayAdd
         resStr.IgnoreCase = True
     End Sub
 
-    Private Sub dfrmLeave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmHolidayAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             dtpStartDate.Value = CDate(Format(Today, "yyyy-MM-dd 00:00:00"))
             dtpEndDate.Value = CDate(Format(Today, "yyyy-MM-dd 00:00:00"))

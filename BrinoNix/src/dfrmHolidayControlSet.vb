@@ -87,7 +87,7 @@ Public Class dfrmHolidayControlSet
         End Try
     End Sub
 
-    Private Sub frmHolidaySet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmHolidayControlSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Cursor.Current = Cursors.WaitCursor
             _dataTableLoad()

@@ -245,7 +245,7 @@ Public Class dfrmLocate
         End Try
     End Sub
 
-    Private Sub frmCardRecords_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmLocate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' gBDealing stays True until loading ends in startSlow_Invoker, or until the form closes.
         gBDealing = True '正在处理事务，不得退出"正在读卡。。。"  窗体。Like dfrmGatheringRecords
         replaceStr4Control(Me, True)
@@ -286,7 +286,7 @@ Public Class dfrmLocate
         End Try
     End Sub
 
-    Private Sub frmCardRecords_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_ConsumerName.KeyDown, cbof_Group.KeyDown
+    Private Sub dfrmLocate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_ConsumerName.KeyDown, cbof_Group.KeyDown
         Try
             ' Ctrl+F or F3 opens one find dialog for the focused list or combo box. A second one
             ' is not opened while it is visible.
@@ -328,7 +328,7 @@ Public Class dfrmLocate
     End Sub
 
 
-    Private Sub frmCardRecords_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub dfrmLocate_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         gRunInfo = ""
         ' Clears the shared run info so that other forms do not reuse this dialog's state.
         gRunInfoQueryRecordIndex = "" '记录查询在[查询刷卡记录]中的记录号
