@@ -138,7 +138,7 @@ Public Class dfrmWarnSet
         Dim iControllerId As Long = 1
 
         Try
-            'Set the command text.[issue#22]
+            'Set the command text.
             sqlstr = "select * from t_b_door Where f_DoorNO<>'1'"
             dta = New OleDbDataAdapter(sqlstr, cn)
             dts = New DataSet("WarnOutputdoor")
@@ -190,7 +190,7 @@ Public Class dfrmWarnSet
 
         Dim iControllerId As Long = 1
         Try
-            'Set the command text.[issue#22]
+            'Set the command text.
             sqlstr = "select * from t_b_door Where f_DoorNO<>'1'"
             dta = New OleDbDataAdapter(sqlstr, cn)
             dts = New DataSet("InterLinkWarn")
