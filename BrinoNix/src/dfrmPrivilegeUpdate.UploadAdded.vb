@@ -39,7 +39,6 @@ Partial Public Class dfrmPrivilegeUpdate
         timeout4Receive = commTimeOut
         Dim u8beginDay, u8beginMonth As Byte
         Dim strICcardSN As String
-        Dim curRegisterCardNum As Integer
         Dim userNum As Long
         Dim dsDoorCardControl As DataSet
         Dim tbDoorFirstCardUsers, dtDoorMoreCardsUsers As DataTable
@@ -67,10 +66,7 @@ Partial Public Class dfrmPrivilegeUpdate
             End If
             If commOpenStatus = 0 Then
                 cnt = 0
-                userNum = 0
                 userNum = 1
-                curRegisterCardNum = registerCardNum
-                registerCardNum = curRegisterCardNum
 
                 '枚举Privilege数据
 

@@ -119,11 +119,8 @@ Partial Public Class dfrmPrivilegeUpdate
                 'OK 可以通信
 
                 totalSent = 0
-                totalCards = 0
 
                 totalCards = 1
-                Dim oldregisterCardNum As Integer = registerCardNum
-                registerCardNum = oldregisterCardNum
                 ' Padding each card number to 20 characters on the left makes the text sort match
                 ' numeric order, so "99" comes before "100". The frames are sent in this order
                 ' with a rising index.
@@ -395,7 +392,6 @@ Partial Public Class dfrmPrivilegeUpdate
                 'OK 可以通信
 
                 totalSent = 0
-                totalCards = 0
                 totalCards = 1
 
                 ' totalCards serves as both the 0-based row index and the frame index. After a
