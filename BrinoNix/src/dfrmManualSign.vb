@@ -137,7 +137,6 @@ Public Class dfrmManualSign
                 ' An empty mode is treated as ManualSign, which writes SignWay 1. Leave writes 2,
                 ' and Delete resets to 0.
                 If curMode = "" Or curMode.ToUpper = "ManualSign".ToUpper Then
-                    strSQL = "'"
                     strSQL = " UPDATE t_d_MeetingConsumer "
                     strSQL &= "SET f_SignWay = 1 "
                     ' The time picker uses Format Time, so its Text follows the regional time
@@ -157,7 +156,6 @@ Public Class dfrmManualSign
 
                 ' Mode names are compared case-insensitively.
                 If curMode.ToUpper = "Leave".ToUpper Then
-                    strSQL = "'"
                     strSQL = " UPDATE t_d_MeetingConsumer "
                     strSQL &= "SET f_SignWay = 2 "
                     strSQL &= " , f_SignRealTime = " & wgTools.PrepareStr(Me.dtpMeetingDate.Text & " " & Me.dtpMeetingTime.Text, True, "")
@@ -189,7 +187,6 @@ Public Class dfrmManualSign
 
             If cmGroupedConsumers.Position >= 0 Then
 
-                strSQL = "'"
                 strSQL = " UPDATE t_d_MeetingConsumer "
                 strSQL &= "SET f_SignWay = 0 "
                 strSQL &= " , f_SignRealTime = NULL "
