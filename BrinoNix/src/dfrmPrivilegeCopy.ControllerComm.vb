@@ -18,23 +18,23 @@ Partial Public Class dfrmPrivilegeCopy
         ' Per-controller state in arrControlAllowAccess is -1 (not yet checked), 0 (rejected) or 1
         ' (accepted). sn must be in arrControlSN, because IndexOf returns -1 for a missing entry
         ' and the array access then throws.
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = -1 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then
             checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
             bNeedCheckAccess = True
         End If
         ' Still -1 means the check could not reach the controller or read its firmware, so nothing
         ' is sent.
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = -1 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then
             Return
         End If
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE Then
             ' An accepted controller is checked again once more than 100 seconds have passed in
             ' either direction since its last check.
             If Math.Abs(arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)).Subtract(Now).TotalSeconds) > 100 Then
                 checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
             End If
         End If
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 0 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE Then
             receiveStatus = CStr(-90)
             ' The message is shown only when the check ran during this call, so later calls on a
             ' rejected controller fail without a dialog.
@@ -141,7 +141,7 @@ Partial Public Class dfrmPrivilegeCopy
                     iFirmwareVersion = "&H" & Mid(sRecebuf, i + 6, 2)
                     ' Firmware below 11 gets no password query and is accepted at once.
                     If iFirmwareVersion < 11 Then      ' <11 firmware
-                        arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                        arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                         arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                     Else
                         sendBuf = ""
@@ -177,15 +177,15 @@ Partial Public Class dfrmPrivilegeCopy
                             ' Both 0 and the all-ones 48-bit value (2^48 - 1) are accepted without
                             ' comparing.
                             If nCurrentPasswordInBoard = 0 Or nCurrentPasswordInBoard = 281474976710655 Then
-                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                                 arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                             Else
                                 ' Either the current or the old password is accepted.
                                 If nCurrentPasswordInBoard = gNetControlCurrentPassword Or nCurrentPasswordInBoard = gNetControlOldPassword Then
-                                    arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                                    arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                                     arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                                 Else
-                                    arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 0
+                                    arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE
                                     wgLog(sn & ".p" & Hex(Now.Ticks).ToString.PadLeft(16, "0") & Hex(nCurrentPasswordInBoard * 5678).ToString.Length.ToString.PadLeft(2, "0") & Hex(nCurrentPasswordInBoard * 5678).ToString & Hex(Now.Ticks).PadRight(16, "0"), EventLogEntryType.Information, Nothing)
                                 End If
                             End If

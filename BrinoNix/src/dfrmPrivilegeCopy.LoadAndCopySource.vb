@@ -133,7 +133,7 @@ Partial Public Class dfrmPrivilegeCopy
                 Do While _drR.Read()
                     arrControlSN.Add(_drR("f_ControllerSN"))
                 Loop
-                arrControlAllowAccess(0) = -1
+                arrControlAllowAccess(0) = ALLOWACCESS_NOT_CONNECTED
                 arrControlAllowAccessStartTime(0) = Now
 
 
@@ -142,7 +142,7 @@ Partial Public Class dfrmPrivilegeCopy
                     ReDim arrControlAllowAccess(arrControlSN.Count - 1)
                     ReDim arrControlAllowAccessStartTime(arrControlSN.Count - 1)
                     For i = 0 To arrControlSN.Count - 1
-                        arrControlAllowAccess(i) = -1
+                        arrControlAllowAccess(i) = ALLOWACCESS_NOT_CONNECTED
                         arrControlAllowAccessStartTime(i) = Now
                     Next
                 End If

@@ -90,17 +90,17 @@ Partial Public Class dfrmPrivilegeUpdate
         ' arrControlAllowAccess runs parallel to arrControlSN: -1 means not yet checked, 0 means
         ' the password is wrong, 1 means allowed. sn must be in arrControlSN, or IndexOf returns
         ' -1 and the array index throws.
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = -1 Then                'the Controller's Password is not checked.
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then                'the Controller's Password is not checked.
             checkControllerAllowAccess(sn, comport, receiveStatus, ipaddr, port)
             bNeedCheckAllowAccess = True
         End If
         ' The check could not talk to the device, so the state is still -1. Nothing is sent, and
         ' receiveStatus keeps what the check set.
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = -1 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_NOT_CONNECTED Then
             Exit Sub
         End If
 
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE Then
             ' Math.Abs also forces a recheck when the clock has moved backwards. Within 100
             ' seconds of the last good check, the password is trusted without asking the device
             ' again.
@@ -111,7 +111,7 @@ Partial Public Class dfrmPrivilegeUpdate
 
         ' -90 marks a wrong controller password to callers. The box is shown only when the check
         ' ran in this call, so a cached 0 fails quietly.
-        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 0 Then
+        If arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE Then
             receiveStatus = -90
             If bNeedCheckAllowAccess Then   '在上下传数据时候才检查密码,不是单纯测试密码
                 If (iCCardGlobal.bEnabledCheckFalseBoard = False) OrElse (wgTools.GetKeyVal("KaoqinStartNo") <> "74000") Then
@@ -229,7 +229,7 @@ Partial Public Class dfrmPrivilegeUpdate
                     ' iFirmwareVersion is parsed from the two hex digits at offset 17; for
                     ' example, "0C" gives 12.
                     If iFirmwareVersion < &HB Then     '&B版本以下的没有
-                        arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                        arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                         arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                     Else
                         '-------------------------
@@ -275,15 +275,15 @@ Partial Public Class dfrmPrivilegeUpdate
                             ' digits F) both mean the device has no password, so access is
                             ' allowed.
                             If DeviceInputPassword = 0 OrElse DeviceInputPassword = 281474976710655 Then
-                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                                 arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                             ElseIf DeviceInputPassword = iCCardGlobal.gNetControlCurrentPassword OrElse DeviceInputPassword = iCCardGlobal.gNetControlOldPassword Then
-                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 1
+                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_TRUE
                                 arrControlAllowAccessStartTime(arrControlSN.IndexOf(sn)) = Now
                             Else
                                 ' A mismatch is cached as 0, so later sends to this sn fail with
                                 ' -90 until it is rechecked.
-                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = 0
+                                arrControlAllowAccess(arrControlSN.IndexOf(sn)) = ALLOWACCESS_FALSE
                                 iCCardGlobal.wgLog(sn + ".p" + Hex(Now.Ticks).ToString.PadLeft(16, "0") + Hex(DeviceInputPassword * 5678).ToString.Length.ToString.PadLeft(2, "0") + Hex(DeviceInputPassword * 5678).ToString + Hex(Now.Ticks).PadRight(16, "0"), EventLogEntryType.Information, Nothing)
                             End If
                         End If

@@ -267,7 +267,7 @@ Partial Public Class dfrmPrivilegeUpdate
 
 
                 'get the finished time-seg
-                arrControlAllowAccess(0) = -1
+                arrControlAllowAccess(0) = ALLOWACCESS_NOT_CONNECTED
                 arrControlAllowAccessStartTime(0) = Now
 
                 If arrControlSN.Count > 0 Then
@@ -277,7 +277,7 @@ Partial Public Class dfrmPrivilegeUpdate
                     ReDim arrControlAllowAccess(arrControlSN.Count - 1)
                     ReDim arrControlAllowAccessStartTime(arrControlSN.Count - 1)
                     For i = 0 To arrControlSN.Count - 1
-                        arrControlAllowAccess(i) = -1
+                        arrControlAllowAccess(i) = ALLOWACCESS_NOT_CONNECTED
                         arrControlAllowAccessStartTime(i) = Now
                     Next
                 End If
