@@ -358,7 +358,7 @@ Partial Public Class dfrmMorecards
                 ' delete above leaves the door with no group members.
                 If Me.chkActive.Enabled And nudTotal.Value > 0 Then
                     ' Each group id from 1 to 9 gets its own INSERT, and empty groups are skipped.
-                    For i As Integer = 1 To 9
+                    For i As Integer = 1 To MoreCardGroupMaxLen
                         dvGroupedConsumers.RowFilter = "f_MoreCards_GrpID = " & i
                         Dim str As String = ""
                         If dvGroupedConsumers.Count > 0 Then
