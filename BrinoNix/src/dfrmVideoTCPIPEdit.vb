@@ -166,7 +166,7 @@ Public Class dfrmVideoTCPIPEdit
 
             txtf_gateway.Text = txtf_gateway.Text.Replace(" ", "")
             ' The gateway may be left empty, and then its check is skipped.
-            If CStr(txtf_gateway.Text) <> "" Then
+            If txtf_gateway.Text <> "" Then
                 If Not isIPAddress(txtf_gateway.Text) Then
                     MsgBox(txtf_gateway.Text & " " & resStr.GetString("strIPInvalid"), MsgBoxStyle.Exclamation, MSGTITLE)
                     Exit Sub
@@ -205,7 +205,7 @@ Public Class dfrmVideoTCPIPEdit
 
             Cursor.Current = Cursors.WaitCursor
             Try
-                Dim sIP As String = validAddr(CStr(txtf_OldIP.Text))
+                Dim sIP As String = validAddr(txtf_OldIP.Text)
                 If sIP = "" Then
                     Exit Sub
                 End If
