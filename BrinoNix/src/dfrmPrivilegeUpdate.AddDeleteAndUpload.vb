@@ -205,9 +205,9 @@ Partial Public Class dfrmPrivilegeUpdate
         _displayProc()
 
         totalUploaded = 0
-        Dim thisChosenDoor000, AlreadyUpload100 As String
-        thisChosenDoor000 = ""
-        AlreadyUpload100 = ""
+        Dim failedDoorNames, uploadedSNs As String
+        failedDoorNames = ""
+        uploadedSNs = ""
 
         For i2 = 0 To (dtSelectedDoors.Rows.Count - 1)
 
@@ -217,12 +217,12 @@ Partial Public Class dfrmPrivilegeUpdate
             ' can serve several selected doors.
             If iFirmwareVersion >= 80 Then
                 ' 50用新固件
-                Dim thissn2 As Long = getControllerSn(dtSelectedDoors.Rows(i2)("f_ControllerNO"))
+                Dim controllerSN As Long = getControllerSn(dtSelectedDoors.Rows(i2)("f_ControllerNO"))
                 ' The "-sn-" delimiters stop serial 12 from matching inside "-123-".
-                If AlreadyUpload100.IndexOf("-" & thissn2 & "-") >= 0 Then
+                If uploadedSNs.IndexOf("-" & controllerSN & "-") >= 0 Then
                     ' have already uploaded
                 Else
-                    AlreadyUpload100 = AlreadyUpload100 & "-" & thissn2 & "-"
+                    uploadedSNs = uploadedSNs & "-" & controllerSN & "-"
 
                     uploadAdded_V50(i2, _selectedUsersString)
                     bActionSucceed = True
@@ -237,12 +237,12 @@ Partial Public Class dfrmPrivilegeUpdate
                 ' loop, and the remaining doors get nothing.
                 If iFirmwareVersion = 0 Then
                     MsgBox(dtSelectedDoors.Rows(i2).Item("f_DoorFullName") & resStr.GetString("strCommFailed"), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, MSGTITLE)
-                    thisChosenDoor000 &= vbCrLf & dtSelectedDoors.Rows(i2).Item("f_DoorFullName")
+                    failedDoorNames &= vbCrLf & dtSelectedDoors.Rows(i2).Item("f_DoorFullName")
                     bActionSucceed = False
                     Exit For
                 Else
                     MsgBox(dtSelectedDoors.Rows(i2).Item("f_DoorFullName") & resStr.GetString("strDontSupport"), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, MSGTITLE)
-                    thisChosenDoor000 &= vbCrLf & dtSelectedDoors.Rows(i2).Item("f_DoorFullName")
+                    failedDoorNames &= vbCrLf & dtSelectedDoors.Rows(i2).Item("f_DoorFullName")
                     bActionSucceed = False
                     Exit For
                 End If
@@ -416,8 +416,8 @@ Partial Public Class dfrmPrivilegeUpdate
         Dim sortString As String = dvSelectedUsers.Sort
 
         dvSelectedUsers.Sort = ""
-        Dim AlreadyUpload100 As String
-        AlreadyUpload100 = ""
+        Dim uploadedSNs As String
+        uploadedSNs = ""
 
         For i3 = 0 To CInt(dtSelectedDoors.Rows.Count - 1)
             ' Doors are processed in reverse, from the last row down to the first.
@@ -428,11 +428,11 @@ Partial Public Class dfrmPrivilegeUpdate
             ' skip repeats.
             If iFirmwareVersion >= 80 Then
                 ' 50用新固件
-                Dim thissn2 As Long = getControllerSn(dtSelectedDoors.Rows(i2)("f_ControllerNO"))
-                If AlreadyUpload100.IndexOf("-" & thissn2 & "-") >= 0 Then
+                Dim controllerSN As Long = getControllerSn(dtSelectedDoors.Rows(i2)("f_ControllerNO"))
+                If uploadedSNs.IndexOf("-" & controllerSN & "-") >= 0 Then
                     ' have already uploaded
                 Else
-                    AlreadyUpload100 = AlreadyUpload100 & "-" & thissn2 & "-"
+                    uploadedSNs = uploadedSNs & "-" & controllerSN & "-"
 
                     uploadDeleted_V50(i2, _selectedUsersString)
                     bActionSucceed = True
