@@ -169,14 +169,14 @@ Partial Public Class dfrmPrivilegeCopy
                         msDateToWgDate(tmpBeginYMD, yy, mm, h, m)
 
                         ' Month goes before year, for both the begin and end dates.
-                        sCmdStr = [String].Concat(sCmdStr, bytToStr(CLng(mm)))
-                        sCmdStr = [String].Concat(sCmdStr, bytToStr(CLng(yy)))
+                        sCmdStr = [String].Concat(sCmdStr, bytToStr(mm))
+                        sCmdStr = [String].Concat(sCmdStr, bytToStr(yy))
                         tmpEndYMD = sdr("f_EndYMD")
                         m = 0
                         h = 0
                         msDateToWgDate(tmpEndYMD, yy, mm, m, h)
-                        sCmdStr = [String].Concat(sCmdStr, bytToStr(CLng(mm)))
-                        sCmdStr = [String].Concat(sCmdStr, bytToStr(CLng(yy)))
+                        sCmdStr = [String].Concat(sCmdStr, bytToStr(mm))
+                        sCmdStr = [String].Concat(sCmdStr, bytToStr(yy))
                         sCmdStr = [String].Concat(sCmdStr, bytToStr(CLng(sdr("f_ControlSegID"))))
 
                         ' Only the first 6 characters of the 8-character password text are sent.

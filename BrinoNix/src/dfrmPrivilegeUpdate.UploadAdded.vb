@@ -176,8 +176,8 @@ Partial Public Class dfrmPrivilegeUpdate
                             Dim u8ext2 As Byte = 0
                             u8ext1 = 0
                             wgTools.msDateToWgDate(dtBegin, u8beginDay, u8beginMonth, u8ext2, u8ext1)
-                            outPut = outPut + wgTools.bytToStr(CLng(u8beginMonth))
-                            outPut = outPut + wgTools.bytToStr(CLng(u8beginDay))
+                            outPut = outPut + wgTools.bytToStr(u8beginMonth)
+                            outPut = outPut + wgTools.bytToStr(u8beginDay)
 
                             Dim dtEnd As Date = CDate(dtrPrivi4upload.Item("f_EndYMD"))
                             u8ext1 = 0
@@ -185,8 +185,8 @@ Partial Public Class dfrmPrivilegeUpdate
                             ' This call overwrites u8beginDay and u8beginMonth, so the begin date
                             ' must already be appended before it.
                             wgTools.msDateToWgDate(dtEnd, u8beginDay, u8beginMonth, u8ext1, u8ext2)
-                            outPut = outPut + wgTools.bytToStr(CLng(u8beginMonth))
-                            outPut = outPut + wgTools.bytToStr(CLng(u8beginDay))
+                            outPut = outPut + wgTools.bytToStr(u8beginMonth)
+                            outPut = outPut + wgTools.bytToStr(u8beginDay)
 
                             outPut = outPut + wgTools.bytToStr(CLng(dtrPrivi4upload.Item("f_ControlSegID")))
 
