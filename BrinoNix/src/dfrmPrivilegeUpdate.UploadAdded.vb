@@ -37,7 +37,7 @@ Partial Public Class dfrmPrivilegeUpdate
         newRecordNum = -1
         commOpenStatus = -1
         timeout4Receive = commTimeOut
-        Dim u8beginDay, u8beginMonth As Byte
+        Dim u8ymdHigh, u8ymdLow As Byte
         Dim strICcardSN As String
         Dim userNum As Long
         Dim dsDoorCardControl As DataSet
@@ -175,18 +175,18 @@ Partial Public Class dfrmPrivilegeUpdate
                             Dim u8ext1 As Byte
                             Dim u8ext2 As Byte = 0
                             u8ext1 = 0
-                            wgTools.msDateToWgDate(dtBegin, u8beginDay, u8beginMonth, u8ext2, u8ext1)
-                            outPut = outPut + wgTools.bytToStr(u8beginMonth)
-                            outPut = outPut + wgTools.bytToStr(u8beginDay)
+                            wgTools.msDateToWgDate(dtBegin, u8ymdHigh, u8ymdLow, u8ext2, u8ext1)
+                            outPut = outPut + wgTools.bytToStr(u8ymdLow)
+                            outPut = outPut + wgTools.bytToStr(u8ymdHigh)
 
                             Dim dtEnd As Date = CDate(dtrPrivi4upload.Item("f_EndYMD"))
                             u8ext1 = 0
                             u8ext2 = 0
-                            ' This call overwrites u8beginDay and u8beginMonth, so the begin date
+                            ' This call overwrites u8ymdHigh and u8ymdLow, so the begin date
                             ' must already be appended before it.
-                            wgTools.msDateToWgDate(dtEnd, u8beginDay, u8beginMonth, u8ext1, u8ext2)
-                            outPut = outPut + wgTools.bytToStr(u8beginMonth)
-                            outPut = outPut + wgTools.bytToStr(u8beginDay)
+                            wgTools.msDateToWgDate(dtEnd, u8ymdHigh, u8ymdLow, u8ext1, u8ext2)
+                            outPut = outPut + wgTools.bytToStr(u8ymdLow)
+                            outPut = outPut + wgTools.bytToStr(u8ymdHigh)
 
                             outPut = outPut + wgTools.bytToStr(CLng(dtrPrivi4upload.Item("f_ControlSegID")))
 
