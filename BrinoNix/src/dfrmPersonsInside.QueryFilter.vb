@@ -169,7 +169,7 @@ Partial Public Class dfrmPersonsInside
             ' A count of N sets the start to midnight N-1 days back. For example, 1 gives today
             ' and 3 gives the day before yesterday. This also runs when the box loses focus, so a
             ' typed value is applied.
-            dtpStartDate.Value = Now.AddDays(-(NumericUpDown1.Value - 1)).Date 'fixed#33
+            dtpStartDate.Value = Now.AddDays(-(NumericUpDown1.Value - 1)).Date
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
