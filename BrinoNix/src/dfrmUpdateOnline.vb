@@ -71,7 +71,6 @@ Public Class dfrmUpdateOnline
                 ' Integer division by 1000, so 2,345,678 bytes shows as 2345KB.
                 txtInfo.Text = tmpTxt & vbCrLf & resStr.GetString("strDownloaded") & fileJPG.Length \ 1000 & "KB"
                 Application.DoEvents()
-                fileJPG = Nothing
                 ' FileInfo caches Exists and Length, so a new instance is made on each pass to
                 ' read the current size.
                 fileJPG = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
