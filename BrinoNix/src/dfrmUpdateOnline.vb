@@ -21,11 +21,11 @@ Public Class dfrmUpdateOnline
 
     Public Sub getNewSoftware()
         Try
-            Dim mjnewersion As String
-            mjnewersion = comMjUpdate.checkNewMjSoftwareVer
+            Dim newVersion As String
+            newVersion = comMjUpdate.checkNewMjSoftwareVer
             ' Any result other than 1 means there is nothing newer to fetch; an empty version
             ' string is reported as an unreachable server.
-            If wgTools.cmpProductVersion(mjnewersion, Application.ProductVersion) <> 1 Then
+            If wgTools.cmpProductVersion(newVersion, Application.ProductVersion) <> 1 Then
                 If comMjUpdate.checkNewMjSoftwareVer = "" Then
                     txtInfo.Text = resStr.GetString("strServerNotConnected")
                 Else
@@ -36,7 +36,7 @@ Public Class dfrmUpdateOnline
                 Exit Sub
             End If
 
-            txtInfo.Text = resStr.GetString("strDownloadingSoftware") & mjnewersion
+            txtInfo.Text = resStr.GetString("strDownloadingSoftware") & newVersion
             If comMjUpdate.updateMjSoftware() = True Then
                 txtInfo.Text = resStr.GetString("strDownloadSuccessAndRestart")
                 ' OK is enabled only after a successful download.
@@ -60,20 +60,20 @@ Public Class dfrmUpdateOnline
                 Threading.Thread.Sleep(500)
             Loop
             Threading.Thread.Sleep(500)
-            Dim fileJPG As System.IO.FileInfo = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
+            Dim downloadFile As System.IO.FileInfo = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
             Dim tmpTxt As String
             ' Keeps the "downloading" text so each pass replaces only the size line instead of
             ' appending to it.
             tmpTxt = txtInfo.Text
-            Do While fileJPG.Exists
+            Do While downloadFile.Exists
                 Threading.Thread.Sleep(500)
                 If comMjUpdate.curDownloadFileName = "" Then Exit Do
                 ' Integer division by 1000, so 2,345,678 bytes shows as 2345KB.
-                txtInfo.Text = tmpTxt & vbCrLf & resStr.GetString("strDownloaded") & fileJPG.Length \ 1000 & "KB"
+                txtInfo.Text = tmpTxt & vbCrLf & resStr.GetString("strDownloaded") & downloadFile.Length \ 1000 & "KB"
                 Application.DoEvents()
                 ' FileInfo caches Exists and Length, so a new instance is made on each pass to
                 ' read the current size.
-                fileJPG = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
+                downloadFile = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
             Loop
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
