@@ -27,11 +27,9 @@ Public Class dfrmOperatorDepartmentsConfiguration
             ds.Clear()
             daOptionalGroup.Fill(ds, "OptionalGroups")
             daSelectedGroup.Fill(ds, "SelectedGroups")
-            dtOptionalGroups = New DataTable
             ' Copy gives tables that no DataSet owns, so rows can be moved between them without
             ' touching ds.
             dtOptionalGroups = ds.Tables("OptionalGroups").Copy
-            dtSelectedGroups = New DataTable
             dtSelectedGroups = ds.Tables("SelectedGroups").Copy
             Me.lstOptionalGroups.DataSource = dtOptionalGroups
 

@@ -59,11 +59,9 @@ Partial Public Class dfrmOperatorDoorsConfiguration
             daOptionalDoor.Fill(ds, "OptionalDoors")
             daSelectedDoor.Fill(ds, "SelectedDoors")
 
-            dtOptionalDoors = New System.Data.DataTable
             ' The lists are bound to copies, so later row moves change only these tables and never
             ' the filled DataSet.
             dtOptionalDoors = ds.Tables("OptionalDoors").Copy
-            dtSelectedDoors = New System.Data.DataTable
             dtSelectedDoors = ds.Tables("SelectedDoors").Copy
 
             lstOptionalDoors.DataSource = dtOptionalDoors

@@ -101,7 +101,6 @@ Public Class dfrmOperatorEdit
         Try
             If myCn.State <> ConnectionState.Open Then myCn.Open()
             Dim rowsaffected As Integer
-            myStr = ""
             myStr = " INSERT INTO [t_s_Operator] "
             myStr += "([f_OperatorName], [f_Privilege], [f_Password])"
 
@@ -149,7 +148,6 @@ Public Class dfrmOperatorEdit
         Try
             If myCn.State <> ConnectionState.Open Then myCn.Open()
             Dim rowsaffected As Integer
-            myStr = ""
             myStr = " UPDATE [t_s_Operator] "
             myStr += "SET [f_OperatorName]=" & wgTools.PrepareStr(Me.txtf_OperatorName.Text, False, "")
             myStr += " , [f_Privilege]= " & wgTools.PrepareStr(Me.cmbPrivilege.Text, False, "")

@@ -179,7 +179,6 @@ Public Class dfrmPatrolConsumerSet
             ' written.
             For i = 0 To dv.Count - 1
                 drv1 = dv(i)
-                strTmp = ""
                 strTmp = " Update t_b_Consumer "
                 strTmp = strTmp & " SET [f_PatrolEnabled]= ? "
                 strTmp = strTmp & " WHERE [f_ConsumerID]= ? "

@@ -256,7 +256,6 @@ Public Class dfrmPatrolRouteSet
                     For i = 0 To Me.dv.Count - 1
                         dvr = Me.dv(i)
                         If Not IsDBNull(dvr.Item("f_ReaderID")) Then
-                            strCmd = ""
                             strCmd = " Insert Into t_b_Patrol_RouteDetail(f_RouteID, f_Sn, f_ReaderID, f_Interval) "
                             strCmd &= " Values ( ?, ?, ?, ? )"
                             If cn.State = ConnectionState.Closed Then cn.Open()
@@ -304,7 +303,6 @@ Public Class dfrmPatrolRouteSet
                     For i = 0 To Me.dv.Count - 1
                         dvr = Me.dv(i)
                         If Not IsDBNull(dvr.Item("f_ReaderID")) Then
-                            strCmd = ""
                             strCmd = " Insert Into t_b_Patrol_RouteDetail(f_RouteID, f_Sn, f_ReaderID, f_Interval) "
                             strCmd &= " Values ( ?, ?, ?, ? )"
                             If cn.State = ConnectionState.Closed Then cn.Open()

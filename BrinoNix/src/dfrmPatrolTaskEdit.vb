@@ -58,7 +58,6 @@ Public Class dfrmPatrolTaskEdit
 
             ' 填充cboRoute
             daRoute.Fill(ds, "Route")
-            dtRoute = New DataTable
             dtRoute = ds.Tables("Route").Copy()
             Dim newRow As DataRow = dtRoute.NewRow()
             ' The added "rest" row has route ID 0. Choosing it saves f_RouteID = 0 on the task.
@@ -154,7 +153,6 @@ Public Class dfrmPatrolTaskEdit
 
             ' 填充cboRoute
             daRoute.Fill(ds, "Route")
-            dtRoute = New DataTable
             dtRoute = ds.Tables("Route").Copy()
             Dim newRow As DataRow = dtRoute.NewRow()
             newRow("f_RouteID") = 0

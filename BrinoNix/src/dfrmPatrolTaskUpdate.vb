@@ -90,7 +90,6 @@ Public Class dfrmPatrolTaskUpdate
             dsSelectedUser.Clear()
             daRoute.Fill(ds, "Route")
             ''在结果集路由表中加入选择项
-            dtRoute = New DataTable
             ' The combo binds to a copy so the added rest row never enters ds's Route table.
             dtRoute = ds.Tables("Route").Copy() '复制一个数据表结构用于绑定数据
 

@@ -59,7 +59,6 @@ Partial Public Class dfrmPersonsInside
                         FilterOfDoor = FilterOfDoor & "," & wgTools.PrepareStr(clbReader.CheckedItems(j), False, "")
                     Next
                     myConn = New OleDbConnection(g_cnStrAcc)
-                    AdpCmd = New OleDbCommand
                     ' The IN list is still open at this point, so the ")" in this text closes it.
                     ' For doors A and B the tail reads "f_DoorName IN ( 'A','B')". Names returned
                     ' are appended before the final ")" below.
@@ -105,7 +104,6 @@ Partial Public Class dfrmPersonsInside
                     Dim AdpCmd As OleDbCommand
                     Dim AdpDr As OleDbDataReader
                     myConn = New OleDbConnection(g_cnStrAcc)
-                    AdpCmd = New OleDbCommand
                     AdpCmd = New OleDbCommand("SELECT DISTINCT f_DoorName from v_b_Reader WHERE f_ReaderNO IN ('R1-A','R2-A','R3-A','R4-A') AND " & sFilterByDoorNameList & ")", myConn)
 
                     myConn.Open()

@@ -89,7 +89,6 @@ Partial Public Class dfrmPrivilegeCopy
             dsSelectedUser.Clear()
             daOptionalUser.Fill(ds, "OptionalUsers")
             daSelectedDoor.Fill(ds, "SelectedDoors")
-            dtSelectedDoors = New DataTable
             dtSelectedDoors = ds.Tables("SelectedDoors").Copy
             dtOptionalUsers = ds.Tables("OptionalUsers")  '定位待选人员表
             usersNum = dtOptionalUsers.Rows.Count

@@ -210,11 +210,9 @@ Partial Public Class dfrmPrivilegeUpdate
             daOptionalDoor.Fill(ds, "OptionalDoors")
             daSelectedDoor.Fill(ds, "SelectedDoors")
 
-            dtOptionalDoors = New DataTable
             ' Copy detaches the door tables from ds, so moving doors between them leaves the
             ' filled ds tables as loaded.
             dtOptionalDoors = ds.Tables("OptionalDoors").Copy
-            dtSelectedDoors = New DataTable
             dtSelectedDoors = ds.Tables("SelectedDoors").Copy
             dtSelectedDoors.AcceptChanges()
             dtOptionalDoors.AcceptChanges()

@@ -49,11 +49,9 @@ Public Class dfrmSwitchDoorsConfiguration
             ds.Clear()
             daOptionalDoor.Fill(ds, "OptionalDoors")
             daSelectedDoor.Fill(ds, "SelectedDoors")
-            dtOptionalDoors = New DataTable
             ' The lists are bound to copies, so moving rows between them leaves the tables filled
             ' into ds unchanged.
             dtOptionalDoors = ds.Tables("OptionalDoors").Copy()
-            dtSelectedDoors = New DataTable
 
             dtSelectedDoors = ds.Tables("SelectedDoors").Copy()
 
