@@ -16,7 +16,7 @@ Partial Public Class dfrmPrivilegeUpdate
         Dim sendStr As String
         Dim cnMdb As OleDb.OleDbConnection
         Dim commPort As String
-        Dim intDoorID As Integer
+        Dim controllerNo As Integer
         Dim strControllerSN As String
         Dim doorId As Integer
         Dim cnt As Long
@@ -52,12 +52,12 @@ Partial Public Class dfrmPrivilegeUpdate
         Try
 
             doorId = CInt(doorIndex)
-            intDoorID = Me.dtSelectedDoors.Rows.Item(doorId).Item("f_ControllerNO")
-            strControllerSN = Me.getControllerSn(intDoorID)
-            commPort = Me.getComPort(intDoorID)
+            controllerNo = Me.dtSelectedDoors.Rows.Item(doorId).Item("f_ControllerNO")
+            strControllerSN = Me.getControllerSn(controllerNo)
+            commPort = Me.getComPort(controllerNo)
             strICcardSN = Hex(CLng(strControllerSN))
-            strIP = getIP(intDoorID)
-            strIPPort = getIPport(intDoorID)
+            strIP = getIP(controllerNo)
+            strIPPort = getIPport(controllerNo)
 
             If wgCommOp Is Nothing Then
                 commOpenStatus = -53

@@ -58,7 +58,7 @@ Partial Public Class dfrmPrivilegeUpdate
         ' privilege row of the selected consumers, including multi-card groups and first-card
         ' flags. The status is left in retVal.
         Dim doSel As Integer
-        Dim doorControllerID As String '门禁系统中的序列号
+        Dim controllerSN As String '门禁系统中的序列号
         Dim doorComPort As String
         Dim cmd As OleDbCommand
         Dim cmdText As String
@@ -73,7 +73,7 @@ Partial Public Class dfrmPrivilegeUpdate
         Dim iCom As Integer
         Dim tries As Long
         Dim bPass As Integer
-        Dim inDoorID As Integer
+        Dim controllerNo As Integer
         ''wg 门禁选择
         Dim SendMsg As String
         Dim Msgbody As String
@@ -92,17 +92,17 @@ Partial Public Class dfrmPrivilegeUpdate
         nTimeout = commTimeOut
         Try
             doSel = doorIndex
-            inDoorID = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
+            controllerNo = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
 
-            doorControllerID = getControllerSn(inDoorID)
-            doorComPort = getComPort(inDoorID)
+            controllerSN = getControllerSn(controllerNo)
+            doorComPort = getComPort(controllerNo)
 
             ' The frame carries the first four hex digits of the serial with the two byte pairs
             ' swapped. Serial 4660 gives "1234", which is sent as "3412".
-            Dim sn As String = Hex(CLng(doorControllerID))
+            Dim sn As String = Hex(CLng(controllerSN))
 
-            ip = getIP(inDoorID)
-            ipport = getIPport(inDoorID)
+            ip = getIP(controllerNo)
+            ipport = getIPport(controllerNo)
 
 
             If wgCommOp Is Nothing Then
@@ -292,7 +292,7 @@ Partial Public Class dfrmPrivilegeUpdate
                 End If
 
 
-                wgDebugWrite(doorControllerID + "--" + "ADD-" + resStr.GetString("strDownloadTries") + " = " + CStr(tries), EventLogEntryType.Error)
+                wgDebugWrite(controllerSN + "--" + "ADD-" + resStr.GetString("strDownloadTries") + " = " + CStr(tries), EventLogEntryType.Error)
 
             Else
                 'error has happened
@@ -339,7 +339,7 @@ Partial Public Class dfrmPrivilegeUpdate
         ' the same 7E, checksum and 0D framing as the add upload.
         Dim Msgbody As String
         Dim doSel As Integer
-        Dim doorControllerID As String '门禁系统中的序列号
+        Dim controllerSN As String '门禁系统中的序列号
         Dim doorComPort As String
         Dim sncnn As OleDbConnection
         Dim ip As String
@@ -355,7 +355,7 @@ Partial Public Class dfrmPrivilegeUpdate
         Dim iCom As Integer
         Dim tries As Long
         Dim bPass As Integer
-        Dim inDoorID As Integer
+        Dim controllerNo As Integer
         ''wg 门禁选择
         Dim SendMsg As String
         Dim nTimeout As Long
@@ -373,13 +373,13 @@ Partial Public Class dfrmPrivilegeUpdate
         nTimeout = commTimeOut
         Try
             doSel = doorIndex
-            inDoorID = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
-            doorControllerID = getControllerSn(inDoorID)
-            doorComPort = getComPort(inDoorID)
-            Dim sn As String = Hex(CLng(doorControllerID))
+            controllerNo = dtSelectedDoors.Rows(doSel)("f_ControllerNO")
+            controllerSN = getControllerSn(controllerNo)
+            doorComPort = getComPort(controllerNo)
+            Dim sn As String = Hex(CLng(controllerSN))
 
-            ip = getIP(inDoorID)
-            ipport = getIPport(inDoorID)
+            ip = getIP(controllerNo)
+            ipport = getIPport(controllerNo)
 
 
             If wgCommOp Is Nothing Then
@@ -470,7 +470,7 @@ Partial Public Class dfrmPrivilegeUpdate
                     totalUploaded = gProcVal
                 End If
 
-                wgDebugWrite(doorControllerID + "--" + "DEL-" + resStr.GetString("strDownloadTries") + " = " + CStr(tries), EventLogEntryType.Error)
+                wgDebugWrite(controllerSN + "--" + "DEL-" + resStr.GetString("strDownloadTries") + " = " + CStr(tries), EventLogEntryType.Error)
             Else
                 'error has happened
                 sLog = commStatus.ToString
