@@ -153,7 +153,7 @@ Partial Public Class dfrmPrivilegeUpdate
                 totalCards = 0
 
                 Dim i As Integer
-                Dim iCardWeeks(3) As Integer
+                Dim iMoreCardsGrpID(3) As Integer
                 Dim controlAttri As Integer
                 While rdr.Read() = True
                     ' A stop request ends the upload with -54, which keeps it apart from
@@ -180,14 +180,14 @@ Partial Public Class dfrmPrivilegeUpdate
                     '''再添加制定应用控制数据
                     controlAttri = 0
                     For i = 0 To 3
-                        iCardWeeks(i) = 0
+                        iMoreCardsGrpID(i) = 0
                     Next
 
                     For i = 0 To 3
                         If dvSelected_cnt_Mc > 0 Then
                             dvSelectedMc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & (i + 1)
                             If dvSelectedMc.Count > 0 Then
-                                iCardWeeks(i) = dvSelectedMc(0)("f_MoreCards_GrpID")
+                                iMoreCardsGrpID(i) = dvSelectedMc(0)("f_MoreCards_GrpID")
                             End If
                         End If
                         If dvSelected_cnt_Fc > 0 Then
@@ -213,12 +213,12 @@ Partial Public Class dfrmPrivilegeUpdate
                     SendMsg = SendMsg + intToStr4(totalCards) ''+ " "
                     SendMsg = SendMsg + lngToStr8(rdr("f_CardNo"))
 
-                    'iCardWeeks 2字节
-                    SendMsg = SendMsg + bytToStr(iCardWeeks(0) + (iCardWeeks(1) << 4))
+                    'iMoreCardsGrpID 2字节
+                    SendMsg = SendMsg + bytToStr(iMoreCardsGrpID(0) + (iMoreCardsGrpID(1) << 4))
                     ' Each byte holds the multi-card group IDs of two doors, with the lower door
                     ' in the low nibble, so an ID above 15 would spill into the other door.
                     ' Example: groups 2 and 3 give 2 + (3 << 4) = 50.
-                    SendMsg = SendMsg + bytToStr(iCardWeeks(2) + (iCardWeeks(3) << 4))
+                    SendMsg = SendMsg + bytToStr(iMoreCardsGrpID(2) + (iMoreCardsGrpID(3) << 4))
 
                     Dim byt1, byt2 As Byte
                     Dim byt3, byt4 As Byte
