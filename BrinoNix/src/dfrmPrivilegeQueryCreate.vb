@@ -96,9 +96,9 @@ Public Class dfrmPrivilegeQueryCreate
                 " FROM [v_b_ConsumerIDCard]  "
         End If
 
-        Dim nwindCmd As New OleDbCommand( _
+        Dim cmdConsumers As New OleDbCommand( _
                sqlstr, cn)
-        daConsumers = New OleDbDataAdapter(nwindCmd)
+        daConsumers = New OleDbDataAdapter(cmdConsumers)
         Try
             dsConsumers.Clear()
             daConsumers.Fill(dsConsumers, "Consumers")

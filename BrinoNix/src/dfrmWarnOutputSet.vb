@@ -77,7 +77,7 @@ Public Partial Class dfrmWarnOutputSet
         Dim blNeedUpload As Boolean = False
 
         Try
-            Dim private_nDoorEnabled, nDoorMJOpt As Integer
+            Dim nDoorEnabled, nDoorMJOpt As Integer
             If myAccConn.State <> ConnectionState.Open Then
                 myAccConn.Open()
             End If
@@ -99,16 +99,16 @@ Public Partial Class dfrmWarnOutputSet
                             ' Setting the option to any nonzero value disables the door, and only
                             ' 0 enables it. For example, 0 to 1 writes f_DoorEnabled 0, and 1 to 0
                             ' writes 1.
-                            private_nDoorEnabled = 0
+                            nDoorEnabled = 0
                             blNeedUpload = True
                             nDoorMJOpt = CInt(dtDoor.Rows(i).Item("f_DoorWarn4"))
                             If nDoorMJOpt = 0 Then
-                                private_nDoorEnabled = 1
+                                nDoorEnabled = 1
                             End If
                             strCmd = " update [t_b_Door] "
                             strCmd &= "set  [f_DoorName]= " & wgTools.PrepareStr(Trim(wgTools.SetObjToStr(dtDoor.Rows(i).Item("f_DoorName"))), False, "")
                             strCmd &= ", [f_DoorWarn4]= " & wgTools.PrepareStr(dtDoor.Rows(i).Item("f_DoorWarn4"), False, "")
-                            strCmd &= ", [f_DoorEnabled]= " & wgTools.PrepareStr(private_nDoorEnabled, False, "")
+                            strCmd &= ", [f_DoorEnabled]= " & wgTools.PrepareStr(nDoorEnabled, False, "")
                             strCmd &= " WHERE [f_DoorID]=" & dtDoor.Rows(i).Item("f_DoorID")
                             myAccCmd = New OleDbCommand(strCmd, myAccConn)
                             intRows = myAccCmd.ExecuteNonQuery()

@@ -254,7 +254,7 @@ Public Class dfrmWarnSet
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim cn As New OleDbConnection(iCCardGlobal.g_cnStrAcc)
-        Dim tcy As Integer
+        Dim iDoorWarn As Integer
         Dim irow As Integer
         Dim icol As Integer
         Dim iRowsAffected As Integer
@@ -270,12 +270,12 @@ Public Class dfrmWarnSet
             strCmd = "BEGIN TRANSACTION"
             cmd = New OleDbCommand(strCmd, cn)
             cmd.ExecuteNonQuery()
-            Dim irowt As Integer
-            irowt = 0
+            Dim iStage As Integer
+            iStage = 0
             Try
-                ' irowt records the current stage. The Catch shows the door-name message for
+                ' iStage records the current stage. The Catch shows the door-name message for
                 ' stages 2 and 3 and the raw error for stage 1.
-                irowt = 1
+                iStage = 1
                 For irow = 0 To dtActiveWarn.Rows.Count - 1
                     For icol = 0 To dtActiveWarn.Columns.Count - 1
                         ' Rows are paired with dtActiveWarnOld by position. This relies on both
@@ -298,7 +298,7 @@ Public Class dfrmWarnSet
                         End If
                     Next icol
                 Next irow
-                irowt = 2
+                iStage = 2
                 For irow = 0 To dtWarnOutput.Rows.Count - 1
                     ' Names are compared after trimming, so an edit that only adds or removes
                     ' spaces writes nothing. Rows are paired with dtWarnOutputBackUp by position.
@@ -308,11 +308,11 @@ Public Class dfrmWarnSet
                             ' An upload is flagged only when the alarm flag changed, not for a
                             ' rename alone.
                             bNeedUpload = True
-                            tcy = CType(dtWarnOutput.Rows(irow).Item("f_DoorWarn4"), Integer)
+                            iDoorWarn = CType(dtWarnOutput.Rows(irow).Item("f_DoorWarn4"), Integer)
                             iEnabled = 0
                             ' The enabled flag is the inverse of the alarm-output flag. A
                             ' f_DoorWarn4 of 1 stores f_DoorEnabled 0, and 0 stores 1.
-                            If tcy = 0 Then iEnabled = 1
+                            If iDoorWarn = 0 Then iEnabled = 1
                             strCmd = " update [t_b_Door] "
                             strCmd = strCmd & "set " & " [f_DoorName]= " & wgTools.PrepareStr(Trim(wgTools.SetObjToStr(dtWarnOutput.Rows(irow).Item("f_DoorName"))), False, "")
                             strCmd = strCmd & ", [f_DoorWarn4]= " & wgTools.PrepareStr(dtWarnOutput.Rows(irow).Item("f_DoorWarn4"), False, "")
@@ -330,7 +330,7 @@ Public Class dfrmWarnSet
                         End If
                     End If
                 Next irow
-                irowt = 3
+                iStage = 3
                 For irow = 0 To dtInterLinkWarn.Rows.Count - 1
                     ' This is the same rule as the alarm-output loop, applied to f_DoorWarn3
                     ' against dtInterLinkWarnBackUp.
@@ -338,9 +338,9 @@ Public Class dfrmWarnSet
                         If (dtInterLinkWarn.Rows(irow).Item("f_DoorWarn3") <> dtInterLinkWarnBackUp.Rows(irow).Item("f_DoorWarn3")) Then
                             Dim iEnabled As Integer
                             bNeedUpload = True
-                            tcy = CType(dtInterLinkWarn.Rows(irow).Item("f_DoorWarn3"), Integer)
+                            iDoorWarn = CType(dtInterLinkWarn.Rows(irow).Item("f_DoorWarn3"), Integer)
                             iEnabled = 0
-                            If tcy = 0 Then iEnabled = 1
+                            If iDoorWarn = 0 Then iEnabled = 1
                             strCmd = " update [t_b_Door] "
                             strCmd = strCmd & "set " & " [f_DoorName]= " & wgTools.PrepareStr(Trim(wgTools.SetObjToStr(dtInterLinkWarn.Rows(irow).Item("f_DoorName"))), False, "")
                             strCmd = strCmd & ", [f_DoorWarn3]= " & wgTools.PrepareStr(dtInterLinkWarn.Rows(irow).Item("f_DoorWarn3"), False, "")
@@ -377,7 +377,7 @@ Public Class dfrmWarnSet
                 strCmd = "ROLLBACK TRANSACTION"
                 cmd = New OleDbCommand(strCmd, cn)
                 cmd.ExecuteNonQuery()
-                If (irowt = 2) Or (irowt = 3) Then
+                If (iStage = 2) Or (iStage = 3) Then
                     MsgBox(resStr.GetString("strRequireName"), 16, iCCardGlobal.MSGTITLE)
                 Else
                     MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
