@@ -442,7 +442,6 @@ Partial Public Class dfrmPrivilegeUpdate
                             commStatus = -53
                         Else
                             ''wg 门禁选择
-                            Dim beforeget As Date = Now()
                             ' The timeout is the seconds from getTimeout4UploadUpdateOneRegister
                             ' times 1000, plus 400 ms. For example, 3 seconds give 3400 ms.
                             commStatus = wgCommOp.comm_get(doorComPort, ip, Msgbody, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, iCom, sLog, getValidIPPort(ipport))
