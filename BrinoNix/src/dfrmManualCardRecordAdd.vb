@@ -613,7 +613,7 @@ Public Class dfrmManualCardRecordAdd
         Try
             ' 114 is the key code for F3. Because this handler also handles cbof_Group.KeyDown, a
             ' key pressed in the combo can arrive twice. The Visible check stops the second call.
-            If (e.Control And e.KeyCode = Asc("F")) OrElse (e.KeyCode = 114) Then
+            If (e.Control And e.KeyCode = Asc("F")) OrElse (e.KeyCode = Keys.F3) Then
                 ' A single find window is reused, and nothing happens while it is already shown.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind

@@ -887,7 +887,7 @@ Public Class dfrmWatchCard
         Try
             ' Ctrl+F or F3 (key value 114) opens the find window on the active list or combo, or
             ' else on the card list.
-            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = 114 Then
+            If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 ElseIf dfrmFind1.Visible Then
