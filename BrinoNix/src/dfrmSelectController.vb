@@ -37,7 +37,7 @@ Public Class dfrmSelectController
 #Region "变量定义"
 
 	Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-		Me.DialogResult = 2
+		Me.DialogResult = DialogResult.Cancel
 		Me.Close()
 	End Sub
 
@@ -56,7 +56,7 @@ Public Class dfrmSelectController
             End Try
             ' DialogResult 1 is OK. With no selection the form closes with the 0 (None) set in
             ' Load.
-            Me.DialogResult = 1
+            Me.DialogResult = DialogResult.OK
         End If
         Me.Close()
     End Sub
@@ -101,7 +101,7 @@ Public Class dfrmSelectController
 #End Region
 
     Private Sub dfrmSelectController_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.DialogResult = 0
+        Me.DialogResult = DialogResult.None
         Try
             ' Clears the designer's placeholder items; without this every combo index would point
             ' three rows past its list entry.
