@@ -392,7 +392,7 @@ Partial Public Class dfrmPrivilegeUpdate
             ' Reached when opening the connection, BEGIN or ROLLBACK fails; bCommitSuccess stays
             ' False, so strOperateFailed is shown after this message as well.
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
-            MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         Finally
             If cn.State <> ConnectionState.Closed Then cn.Close()
         End Try
@@ -406,7 +406,7 @@ Partial Public Class dfrmPrivilegeUpdate
             wgLog(resStr.GetString("strAdd") + "  " + CStr(cRowsAffected) + "  " + resStr.GetString("strUnit") + ".", _
              EventLogEntryType.Information, Nothing)
         Else
-            MsgBox(resStr.GetString("strOperateFailed"), 16, iCCardGlobal.MSGTITLE)
+            MsgBox(resStr.GetString("strOperateFailed"), MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         End If
     End Sub
 
@@ -484,7 +484,7 @@ Partial Public Class dfrmPrivilegeUpdate
             End Try
         Catch ex As Exception
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
-            MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         Finally
             If cn.State <> ConnectionState.Closed Then cn.Close()
         End Try
@@ -497,7 +497,7 @@ Partial Public Class dfrmPrivilegeUpdate
             wgLog(resStr.GetString("strDelete") + "  " + CStr(cRowsAffected) + "  " + resStr.GetString("strUnit") + ".", _
              EventLogEntryType.Information, Nothing)
         Else
-            MsgBox(resStr.GetString("strOperateFailed"), 16, iCCardGlobal.MSGTITLE)
+            MsgBox(resStr.GetString("strOperateFailed"), MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         End If
     End Sub
 
@@ -542,7 +542,7 @@ Partial Public Class dfrmPrivilegeUpdate
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
-            MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         Finally
             If cn.State <> ConnectionState.Closed Then cn.Close()
         End Try
@@ -557,7 +557,7 @@ Partial Public Class dfrmPrivilegeUpdate
             wgLog(resStr.GetString("strDelete") + "  " + CStr(cRowsAffected) + "  " + resStr.GetString("strUnit") + ".", _
              EventLogEntryType.Information, Nothing)
         Else
-            MsgBox(resStr.GetString("strOperateFailed"), 16, iCCardGlobal.MSGTITLE)
+            MsgBox(resStr.GetString("strOperateFailed"), MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         End If
 
     End Sub

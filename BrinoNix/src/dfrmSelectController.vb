@@ -143,7 +143,7 @@ Public Class dfrmSelectController
         End Try
         ' Also reached after a database error, since those are logged and swallowed above.
         If Me.cboController.Items.Count <= 0 Then
-            MsgBox(resStr.GetString("strNoController"), 48, MSGTITLE)
+            MsgBox(resStr.GetString("strNoController"), MsgBoxStyle.Exclamation, MSGTITLE)
             Me.Close()
         Else
             Me.cboController.SelectedIndex = 0

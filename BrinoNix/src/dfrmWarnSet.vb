@@ -378,14 +378,14 @@ Public Class dfrmWarnSet
                 cmd = New OleDbCommand(strCmd, cn)
                 cmd.ExecuteNonQuery()
                 If (iStage = 2) Or (iStage = 3) Then
-                    MsgBox(resStr.GetString("strRequireName"), 16, iCCardGlobal.MSGTITLE)
+                    MsgBox(resStr.GetString("strRequireName"), MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
                 Else
-                    MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
                 End If
             End Try
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
-            MsgBox(ex.Message, 16, iCCardGlobal.MSGTITLE)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         Finally
             If cn.State <> ConnectionState.Closed Then
                 cn.Close()

@@ -154,7 +154,7 @@ Public Class dfrmWorkShedule
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The late grace minutes must be strictly below the late absence threshold.
         If nudLateTimeout.Value >= nudLateAbsenceTimeout.Value Then
-            MsgBox(resStr.GetString("strOne"), 64, MSGTITLE)
+            MsgBox(resStr.GetString("strOne"), MsgBoxStyle.Information, MSGTITLE)
             Return
         End If
 
@@ -163,22 +163,22 @@ Public Class dfrmWorkShedule
             ' These comparisons use the whole DateTime, including its date part, even though the
             ' pickers show only the time.
             If dtpOffduty0.Value <= dtpOnduty0.Value Then
-                MsgBox(resStr.GetString("strTwo"), 64, MSGTITLE)
+                MsgBox(resStr.GetString("strTwo"), MsgBoxStyle.Information, MSGTITLE)
                 Return
             End If
         End If
         If optReadCardFourTimes.Checked Then
             If dtpOffduty1.Value <= dtpOnduty1.Value Then
-                MsgBox(resStr.GetString("strTwo"), 64, MSGTITLE)
+                MsgBox(resStr.GetString("strTwo"), MsgBoxStyle.Information, MSGTITLE)
                 Return
             End If
             If dtpOffduty2.Value <= dtpOnduty2.Value Then
-                MsgBox(resStr.GetString("strTwo"), 64, MSGTITLE)
+                MsgBox(resStr.GetString("strTwo"), MsgBoxStyle.Information, MSGTITLE)
                 Return
             End If
             '增加上班时间的比较
             If dtpOffduty2.Value <= dtpOnduty1.Value Then
-                MsgBox(resStr.GetString("strTwo"), 64, MSGTITLE)
+                MsgBox(resStr.GetString("strTwo"), MsgBoxStyle.Information, MSGTITLE)
                 Return
             End If
         End If
