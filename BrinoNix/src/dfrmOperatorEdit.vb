@@ -124,10 +124,10 @@ Public Class dfrmOperatorEdit
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             If TypeOf ex Is OleDbException Then
                 Dim er As OleDbException
-                Dim myCardID As Integer
+                Dim myErrorCode As Integer
                 er = CType(ex, OleDbException)
-                myCardID = er.ErrorCode
-                If myCardID = &H80004005 Then
+                myErrorCode = er.ErrorCode
+                If myErrorCode = &H80004005 Then
                     MsgBox(Me.txtf_OperatorName.Text & "  " & Me.resStr.GetString("strOperatorExisted"), MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSGTITLE)
                 Else
                     MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSGTITLE)
@@ -161,10 +161,10 @@ Public Class dfrmOperatorEdit
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             If TypeOf ex Is OleDbException Then
                 Dim er As OleDbException
-                Dim myCardID As Integer
+                Dim myErrorCode As Integer
                 er = CType(ex, OleDbException)
-                myCardID = er.ErrorCode
-                If myCardID = &H80004005 Then
+                myErrorCode = er.ErrorCode
+                If myErrorCode = &H80004005 Then
                     MsgBox(Me.txtf_OperatorName.Text & "  " & Me.resStr.GetString("strOperatorExisted"), MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSGTITLE)
                 Else
                     MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSGTITLE)
