@@ -570,7 +570,7 @@ Public Class dfrmWatchCard
         End With
 
         Dim rowsAffected As Integer
-        Dim rowsAffected1 As Integer
+        Dim newConsumerID As Integer
         Dim rowsAdded As Integer = 0
         Dim i As Integer
 
@@ -625,12 +625,12 @@ Public Class dfrmWatchCard
                         ' ID for the card row.
                         newCardNoString = "SELECT [f_consumerID] from [t_b_Consumer] where f_ConsumerNo =" & consumerNO
                         cmd.CommandText = newCardNoString
-                        rowsAffected1 = "0" & SetObjToStr(cmd.ExecuteScalar())
-                        If rowsAffected1 > 0 Then
+                        newConsumerID = "0" & SetObjToStr(cmd.ExecuteScalar())
+                        If newConsumerID > 0 Then
 
                             newCardNoString = "Insert Into [t_b_IDCard] ([f_Cardno], [f_ConsumerID], [f_CardStatusDesc]) "
                             newCardNoString = newCardNoString & " values (" & PrepareStr(strTemp, False, "")
-                            newCardNoString = newCardNoString & "  , " & PrepareStr(rowsAffected1, False, "")
+                            newCardNoString = newCardNoString & "  , " & PrepareStr(newConsumerID, False, "")
                             newCardNoString = newCardNoString & "  , '0'"
                             newCardNoString = newCardNoString & ")"
                             cmd.CommandText = newCardNoString
@@ -702,7 +702,7 @@ Public Class dfrmWatchCard
             Dim cn As OleDbConnection
             Dim objRetVal As Object
             Dim consumerNO As Integer
-            Dim rowsAffected1 As Integer
+            Dim newConsumerID As Integer
             Dim newCardNoString As String
             Dim rowsAdded As Integer
             Dim msgText As String
@@ -782,12 +782,12 @@ Public Class dfrmWatchCard
                     If objRetVal = 1 Then
                         newCardNoString = "SELECT [f_consumerID] from [t_b_Consumer] where f_ConsumerNo =" & consumerNO
                         cmd.CommandText = newCardNoString
-                        rowsAffected1 = "0" & SetObjToStr(cmd.ExecuteScalar())
-                        If rowsAffected1 > 0 Then
+                        newConsumerID = "0" & SetObjToStr(cmd.ExecuteScalar())
+                        If newConsumerID > 0 Then
 
                             newCardNoString = "Insert Into [t_b_IDCard] ([f_Cardno], [f_ConsumerID], [f_CardStatusDesc]) "
                             newCardNoString = newCardNoString & " values (" & PrepareStr(i, False, "")
-                            newCardNoString = newCardNoString & "  , " & PrepareStr(rowsAffected1, False, "")
+                            newCardNoString = newCardNoString & "  , " & PrepareStr(newConsumerID, False, "")
                             newCardNoString = newCardNoString & "  , '0'"
                             newCardNoString = newCardNoString & ")"
                             cmd.CommandText = newCardNoString
