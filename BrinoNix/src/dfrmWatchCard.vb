@@ -393,7 +393,7 @@ Public Class dfrmWatchCard
         Dim watchCmd As String
         Dim serverTime As String
         Dim commTimeOut As Long = 1000
-        Dim newfloor As Integer
+        Dim newRegisterCardNum As Integer
         Dim i As Integer
 
         '定义变量，置初值
@@ -460,7 +460,7 @@ Public Class dfrmWatchCard
                 ' Characters 25-30 hold the controller's record number.
                 newRecNo = CInt(strToLng(Mid(dataString, 25, 6)))
 
-                newfloor = CInt(strToLng(Mid(dataString, 31, 4)))
+                newRegisterCardNum = CInt(strToLng(Mid(dataString, 31, 4)))
 
                 ' A record slot of all zeros or all F's holds no swipe, so nothing is listed for
                 ' it.
