@@ -1,4 +1,3 @@
-Imports l = BrinoNix.iCCardGlobal
 Imports System.Data
 Imports System.Data.OleDb
 Imports C1.Win.C1TrueDBGrid
@@ -50,13 +49,13 @@ Public Class frmMeetings
                     .Splits.Item(0).DisplayColumns(x).Width = 124
                 Next
                 .Splits.Item(0).DisplayColumns(0).Width = 100
-                .Splits.Item(0).DisplayColumns(0).DataColumn.Caption = l.getResStr("strMeetingNO")
-                .Splits.Item(0).DisplayColumns(1).DataColumn.Caption = l.getResStr("strMeetingName")
-                .Splits.Item(0).DisplayColumns(2).DataColumn.Caption = l.getResStr("strMeetingTime")
-                .Splits.Item(0).DisplayColumns(3).DataColumn.Caption = l.getResStr("strMeetingAddr")
-                .Splits.Item(0).DisplayColumns(4).DataColumn.Caption = l.getResStr("strMeetingContent")
+                .Splits.Item(0).DisplayColumns(0).DataColumn.Caption = getResStr("strMeetingNO")
+                .Splits.Item(0).DisplayColumns(1).DataColumn.Caption = getResStr("strMeetingName")
+                .Splits.Item(0).DisplayColumns(2).DataColumn.Caption = getResStr("strMeetingTime")
+                .Splits.Item(0).DisplayColumns(3).DataColumn.Caption = getResStr("strMeetingAddr")
+                .Splits.Item(0).DisplayColumns(4).DataColumn.Caption = getResStr("strMeetingContent")
                 .Splits.Item(0).DisplayColumns(4).Width = 240
-                .Splits.Item(0).DisplayColumns(5).DataColumn.Caption = l.getResStr("strMeetingNotes")
+                .Splits.Item(0).DisplayColumns(5).DataColumn.Caption = getResStr("strMeetingNotes")
                 .Splits.Item(0).Locked = True
             End With
         Catch ex As Exception
@@ -114,7 +113,7 @@ Public Class frmMeetings
             _dataRefresh()
             C1CommandHolder1.SetC1ContextMenu(C1TDBMain, C1CMnuMain)
             C1TDBMain.AllowUpdate = False
-            l.replaceStr4Control(Me, True)
+            replaceStr4Control(Me, True)
             ' Stopping the timer ends the repeated wait cursor set in TimerStartSlow_Tick.
             TimerStartSlow.Enabled = False
             Cursor.Current = Cursors.Default
@@ -123,8 +122,8 @@ Public Class frmMeetings
         End Try
     End Sub
     Private Sub frmControlSegs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        l.updateColorOfC1ToolBar(C1ToolBar1)
-        l.replaceStr4Control(Me, True)
+        updateColorOfC1ToolBar(C1ToolBar1)
+        replaceStr4Control(Me, True)
         '放到单独的线程中进行, 主要是GUI程序中容易出现线程之间通讯的问题, 速度虽不易感受到, 但通过观察线程计数器, 会发现有显著提高.
         '需要特殊处理, 一是线程之间的调用方式, 包括类成员,变量等; 二是对自动化机器人的异常处理, 使之不致掩盖实际性能.
         startSlowThread = New System.Threading.Thread(AddressOf Me.startSlow)
