@@ -95,14 +95,12 @@ Partial Public Class frmMainMj
         ' gbAutoGetRecord.
         mnuGetRecordTaskList.Visible = iCCardGlobal.gbAutoGetRecord
 
-        '##11
         mnu1ConstMeal.Visible = iCCardGlobal.gbConstMeal
         mnu1Patrol.Visible = iCCardGlobal.gbPatrol
         mnu1Attendence.Visible = iCCardGlobal.gbDisplayAttendance
         mnu1DoorControl.Visible = iCCardGlobal.gbDisplayAccessControl
         mnu1Report.Visible = iCCardGlobal.gbDisplayAttendance
         mnuSetWarnOutput.Visible = False 'dfrmSetWarnOutput
-        '#15
         mnuPCCheckAccess.Visible = iCCardGlobal.isSuperManager(iCCardGlobal.currentOperatorPriority) AndAlso iCCardGlobal.gbPCCheckAccess
         mnu1Meeting.Visible = iCCardGlobal.gbMeetingSign
 
@@ -191,7 +189,6 @@ Partial Public Class frmMainMj
     End Sub
 
     Private Sub frmMainMj_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        '#18
         AddHandler Application.ThreadException, AddressOf iCCardGlobal.GlobalExceptionHandler
         iCCardGlobal.updateColorOfC1ToolBar(C1ToolBar1)
         iCCardGlobal.updateColorOfC1ToolBar(C1ToolBar2)
@@ -217,13 +214,12 @@ Partial Public Class frmMainMj
         mnuDirectWarnSet.Visible = False
         cmdDataManage.Visible = False
         mnuTaskList.Visible = iCCardGlobal.gbTaskList
-        mnuOpenDoorPassword.Visible = False '#103
+        mnuOpenDoorPassword.Visible = False
 
         mnuLogQuery.Visible = iCCardGlobal.gbLogQuery
 
         mnuGetRecordTaskList.Visible = iCCardGlobal.gbAutoGetRecord
 
-        '##11
         mnu1ConstMeal.Visible = iCCardGlobal.gbConstMeal
         mnu1Patrol.Visible = iCCardGlobal.gbPatrol
         mnu1Attendence.Visible = iCCardGlobal.gbDisplayAttendance
@@ -232,7 +228,6 @@ Partial Public Class frmMainMj
 
 
         mnuControllerCommPasswordSet.Visible = iCCardGlobal.gbControllerCommPassword
-        '#15
         mnuPCCheckAccess.Visible = iCCardGlobal.isSuperManager(iCCardGlobal.currentOperatorPriority) AndAlso iCCardGlobal.gbPCCheckAccess
         mnu1Meeting.Visible = iCCardGlobal.gbMeetingSign
         mnuWarn.Visible = False
