@@ -269,7 +269,7 @@ Partial Public Class frmCardRecords
             If e.Shift And e.Control And e.KeyCode = 73 Then       'ctrl+shift+I
                 copyCardRecord()
             End If
-            If ((e.Control And e.KeyCode = 70) OrElse e.KeyCode = Keys.F3) Then
+            If ((e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3) Then
                 ' One find dialog is reused, and a second request while it is open does nothing.
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
@@ -289,7 +289,7 @@ Partial Public Class frmCardRecords
                     dfrmFind1.Show()
                 End If
             End If
-            If e.KeyCode = 13 Then Me.cmdQuery.PerformClick()
+            If e.KeyCode = Keys.Enter Then Me.cmdQuery.PerformClick()
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try

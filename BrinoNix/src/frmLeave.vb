@@ -472,8 +472,8 @@ Public Class frmLeave
         End If
 
         Try
-            ' Key value 114 is F3, which works alongside Ctrl+F.
-            If (e.Control And e.KeyCode = Asc("F")) OrElse (e.KeyCode = 114) Then
+            ' F3 works alongside Ctrl+F.
+            If (e.Control And e.KeyCode = Asc("F")) OrElse (e.KeyCode = Keys.F3) Then
                 ' Only one find window is kept. If it is already showing, the key press is
                 ' ignored.
                 If dfrmFind1 Is Nothing Then

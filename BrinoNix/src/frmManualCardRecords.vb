@@ -449,7 +449,7 @@ Public Class frmManualCardRecords
         If e.Shift And e.Control And e.KeyCode = Keys.I Then
             copyRecord()
         End If
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Me.cmdQuery.PerformClick()
         End If
         Try

@@ -447,7 +447,7 @@ Partial Public Class frmPatrolData
 
                 ' Don't show the user the printing options dialog box, just print right away
                 .ShowOptionsDialog = False
-                .VarRowHeight = CType(1, C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum)
+                .VarRowHeight = C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum.VariableRowHeightWordWrap
                 ' Margins are in hundredths of an inch: 31 gives 0.31 in left and right, and 100
                 ' gives 1 in top and bottom.
                 Dim m As New Printing.Margins(31, 31, 100, 100)

@@ -286,7 +286,7 @@ Public Class frmPatrolRouteDetail
                 .RepeatColumnHeaders = True
                 .UseGridColors = True
                 .ShowOptionsDialog = False
-                .VarRowHeight = CType(1, C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum)
+                .VarRowHeight = C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum.VariableRowHeightWordWrap
 
                 '打印边界线 
 

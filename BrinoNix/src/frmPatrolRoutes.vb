@@ -274,7 +274,7 @@ Partial Public Class frmPatrolRoutes
                 .RepeatColumnHeaders = True
                 .UseGridColors = True
                 .ShowOptionsDialog = False
-                .VarRowHeight = CType(1, C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum)
+                .VarRowHeight = C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum.VariableRowHeightWordWrap
                 ' Margins are left, right, top and bottom, in hundredths of an inch.
                 Dim margin As New System.Drawing.Printing.Margins(40, 40, 100, 100)
                 .PageSettings.Margins = margin
@@ -336,8 +336,8 @@ Partial Public Class frmPatrolRoutes
 
     Private Sub frmPatrolRoutes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
-            ' 70 is the key code of F, so this matches Ctrl+F or F3.
-            If (e.Control = True And e.KeyCode = 70) OrElse e.KeyCode = Keys.F3 Then
+            ' This matches Ctrl+F or F3.
+            If (e.Control = True And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 If dfrmFind1 Is Nothing Then
                     dfrmFind1 = New dfrmFind
                 ElseIf dfrmFind1.Visible = True Then

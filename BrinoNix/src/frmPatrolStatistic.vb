@@ -359,7 +359,7 @@ Public Class frmPatrolStatistic
                 .RepeatColumnHeaders = True
                 .UseGridColors = True       'This causes the grid to use its own colors when printing
                 .ShowOptionsDialog = False
-                .VarRowHeight = CType(1, C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum)
+                .VarRowHeight = C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum.VariableRowHeightWordWrap
                 ' The preview can change the working directory. It is restored so relative paths
                 ' such as Style\ still resolve.
                 sCurrentDirectory = Environment.CurrentDirectory
@@ -441,8 +441,8 @@ Public Class frmPatrolStatistic
 
     Private Sub frmPatrolStatistic_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_ConsumerName.KeyDown, cbof_Group.KeyDown
         Try
-            ' Ctrl+F (key value 70) or F3 (114) opens the find dialog.
-            If (e.Control = True And e.KeyCode = 70) OrElse e.KeyCode = 114 Then
+            ' Ctrl+F or F3 opens the find dialog.
+            If (e.Control = True And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' A single find dialog is reused, and a second request is ignored while it is
                 ' showing.
                 If dfrmFind1 Is Nothing Then

@@ -192,7 +192,7 @@ Public Class frmShiftData
                 .RepeatColumnHeaders = True
                 .UseGridColors = True
                 .ShowOptionsDialog = False
-                .VarRowHeight = CType(1, C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum)
+                .VarRowHeight = C1.Win.C1TrueDBGrid.PrintInfo.RowHeightEnum.VariableRowHeightWordWrap
                 Dim margins As New System.Drawing.Printing.Margins(31, 31, 100, 100)
                 .PageSettings.Margins = margins
                 ' Print preview can change the working directory, so it is saved and restored
@@ -391,7 +391,7 @@ Public Class frmShiftData
         dtpStartDate.Text = Format(Today, "yyyy-MM-dd")
         cmdPrint.Enabled = False
 
-        Me.C1TDBMain.VScrollBar.Style = CType(1, C1.Win.C1TrueDBGrid.ScrollBarStyleEnum)
+        Me.C1TDBMain.VScrollBar.Style = C1.Win.C1TrueDBGrid.ScrollBarStyleEnum.Always
 
         replaceStr4Control(Me, True)
 

@@ -853,7 +853,7 @@ Public Class frmWatch4SingleClient
                 End If
             Next
             Dim info As String
-            If cardNo <= 15 Then
+            If cardNo <= SPECIAL_CARD_MAXIMIUM Then
                 info = resStr.GetString("strEvent") & " " & cardNo & " [" & bytToStr(status) & "]"
             Else
                 info = cardNo & "  " & consumerName & "  " & IIf(status >= &H80, resStr.GetString("strDenied"), resStr.GetString("strAllowed")) & " [" & bytToStr(status) & "]"
@@ -862,7 +862,7 @@ Public Class frmWatch4SingleClient
             _addInfo(dr, info, status >= &H80)
             If gbWatchingNewRecordBeeper OrElse GetKeyVal("watchingNewRecordBeeper") = "1" Then Beep()
             If recID > 0 AndAlso readerID > 0 Then _capture(readerID, recID)
-            If gbPCCheckAccess AndAlso groupName <> "" AndAlso cardNo > 15 Then _pcCheckAccess(groupName, consumerName, doorID, doorName, readDate)
+            If gbPCCheckAccess AndAlso groupName <> "" AndAlso cardNo > SPECIAL_CARD_MAXIMIUM Then _pcCheckAccess(groupName, consumerName, doorID, doorName, readDate)
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
