@@ -32,19 +32,19 @@ Partial Public Class frmCardRecords
             Dim bDone As Boolean
             ' A value that does not parse as hex, such as text this routine already wrote into
             ' f_WarnType, makes it return with the row unchanged.
-            If Not IsNumeric("&H" & CType(drv, Object).Item("f_WarnType")) Then
+            If Not IsNumeric("&H" & drv.Item("f_WarnType")) Then
                 Exit Sub
             End If
 
             k = -1
             ' The card number doubles as the event source: values up to SPECIAL_CARD_MAXIMUM are
             ' controller event codes, not real cards.
-            alrType = CType(drv, Object).Item("f_CardNO")
+            alrType = drv.Item("f_CardNO")
             lPrivilege = 0
             Try
                 ' The hex text converts implicitly to Integer; if that fails, the error is logged
                 ' and lPrivilege stays 0.
-                lPrivilege = ("&H" & CType(drv, Object).Item("f_WarnType"))
+                lPrivilege = ("&H" & drv.Item("f_WarnType"))
             Catch ex As Exception
                 wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
             End Try
@@ -315,8 +315,8 @@ Partial Public Class frmCardRecords
             ' Slots are sized for the smallest step, so the later larger steps always fit. For
             ' example, with Min 1 and Max 50000, 49999/10000 + 2 = 6.9999, which rounds to 7,
             ' giving 8 slots.
-            ReDim dsAll(CType(Math.Max(0, RecIDMax - RecIDMin) / CType(LoadStep, Double) + 2, Integer))
-            ReDim bDsAllLoaded(CType(Math.Max(0, RecIDMax - RecIDMin) / CType(LoadStep, Double) + 2, Integer))
+            ReDim dsAll(CType(Math.Max(0, RecIDMax - RecIDMin) / LoadStep + 2, Integer))
+            ReDim bDsAllLoaded(CType(Math.Max(0, RecIDMax - RecIDMin) / LoadStep + 2, Integer))
             Dim l1 As Long
             For l1 = 0 To bDsAllLoaded.Length - 1
                 bDsAllLoaded(l1) = False

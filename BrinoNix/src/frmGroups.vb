@@ -283,7 +283,7 @@ Public Class frmGroups
             selectedNode = CType(TreeView1.SelectedNode, wgGroupTreeNode)
             Dim currentNode As wgGroupTreeNode
             If TypeOf e Is MouseEventArgs Then
-                Dim mea As MouseEventArgs = CType(e, MouseEventArgs)
+                Dim mea As MouseEventArgs = e
                 currentNode = TreeView1.GetNodeAt(mea.X, mea.Y)
             End If
             If Not currentNode Is Nothing Then
