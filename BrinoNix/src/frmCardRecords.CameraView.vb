@@ -16,7 +16,6 @@ Partial Public Class frmCardRecords
         Try
             ' Reuse the open window; only build a new one when there is none or it was closed.
             If photoAvi Is Nothing OrElse photoAvi.IsDisposed Then
-                photoAvi = Nothing
                 photoAvi = New dfrmPhotoAvi
                 photoAvi.frmCaller = Me
             End If

@@ -151,7 +151,6 @@ Partial Public Class frmCardRecords
                             Dim mcnDB2 As OleDbConnection = New OleDbConnection(g_cnStrAcc)
                             Dim objCmd2 As OleDbCommand
                             Dim ireader2 As OleDbDataReader
-                            objCmd2 = New OleDbCommand
                             ' Door names of matching readers are appended to the same IN list.
                             ' This statement closes its own IN with ")", while the outer list is
                             ' closed after the loop.
@@ -184,7 +183,6 @@ Partial Public Class frmCardRecords
                                 Dim mcnDB2 As OleDbConnection = New OleDbConnection(g_cnStrAcc)
                                 Dim objCmd2 As OleDbCommand
                                 Dim ireader2 As OleDbDataReader
-                                objCmd2 = New OleDbCommand
                                 objCmd2 = New OleDbCommand("SELECT DISTINCT f_DoorName from v_b_Reader " & _
                                                       "WHERE f_ReaderNO IN ('R1-A','R2-A','R3-A','R4-A') AND " & moreReaderNameFilter & ")", mcnDB2)      'Sql,连接对象
                                 mcnDB2.Open()

@@ -280,7 +280,7 @@ Partial Public Class frmCardRecords
         bAllDataLoaded = False
         Dim updateGrid As New MethodInvoker(AddressOf updateGrid_Invoker)
         Dim cnWk As New OleDb.OleDbConnection(g_cnStrAcc)
-        Dim cmd As New OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim RecIDMin As Long
         Dim RecIDMax As Long
         Dim RecCount As Long

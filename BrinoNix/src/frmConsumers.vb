@@ -324,7 +324,6 @@ Public Class frmConsumers
         Dim sqlConn As OleDb.OleDbConnection
         Dim sqlCommand As OleDb.OleDbCommand
         sqlConn = New OleDb.OleDbConnection(g_cnStrAcc)
-        sqlCommand = New OleDb.OleDbCommand
         sqlCommand = sqlcmdGetRec
         sqlCommand.Connection = sqlConn
         Dim strIDMin As Long = Me.RecIDMin, strIDMax As Long = Me.RecIDMax
@@ -1186,7 +1185,6 @@ Public Class frmConsumers
             ' removes the consumer row. getDeptId uses its own connection, so any group it creates
             ' stays.
             Try
-                str = ""
                 str = " INSERT INTO [t_b_Consumer]([f_ConsumerNO], [f_ConsumerName], [f_GroupID], "
                 str = str & "[f_AttendEnabled], [f_DoorEnabled], [f_BeginYMD], [f_EndYMD],[f_Password], [f_WorkNo])"
                 str = str & "VALUES(?"

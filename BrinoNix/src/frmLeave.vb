@@ -272,7 +272,6 @@ Public Class frmLeave
         Try
             Label1.Select()
             Cursor.Current = Cursors.WaitCursor
-            Cursor.Current = Cursors.WaitCursor
 
             ' With "1>0" always true, each optional filter can be appended with AND whatever
             ' precedes it.

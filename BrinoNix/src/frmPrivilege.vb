@@ -342,7 +342,7 @@ Public Class frmPrivilege
         bAllDataLoaded = False
         Dim InvokerDlg As New MethodInvoker(AddressOf updateGrid_Invoker)
         Dim cn As New OleDb.OleDbConnection(iCCardGlobal.g_cnStrAcc)
-        Dim cmd As New OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim LoopRecPos As Int64
         Dim RecBeginPos, RecEndPos As Int64
         Dim strRecordsPerSide As Object
@@ -558,18 +558,9 @@ Public Class frmPrivilege
     End Sub
 
     Private Sub frmPrivileges_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim tmpobj1 As Object
-
-        tmpobj1 = C1ToolBar1
-        iCCardGlobal.updateColorOfC1ToolBar(tmpobj1)
-        C1ToolBar1 = CType(tmpobj1, C1.Win.C1Command.C1ToolBar)
-
-        tmpobj1 = Me
-        iCCardGlobal.replaceStr4Control(tmpobj1, True)
-
-        tmpobj1 = C1CMnuMain
-        iCCardGlobal.replaceStr4Control(tmpobj1, True)
-        C1CMnuMain = CType(tmpobj1, C1.Win.C1Command.C1ContextMenu)
+        iCCardGlobal.updateColorOfC1ToolBar(C1ToolBar1)
+        iCCardGlobal.replaceStr4Control(Me, True)
+        iCCardGlobal.replaceStr4Control(C1CMnuMain, True)
 
         startSlowThread = New System.Threading.Thread(AddressOf startSlow)
         startSlowThread.CurrentUICulture = New System.Globalization.CultureInfo(iCCardGlobal.g_CultureInfoStr, False)
