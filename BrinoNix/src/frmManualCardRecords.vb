@@ -291,7 +291,7 @@ Public Class frmManualCardRecords
         System.Windows.Forms.Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub frmCardRecords_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmManualCardRecords_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         updateColorOfC1ToolBar(C1ToolBar1)
 
         Me.cboEnd.SelectedIndex = 0

@@ -121,7 +121,7 @@ Public Class frmMeetings
             wgDebugWrite(ex.Message, EventLogEntryType.Error)
         End Try
     End Sub
-    Private Sub frmControlSegs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMeetings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         updateColorOfC1ToolBar(C1ToolBar1)
         replaceStr4Control(Me, True)
         '放到单独的线程中进行, 主要是GUI程序中容易出现线程之间通讯的问题, 速度虽不易感受到, 但通过观察线程计数器, 会发现有显著提高.

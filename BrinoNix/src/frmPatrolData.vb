@@ -279,7 +279,7 @@ Partial Public Class frmPatrolData
         End Try
     End Sub
 
-    Private Sub dfrmAttendenceData_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmPatrolData_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         updateColorOfC1ToolBar(Me.C1ToolBar1)
 

@@ -149,7 +149,7 @@ Public Class frmPatrolRouteDetail
         End Try
     End Sub
 
-    Private Sub frmControllers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPatrolRouteDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         updateColorOfC1ToolBar(C1ToolMain)
 
         ' KeyPreview lets the form see Ctrl+F and F3 before the focused control does.

@@ -144,7 +144,7 @@ Partial Public Class frmPatrolRoutes
     End Sub
 
     Private dfrmFind1 As New dfrmFind
-    Private Sub frmControllers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPatrolRoutes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         updateColorOfC1ToolBar(C1ToolMain)
 
         ' Needed so the form's KeyDown sees Ctrl+F and F3 before the focused control does.

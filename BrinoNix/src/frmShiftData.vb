@@ -373,7 +373,7 @@ Public Class frmShiftData
 
 
     End Sub
-    Private Sub frmCardRecords_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmShiftData_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Call updateColorOfC1ToolBar(C1ToolBar1)
         Me.KeyPreview = True
         cmdExportToExcel.Enabled = False
@@ -607,7 +607,7 @@ Public Class frmShiftData
     End Sub
 
     Dim dfrmFind1 As New dfrmFind
-    Private Sub frmCardRecords_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
+    Private Sub frmShiftData_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
         Try
             ' VB And binds tighter than Or, so this tests (Ctrl And F) Or F3.
             If e.Control And e.KeyCode = Keys.F Or e.KeyCode = Keys.F3 Then
