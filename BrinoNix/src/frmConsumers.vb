@@ -127,13 +127,13 @@ Public Class frmConsumers
                 wgDebugWrite(exp.ToString, EventLogEntryType.Error)
             End Try
 
-            Dim allowAdd As Integer
-            Dim allowDelete As Integer
-            Dim allowUpdate As Integer
-            ' When the privilege lookup succeeds with allowAdd <= 0 and allowDelete > 0, all add,
+            Dim fullControl As Integer
+            Dim query As Integer
+            Dim modify As Integer
+            ' When the privilege lookup succeeds with fullControl <= 0 and query > 0, all add,
             ' edit, delete and batch commands are hidden.
-            If getOperatorPrivilege(allowAdd, allowDelete, allowUpdate, currentOperatorID, "frmConsumers", "") _
-                AndAlso (allowAdd <= 0) AndAlso (allowDelete > 0) Then      ' 没有增加权限，有删改权限
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmConsumers", "") _
+                AndAlso (fullControl <= 0) AndAlso (query > 0) Then      ' 没有完全控制权限，有查询权限
                 cmdAddByReader.Visible = False
                 cmdDelete.Visible = False
                 cmdEdit.Visible = False

@@ -74,9 +74,9 @@ Public Class frmControlSegs
         Try
             updateColorOfC1ToolBar(Me.C1ToolBar1)
 
-            Dim canView, canEdit, canDelete As Integer
-            If getOperatorPrivilege(canView, canEdit, canDelete, currentOperatorID, "frmControlSegs", "") Then
-                If canView <= 0 AndAlso canEdit > 0 Then
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmControlSegs", "") Then
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNew.Visible = False

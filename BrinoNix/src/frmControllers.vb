@@ -139,11 +139,11 @@ Public Class frmControllers
         ' run in main thread
         Application.DoEvents()
         Try
-            Dim p1, p2, p3 As Integer
-            If getOperatorPrivilege(p1, p2, p3, currentOperatorID, "frmControllers", "") Then
-                ' When p1 is not positive but p2 is, all commands that change data are hidden,
-                ' leaving view and print.
-                If p1 <= 0 AndAlso p2 > 0 Then
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmControllers", "") Then
+                ' When fullControl is not positive but query is, all commands that change data are
+                ' hidden, leaving view and print.
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNew.Visible = False

@@ -211,14 +211,14 @@ Public Class frmGroups
         Try
             Application.DoEvents()
 
-            Dim blnHasPriv As Integer
-            Dim intUserType As Integer
-            Dim blnNeedPrivilege As Integer
-            If getOperatorPrivilege(blnHasPriv, intUserType, blnNeedPrivilege, currentOperatorID, "frmGroups", "") Then
+            Dim fullControl As Integer
+            Dim query As Integer
+            Dim modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmGroups", "") Then
                 ' Change commands are hidden only when the privilege lookup succeeds and
-                ' reports no privilege for a user type above 0. If the lookup returns False,
+                ' reports no full control but a query right. If the lookup returns False,
                 ' the commands stay visible.
-                If blnHasPriv <= 0 And intUserType > 0 Then
+                If fullControl <= 0 And query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNewDept.Visible = False

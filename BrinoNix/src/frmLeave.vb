@@ -160,7 +160,7 @@ Public Class frmLeave
         Cursor.Current = Cursors.Default
     End Sub
     Private Sub frmLeave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim _visible4Edit, _visible4New, _visible4Delete As Integer
+        Dim fullControl, query, modify As Integer
 
         updateColorOfC1ToolBar(C1ToolBar1)
 
@@ -183,11 +183,11 @@ Public Class frmLeave
 
         Me.KeyPreview = True
 
-        ' Operators without edit rights but with the "new" right lose add, delete and leave-type
-        ' commands.
-        If getOperatorPrivilege(_visible4Edit, _visible4New, _visible4Delete, currentOperatorID, "frmLeave", "") Then
-            If _visible4Edit <= 0 Then
-                If _visible4New > 0 Then
+        ' Operators without full control but with the query right lose add, delete and
+        ' leave-type commands.
+        If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmLeave", "") Then
+            If fullControl <= 0 Then
+                If query > 0 Then
                     cmdAdd.Visible = False
                     cmdDel.Visible = False
                     cmdHolidayType.Visible = False

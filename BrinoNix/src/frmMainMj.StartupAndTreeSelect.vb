@@ -77,14 +77,14 @@ Partial Public Class frmMainMj
         ' managers, and whichever of the two runs last decides.
         mnuLogQuery.Visible = iCCardGlobal.isSuperManager(iCCardGlobal.currentOperatorPriority) AndAlso iCCardGlobal.gbLogQuery
         Try
-            Dim operPriS, operPriI, operPriII As Integer
+            Dim fullControl, query, modify As Integer
             ' The results are written back to the global flags, so anything that reads
             ' gbAutoGetRecord or gbAutoUploadPrivilege later also sees them turned off for this
             ' operator.
-            If (iCCardGlobal.getOperatorPrivilege(operPriI, operPriS, operPriII, iCCardGlobal.currentOperatorID, "dfrmGetRecordTaskList", "") AndAlso operPriI = 0) Then
+            If (iCCardGlobal.getOperatorPrivilege(fullControl, query, modify, iCCardGlobal.currentOperatorID, "dfrmGetRecordTaskList", "") AndAlso fullControl = 0) Then
                 iCCardGlobal.gbAutoGetRecord = False
             End If
-            If (iCCardGlobal.getOperatorPrivilege(operPriI, operPriS, operPriII, iCCardGlobal.currentOperatorID, "dfrmUploadPrivilegeTaskList", "") AndAlso operPriI = 0) Then
+            If (iCCardGlobal.getOperatorPrivilege(fullControl, query, modify, iCCardGlobal.currentOperatorID, "dfrmUploadPrivilegeTaskList", "") AndAlso fullControl = 0) Then
                 iCCardGlobal.gbAutoUploadPrivilege = False
             End If
         Catch ex As Exception

@@ -462,15 +462,15 @@ Partial Public Class frmMainMj
 
     ''' <summary>
     ''' If getOperatorPrivilege returns False, nothing is hidden. With onlyFullControlEnabled
-    ''' the entry needs fControl nonzero. Otherwise either fControl or fModify (the Read right)
+    ''' the entry needs fullControl nonzero. Otherwise either fullControl or query (the Read right)
     ''' keeps it.
     ''' </summary>
     Private Sub _delOneForm(ByVal formName As String, ByVal ctrl As Object, Optional ByVal onlyFullControlEnabled As Boolean = False)
-        Dim fControl As Integer, fModify As Integer, fQuery As Integer
+        Dim fullControl As Integer, query As Integer, modify As Integer
         Try
-            If getOperatorPrivilege(fControl, fModify, fQuery, currentOperatorID, formName, "") Then
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, formName, "") Then
                 If onlyFullControlEnabled Then
-                    If fControl = 0 Then
+                    If fullControl = 0 Then
                         ' ctrl is Object, so Visible is late-bound and fails at run time if
                         ' the object has no such property. That failure is only logged.
                         ctrl.Visible = False
@@ -479,7 +479,7 @@ Partial Public Class frmMainMj
                     End If
                 Else
                     ' This hides the entry only when both full control and read rights are zero.
-                    If fControl = 0 And fModify = 0 Then
+                    If fullControl = 0 And query = 0 Then
                         ctrl.Visible = False
                         delwgTreeNode(formName)
                     End If

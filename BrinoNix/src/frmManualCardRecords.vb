@@ -276,10 +276,10 @@ Public Class frmManualCardRecords
         cbof_Group.SelectedIndex = 0
         cbof_ConsumerName.SelectedIndex = 0
         C1TDBMain.AllowUpdate = False
-        Dim rLevel, rEdit, um As Integer
-        ' Add and delete are hidden only when the privilege lookup succeeds with rLevel <= 0 and
-        ' rEdit > 0.
-        If getOperatorPrivilege(rLevel, rEdit, um, currentOperatorID, "frmManualCardRecords", "") AndAlso rLevel <= 0 AndAlso rEdit > 0 Then
+        Dim fullControl, query, modify As Integer
+        ' Add and delete are hidden only when the privilege lookup succeeds with fullControl <= 0
+        ' and query > 0.
+        If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmManualCardRecords", "") AndAlso fullControl <= 0 AndAlso query > 0 Then
             Me.cmdDel.Visible = False
             Me.cmdAdd.Visible = False
         End If

@@ -249,14 +249,14 @@ Partial Public Class frmPatrolData
             getAttendenceParam()
             _tdbStyle()
 
-            Dim PVG_ADD As Integer
-            Dim PVG_DEL As Integer
-            Dim PVG_MDY As Integer
-            If getOperatorPrivilege(PVG_ADD, PVG_DEL, PVG_MDY, currentOperatorID, "frmAttendenceData", "") Then
-                ' The button is hidden only when add is not granted but delete is. Every other
-                ' combination leaves it as designed.
-                If PVG_ADD <= 0 Then
-                    If PVG_DEL > 0 Then
+            Dim fullControl As Integer
+            Dim query As Integer
+            Dim modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmAttendenceData", "") Then
+                ' The button is hidden only when full control is not granted but query is. Every
+                ' other combination leaves it as designed.
+                If fullControl <= 0 Then
+                    If query > 0 Then
                         Me.cmdCreateReports.Visible = False
                     End If
                 End If

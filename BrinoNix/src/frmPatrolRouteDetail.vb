@@ -126,12 +126,12 @@ Public Class frmPatrolRouteDetail
         Try
             Application.DoEvents()
 
-            Dim pv As Integer, pr As Integer, pe As Integer
+            Dim fullControl As Integer, query As Integer, modify As Integer
 
-            If (getOperatorPrivilege(pv, pr, pe, currentOperatorID, "frmPatrolRoutes", "") = True) Then
-                ' An operator with pv at zero or less but pr above zero is view-only, so new, edit
-                ' and delete are hidden.
-                If pv <= 0 AndAlso pr > 0 Then
+            If (getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmPatrolRoutes", "") = True) Then
+                ' An operator with fullControl at zero or less but query above zero is view-only, so
+                ' new, edit and delete are hidden.
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNew.Visible = False

@@ -152,10 +152,10 @@ Public Class frmPatrolStatistic
             ' next line depends on that.
             cbof_Group.SelectedIndex = 0
             cbof_ConsumerName.SelectedIndex = 0
-            Dim iAddData, iModify, iDelete As Integer
-            If getOperatorPrivilege(iAddData, iModify, iDelete, currentOperatorID, "frmAttStatistic", "") = True Then
-                ' An operator with modify rights but no add rights cannot generate report data.
-                If iAddData <= 0 AndAlso iModify > 0 Then
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmAttStatistic", "") = True Then
+                ' An operator with query rights but no full control cannot generate report data.
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdCreateReports.Visible = False
                 End If
             End If

@@ -98,11 +98,11 @@ Public Class frmPatrolTask
             Application.DoEvents()
 
             'set privilege
-            Dim allow_query As Integer
-            Dim allow_create As Integer
-            Dim allow_modify As Integer
-            If getOperatorPrivilege(allow_query, allow_create, allow_modify, currentOperatorID, "frmPatrolRoutes", "") Then
-                If allow_query <= 0 AndAlso allow_create > 0 Then
+            Dim fullControl As Integer
+            Dim query As Integer
+            Dim modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmPatrolRoutes", "") Then
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNew.Visible = False

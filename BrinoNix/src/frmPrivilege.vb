@@ -129,9 +129,9 @@ Public Class frmPrivilege
 
         ' The batch command starts hidden for every operator; only Ctrl+Shift+Q shows it.
         Me.cmdBatchPrivilege.Visible = False
-        Dim operatorLevelID As Integer, operatorTypeID As Integer, canReadOnly As Integer
-        ' Operators with a level of 0 or lower and a positive type lose all editing commands.
-        If iCCardGlobal.getOperatorPrivilege(operatorLevelID, operatorTypeID, canReadOnly, iCCardGlobal.currentOperatorID, "frmPrivilege", "") AndAlso operatorLevelID <= 0 AndAlso operatorTypeID > 0 Then
+        Dim fullControl As Integer, query As Integer, modify As Integer
+        ' Operators without full control but with the query right lose all editing commands.
+        If iCCardGlobal.getOperatorPrivilege(fullControl, query, modify, iCCardGlobal.currentOperatorID, "frmPrivilege", "") AndAlso fullControl <= 0 AndAlso query > 0 Then
             Me.cmdBatchPrivilege.Visible = False
             Me.cmdDeleteOnePrivilege.Visible = False
             Me.cmdChangePrivilegeByConsumer.Visible = False

@@ -37,10 +37,10 @@ Public Class frmShiftAttStatistic
             dtpEndDate.Value = Now.Date
             _dataTableLoad()
             cbof_Group.SelectedIndex = 0
-            Dim iAddData, iModify, iDelete As Integer
-            If getOperatorPrivilege(iAddData, iModify, iDelete, currentOperatorID, "frmAttStatistic", "") = True Then
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmAttStatistic", "") = True Then
                 ' Read-only rights see the report but do not create it.
-                If iAddData <= 0 AndAlso iModify > 0 Then cmdCreateReports.Visible = False
+                If fullControl <= 0 AndAlso query > 0 Then cmdCreateReports.Visible = False
             End If
             getLogCreateReport()
             If bLogCreateReport Then cmdQuery.PerformClick()

@@ -328,7 +328,7 @@ Public Class frmShiftData
     End Sub
     Public Sub startSlow_Invoker()
         Dim tmpCursor As Cursor = Cursor.Current
-        Dim pView, pExport, pEditRight As Integer
+        Dim fullControl, query, modify As Integer
 
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -343,13 +343,13 @@ Public Class frmShiftData
             replaceStr4Control(Me, True)
 
             bDontDisplayMsg = True
-            If getOperatorPrivilege(pView, pExport, pEditRight, currentOperatorID, "frmShiftData", "") Then
-                ' pView > 0 leaves every command as designed. Otherwise, export-only rights hide
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmShiftData", "") Then
+                ' fullControl > 0 leaves every command as designed. Otherwise, query-only rights hide
                 ' all commands that change schedules.
-                If pView > 0 Then
+                If fullControl > 0 Then
                     'ignore all enable property
                 Else
-                    If pExport > 0 Then
+                    If query > 0 Then
                         cmdAutoArrange.Visible = False
                         cmdClearAll.Visible = False
                         cmdDelete.Visible = False

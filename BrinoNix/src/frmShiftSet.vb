@@ -167,9 +167,9 @@ Public Class frmShiftSet
             ' blocks the UI thread.
             Application.DoEvents()
 
-            Dim canView, canEdit, canDelete As Integer
-            If getOperatorPrivilege(canView, canEdit, canDelete, currentOperatorID, "frmShiftSet", "") Then
-                If canView <= 0 AndAlso canEdit > 0 Then
+            Dim fullControl, query, modify As Integer
+            If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "frmShiftSet", "") Then
+                If fullControl <= 0 AndAlso query > 0 Then
                     cmdDelete.Visible = False
                     cmdEdit.Visible = False
                     cmdNew.Visible = False
