@@ -28,7 +28,7 @@ Partial Public Class frmCardRecords
             Dim i As Long
             Dim sTemp As String
             Dim k As Integer
-            Dim sSQL As String
+            Dim sAlarm As String
             Dim bDone As Boolean
             ' A value that does not parse as hex, such as text this routine already wrote into
             ' f_WarnType, makes it return with the row unchanged.
@@ -186,13 +186,13 @@ Partial Public Class frmCardRecords
                 ' &HA1 is labelled A2, &HA2 is labelled A3, and any other code is labelled A1.
                 Select Case lPrivilege
                     Case &HA1
-                        sSQL = "A2 " & resStr.GetString("str24Hour") '"24小时防劫"
+                        sAlarm = "A2 " & resStr.GetString("str24Hour") '"24小时防劫"
                     Case &HA2
-                        sSQL = "A3 " & resStr.GetString("strEmergencyCall") '"紧急呼唤"
+                        sAlarm = "A3 " & resStr.GetString("strEmergencyCall") '"紧急呼唤"
                     Case Else
-                        sSQL = "A1 " & resStr.GetString("strGuardAgainstTheft") '"防盗报警"
+                        sAlarm = "A1 " & resStr.GetString("strGuardAgainstTheft") '"防盗报警"
                 End Select
-                drv.Item("f_ConsumerName") = sSQL
+                drv.Item("f_ConsumerName") = sAlarm
                 drv.Item("f_WarnType") = "" & drv.Item("f_ConsumerName")
             ElseIf alrType >= 8 AndAlso alrType <= 15 AndAlso lPrivilege = &H0 Then
                 Dim bIsTrue As Boolean

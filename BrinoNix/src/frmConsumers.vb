@@ -326,13 +326,13 @@ Public Class frmConsumers
         sqlConn = New OleDb.OleDbConnection(g_cnStrAcc)
         sqlCommand = sqlcmdGetRec
         sqlCommand.Connection = sqlConn
-        Dim strIDMin As Long = Me.RecIDMin, strIDMax As Long = Me.RecIDMax
+        Dim idMin As Long = Me.RecIDMin, idMax As Long = Me.RecIDMax
         Dim ii As Long
         Try
             Dim idTopMin As Long, idTopMax As Long
             Try
                 Dim ii2 As Long = 0
-                idTopMin = strIDMin
+                idTopMin = idMin
                 ' The first chunk covers only 101 IDs (min to min+100), so the grid gets its first
                 ' rows from a small query. Each later chunk covers 10001 IDs. Example with min 1:
                 ' 1-101, 102-10102, 10103-20103, 20104-30104.
@@ -341,8 +341,8 @@ Public Class frmConsumers
                 ' division gives a Double that is rounded when converted. Example: min 1, max
                 ' 25000 gives 24999 / 10000 = 2.4999, plus 2 = 4.4999, rounded to 4, so five slots
                 ' (0 to 4).
-                ReDim dsAll(Math.Max(0, strIDMax - strIDMin) / 10000 + 2)
-                ReDim bDsAllLoaded(Math.Max(0, strIDMax - strIDMin) / 10000 + 2)
+                ReDim dsAll(Math.Max(0, idMax - idMin) / 10000 + 2)
+                ReDim bDsAllLoaded(Math.Max(0, idMax - idMin) / 10000 + 2)
                 For ii = 0 To bDsAllLoaded.Length - 1
                     bDsAllLoaded(ii) = False
                 Next
@@ -362,7 +362,7 @@ Public Class frmConsumers
                     bDsAllLoaded(ii2) = True
 
                     ' 检测是否已加载到最后
-                    If idTopMax > strIDMax OrElse ii2 >= dsAll.Length - 1 Then
+                    If idTopMax > idMax OrElse ii2 >= dsAll.Length - 1 Then
                         Me.bAllDataLoaded = True
                         Me.BeginInvoke(md)
                         Exit While
@@ -451,11 +451,11 @@ Public Class frmConsumers
             End Try
 
             ' 创建查询命令
-            Dim cmdNoUse As OleDb.OleDbCommand
-            cmdNoUse = New OleDb.OleDbCommand
-            cmdNoUse.CommandText = ""
+            Dim cmdGetRec As OleDb.OleDbCommand
+            cmdGetRec = New OleDb.OleDbCommand
+            cmdGetRec.CommandText = ""
             ' loadData takes this command and sets its connection and query text itself.
-            sqlcmdGetRec = cmdNoUse
+            sqlcmdGetRec = cmdGetRec
 
             ' An unfinished load is aborted before a new one starts, because both would write to
             ' dsAll, bDsAllLoaded and loadedDsIndex.
@@ -995,7 +995,7 @@ Public Class frmConsumers
 
             Dim dvExcel As New DataView(dtExcel.Tables("userInfo"))
 
-            Dim onlyUpdate As Integer = 0
+            Dim importedCount As Integer = 0
             recNum = dvExcel.Count
             _displayProc()
 
@@ -1040,7 +1040,7 @@ Public Class frmConsumers
                         NoMax = Math.Max(NoMax, CLng(strUserNO))
                     End If
                     If addConsumerNew(strUserNO, strUserName, strCardNO, strDeptNo, strWorkNo) > 0 Then
-                        onlyUpdate += 1
+                        importedCount += 1
                         NoMax += 1
                     Else
                         errMsg &= strUserName & ","
@@ -1066,8 +1066,8 @@ Public Class frmConsumers
                 MsgBox(resStr.GetString("strNotImportedUsers") & ": [" & errNum & resStr.GetString("strUnit") & "]" & vbCrLf & errMsg & vbCrLf & vbCrLf & resStr.GetString("strNotes") & wgTools.GetKeyVal("registerCardMinNo"), MsgBoxStyle.OkOnly, MSGTITLE)
                 wgLog(resStr.GetString("strNotImportedUsers") & ": [" & errNum & resStr.GetString("strUnit") & "]" & vbCrLf & errMsg & vbCrLf & vbCrLf & resStr.GetString("strNotes") & wgTools.GetKeyVal("registerCardMinNo"), EventLogEntryType.Information, Nothing)
             End If
-            wgLog(Me.C1CommandLink14.Text & ": " & onlyUpdate, EventLogEntryType.Information, Nothing)
-            MsgBox(Me.C1CommandLink14.Text & ": " & onlyUpdate, MsgBoxStyle.OkOnly, MSGTITLE)
+            wgLog(Me.C1CommandLink14.Text & ": " & importedCount, EventLogEntryType.Information, Nothing)
+            MsgBox(Me.C1CommandLink14.Text & ": " & importedCount, MsgBoxStyle.OkOnly, MSGTITLE)
 
             _dataRefresh()
         Catch exp As Exception

@@ -40,7 +40,7 @@ Public Class frmControllers
         ' The adapter and its query are built once, so the operator filter from the first call
         ' holds for the form's lifetime.
         If da Is Nothing Then
-            Dim g_cnAcc As New OleDbConnection(g_cnStrAcc)
+            Dim cn As New OleDbConnection(g_cnStrAcc)
             Dim cmd As New OleDbCommand
             Dim findStr As String
 
@@ -49,17 +49,17 @@ Public Class frmControllers
                 If isSqlServer Then
                     ' Controller numbers are sorted as integers so "10" follows "9"; a null number
                     ' sorts as 0.
-                    cmd = New OleDbCommand("SELECT * from t_b_Controller ORDER BY CONVERT(Integer , ISNULL(f_ControllerNO,0))", g_cnAcc)
+                    cmd = New OleDbCommand("SELECT * from t_b_Controller ORDER BY CONVERT(Integer , ISNULL(f_ControllerNO,0))", cn)
                 Else
                     ' Prefixing "0" makes an empty number read as 0 and leaves others unchanged,
                     ' e.g. "0" & "12" gives "012", then 12.
-                    cmd = New OleDbCommand("SELECT * from t_b_Controller ORDER BY CLNG(0 & [f_ControllerNO])", g_cnAcc)
+                    cmd = New OleDbCommand("SELECT * from t_b_Controller ORDER BY CLNG(0 & [f_ControllerNO])", cn)
                 End If
             Else
                 If isSqlServer Then
-                    cmd = New OleDbCommand("SELECT * from t_b_Controller WHERE f_ControllerID IN " & findStr & " ORDER BY CONVERT(Integer , ISNULL(f_ControllerNO,0))", g_cnAcc)
+                    cmd = New OleDbCommand("SELECT * from t_b_Controller WHERE f_ControllerID IN " & findStr & " ORDER BY CONVERT(Integer , ISNULL(f_ControllerNO,0))", cn)
                 Else
-                    cmd = New OleDbCommand("SELECT * from t_b_Controller WHERE f_ControllerID IN " & findStr & "  ORDER BY CLNG(0 & [f_ControllerNO])", g_cnAcc)
+                    cmd = New OleDbCommand("SELECT * from t_b_Controller WHERE f_ControllerID IN " & findStr & "  ORDER BY CLNG(0 & [f_ControllerNO])", cn)
                 End If
 
             End If
@@ -237,25 +237,25 @@ Public Class frmControllers
     End Sub
 
     Private Function _deleteController(ByVal id As Long) As Boolean
-        Dim g_cnAcc As New OleDbConnection(g_cnStrAcc)
+        Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim r As Boolean = False
         Dim param1 As Long = id
         Try
-            If g_cnAcc.State <> ConnectionState.Open Then g_cnAcc.Open()
+            If cn.State <> ConnectionState.Open Then cn.Open()
             'Delete Records
             Dim sql1 As String
             Dim cmd1 As OleDbCommand
             Dim i As Integer
             ' The transaction is issued as SQL text on this one connection, so every statement up
-            ' to COMMIT must use g_cnAcc or it falls outside the rollback.
+            ' to COMMIT must use cn or it falls outside the rollback.
             sql1 = "BEGIN TRANSACTION"
 
-            cmd1 = New OleDbCommand(sql1, g_cnAcc)
+            cmd1 = New OleDbCommand(sql1, cn)
             cmd1.ExecuteNonQuery()
             Try
                 sql1 = " delete from [t_b_Controller] "
                 sql1 = sql1 & "  WHERE [f_ControllerID]=" & (param1)
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 i = cmd1.ExecuteNonQuery()
 
                 sql1 = " DELETE FROM [t_b_Door] "
@@ -263,7 +263,7 @@ Public Class frmControllers
                 ' parks the current ones under the same number; swapping the two steps would
                 ' delete the doors just parked.
                 sql1 = sql1 & "  WHERE [f_ControllerID]=" & (600000 + param1)
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 i = cmd1.ExecuteNonQuery()
 
                 ' Doors are set aside, not deleted: their controller ID moves up by 600000 and
@@ -276,24 +276,24 @@ Public Class frmControllers
                     sql1 = sql1 & " , [f_DoorName] =  [f_DoorName] +  CSTR(600000+[f_ControllerID])"
                 End If
                 sql1 = sql1 & "  WHERE [f_ControllerID]=" & (param1)
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 i = cmd1.ExecuteNonQuery()
 
                 ' Readers are moved to the same offset ID as their doors, so the two stay paired.
                 sql1 = " Update [t_b_Reader] SET [f_ControllerID] = 600000+[f_ControllerID] "
                 sql1 = sql1 & "  WHERE [f_ControllerID]=" & (param1)
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 i = cmd1.ExecuteNonQuery()
 
 
                 sql1 = "COMMIT TRANSACTION"
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 cmd1.ExecuteNonQuery()
                 r = True
             Catch exc2 As System.Exception
                 wgDebugWrite(exc2.ToString, EventLogEntryType.Error)
                 sql1 = "ROLLBACK TRANSACTION"
-                cmd1 = New OleDbCommand(sql1, g_cnAcc)
+                cmd1 = New OleDbCommand(sql1, cn)
                 cmd1.ExecuteNonQuery()
                 MsgBox(resStr.GetString("strDeleteFailed"), MsgBoxStyle.Critical, MSGTITLE)
             End Try
@@ -301,7 +301,7 @@ Public Class frmControllers
             wgDebugWrite(exg.ToString, EventLogEntryType.Error)
             MsgBox(exg.Message, MsgBoxStyle.Critical, MSGTITLE)
         Finally
-            If g_cnAcc.State <> ConnectionState.Closed Then g_cnAcc.Close()
+            If cn.State <> ConnectionState.Closed Then cn.Close()
         End Try
         Return r
     End Function

@@ -80,7 +80,7 @@ Public Class frmLeave
         Try
             Dim cmd As New OleDb.OleDbCommand("SELECT * from t_b_Group order by f_GroupName ASC", cn)
             Dim dr As OleDb.OleDbDataReader
-            Dim StrTmp, b As String
+            Dim groupName, groupID As String
             Try
                 cn.Open()
                 dr = cmd.ExecuteReader()
@@ -90,10 +90,10 @@ Public Class frmLeave
                 ' an empty ID.
                 arrGroupID.Add("")
                 While dr.Read()
-                    StrTmp = SetObjToStr(dr.Item(1))
-                    b = SetObjToStr(dr.Item(0))
-                    cbof_Group.Items.Add(StrTmp)
-                    arrGroupID.Add(b)
+                    groupName = SetObjToStr(dr.Item(1))
+                    groupID = SetObjToStr(dr.Item(0))
+                    cbof_Group.Items.Add(groupName)
+                    arrGroupID.Add(groupID)
                 End While
             Catch exp As Exception
                 wgDebugWrite(exp.ToString, EventLogEntryType.Error)

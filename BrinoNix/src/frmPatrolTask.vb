@@ -19,16 +19,16 @@ Public Class frmPatrolTask
     End Sub
 
     Private Sub _dataRefresh()
-        Dim cm As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim cn As OleDb.OleDbConnection
 
         cn = New OleDb.OleDbConnection(g_cnStrAcc)
 
         If da Is Nothing Then
-            cm = New OleDb.OleDbCommand( _
+            cmd = New OleDb.OleDbCommand( _
                     "SELECT * from v_d_Patrol_TaskList", cn)
             ds = New DataSet("v_b_Patrol_RouteList")
-            da = New OleDb.OleDbDataAdapter(cm)
+            da = New OleDb.OleDbDataAdapter(cmd)
         End If
 
         Try
@@ -163,13 +163,13 @@ Public Class frmPatrolTask
     End Sub
 
     Private Sub _deletePatrolTask(ByVal id As Long)
-        Dim cm As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim cn As OleDb.OleDbConnection
         Dim affectedRows As Integer
-        Dim t_patrolPointID As Long
+        Dim taskID As Long
 
         cn = New OleDb.OleDbConnection(g_cnStrAcc)
-        t_patrolPointID = id
+        taskID = id
 
         Try
             If cn.State <> ConnectionState.Open Then
@@ -178,10 +178,10 @@ Public Class frmPatrolTask
 
             Dim strSQL As String
             strSQL = " DELETE FROM [t_d_Patrol_TaskList] "
-            strSQL = strSQL & "  WHERE [f_TaskID]=" & CStr(t_patrolPointID)
+            strSQL = strSQL & "  WHERE [f_TaskID]=" & CStr(taskID)
 
-            cm = New OleDb.OleDbCommand(strSQL, cn)
-            affectedRows = cm.ExecuteNonQuery
+            cmd = New OleDb.OleDbCommand(strSQL, cn)
+            affectedRows = cmd.ExecuteNonQuery
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             MsgBox(ex.Message, MsgBoxStyle.Critical, MSGTITLE)

@@ -345,11 +345,11 @@ Public Class frmPrivilege
         Dim cmd As OleDb.OleDbCommand
         Dim LoopRecPos As Int64
         Dim RecBeginPos, RecEndPos As Int64
-        Dim strRecordsPerSide As Object
+        Dim blockWidth As Object
         Dim maxRecPos As Int64
 
         ' Width for the blocks after the first; the first block is kept at 101 IDs.
-        strRecordsPerSide = 10000
+        blockWidth = 10000
 
         cmd = sqlcmdGetRec
         cmd.Connection = cn
@@ -376,8 +376,8 @@ Public Class frmPrivilege
             ' One slot per block, sized as if every block after the first spans 10000 IDs, plus
             ' two spare. Example: IDs 1 to 25000 give 24999 / 10000 + 2 = 4.4999, which becomes
             ' the bound 4, so slots 0 to 4.
-            ReDim dsAll(Math.Max(0, maxRecPos - LoopRecPos) / strRecordsPerSide + 2)
-            ReDim bDsAllLoaded(Math.Max(0, maxRecPos - LoopRecPos) / strRecordsPerSide + 2)
+            ReDim dsAll(Math.Max(0, maxRecPos - LoopRecPos) / blockWidth + 2)
+            ReDim bDsAllLoaded(Math.Max(0, maxRecPos - LoopRecPos) / blockWidth + 2)
             For i = 0 To bDsAllLoaded.Length - 1
                 bDsAllLoaded(i) = False
             Next
@@ -448,7 +448,7 @@ Public Class frmPrivilege
                         ' 2 is 10103..20103. Blocks are ID ranges, not row counts, so gaps in
                         ' f_RecID or extra conditions make a block smaller or empty.
                         RecBeginPos = RecEndPos + 1
-                        RecEndPos = RecBeginPos + strRecordsPerSide
+                        RecEndPos = RecBeginPos + blockWidth
                         If wgTools.SetObjToStr(Me.selectedDoorName) <> "" Then
                             cmd.CommandText = sql_selection & " where [f_RecID] >= " & RecBeginPos & " AND [f_RecID] <= " & RecEndPos & " AND  f_DoorFullName=" + wgTools.PrepareStr(Me.selectedDoorName, False, "") + " " _
                               & selectedUsersWithSort
@@ -465,10 +465,10 @@ Public Class frmPrivilege
                     ' blocks 1 to 10 span 10001, blocks 11 to 20 span 100001, and later ones
                     ' 400001.
                     If curOffsetBlockNum = 10 Then
-                        strRecordsPerSide = 100000
+                        blockWidth = 100000
                     End If
                     If curOffsetBlockNum = 20 Then
-                        strRecordsPerSide = 400000
+                        blockWidth = 400000
                     End If
                 Loop
                 iCCardGlobal.gDebugTime("_GetRecordc")

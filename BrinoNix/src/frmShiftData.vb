@@ -259,7 +259,7 @@ Public Class frmShiftData
 
     Private Sub _dataTableGroupLoad()
         '2 refresh groups - group info includes in userTable
-        Dim curRef, GroupRef As String
+        Dim groupID, groupName As String
 
         Dim dr As OleDb.OleDbDataReader
         Dim cnOLEDB As OleDb.OleDbConnection
@@ -279,11 +279,11 @@ Public Class frmShiftData
 
                 While dr.Read()
                     ' Column 1 holds the group name and column 0 its ID.
-                    GroupRef = SetObjToStr(dr.Item(1))
-                    curRef = SetObjToStr(dr.Item(0))
+                    groupName = SetObjToStr(dr.Item(1))
+                    groupID = SetObjToStr(dr.Item(0))
 
-                    cbof_Group.Items.Add(GroupRef)
-                    arrGroupID.Add(curRef)
+                    cbof_Group.Items.Add(groupName)
+                    arrGroupID.Add(groupID)
                 End While
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
