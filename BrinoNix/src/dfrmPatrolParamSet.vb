@@ -86,12 +86,12 @@ Public Class dfrmPatrolParamSet
     End Sub
 
     Private Sub dfrmPatrolParamSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim lngPrivileg, lngPrivileg1, lngPrivileg2 As Integer
+        Dim fullControl, query, modify As Integer
 
         getPatrolParam()
-        If getOperatorPrivilege(lngPrivileg, lngPrivileg1, lngPrivileg2, currentOperatorID, "dfrmWorkShedule", "") Then
+        If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "dfrmWorkShedule", "") Then
             ' View-only rights disable the inputs and OK, so only Cancel works.
-            If lngPrivileg <= 0 AndAlso lngPrivileg1 > 0 Then
+            If fullControl <= 0 AndAlso query > 0 Then
                 Me.GroupBox1.Enabled() = False
                 Me.btnOK.Enabled() = False
             End If

@@ -139,11 +139,11 @@ Public Class dfrmWorkShedule
         nudOvertimeTimeout.ReadOnly = True
         nudOvertimeTimeout.BackColor = Color.White
         getAttendanceParam()
-        Dim L1 As Integer, L2 As Integer, L3 As Integer
+        Dim fullControl As Integer, query As Integer, modify As Integer
 
-        ' When the privilege check succeeds with L1 <= 0 and L2 > 0, both groups and OK are
-        ' disabled, so the dialog only shows the settings.
-        If getOperatorPrivilege(L1, L2, L3, currentOperatorID, "dfrmWorkShedule", "") AndAlso (L1 <= 0) AndAlso (L2 > 0) Then
+        ' When the privilege check succeeds with fullControl <= 0 and query > 0, both groups and
+        ' OK are disabled, so the dialog only shows the settings.
+        If getOperatorPrivilege(fullControl, query, modify, currentOperatorID, "dfrmWorkShedule", "") AndAlso (fullControl <= 0) AndAlso (query > 0) Then
             GroupBox1.Enabled = False
             GroupBox2.Enabled = False
             btnOK.Enabled = False
