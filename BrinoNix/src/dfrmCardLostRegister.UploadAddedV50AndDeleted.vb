@@ -116,7 +116,7 @@ Partial Public Class dfrmCardLostRegister
                 totalCards = 0
 
                 Dim i As Integer
-                Dim iCardWeeks(3) As Integer
+                Dim iMoreCardsGrpID(3) As Integer
                 Dim controlAttri As Integer
                 While rdr.Read() = True
                     ' A stop request ends the upload with -54, which keeps it apart from
@@ -142,14 +142,14 @@ Partial Public Class dfrmCardLostRegister
                     '''再添加制定应用控制数据
                     controlAttri = 0
                     For i = 0 To 3
-                        iCardWeeks(i) = 0
+                        iMoreCardsGrpID(i) = 0
                     Next
 
                     For i = 0 To 3
                         If dvSelected_cnt_Mc > 0 Then
                             dvSelectedMc.RowFilter = "f_ControllerID=" & rdr("f_ControllerID") & " AND f_ConsumerID= " & rdr("f_ConsumerID") & " AND f_DoorNO= " & (i + 1)
                             If dvSelectedMc.Count > 0 Then
-                                iCardWeeks(i) = dvSelectedMc(0)("f_MoreCards_GrpID")
+                                iMoreCardsGrpID(i) = dvSelectedMc(0)("f_MoreCards_GrpID")
                             End If
                         End If
                         If dvSelected_cnt_Fc > 0 Then
@@ -175,12 +175,12 @@ Partial Public Class dfrmCardLostRegister
                     SendMsg = SendMsg + intToStr4(totalCards) ''+ " "
                     SendMsg = SendMsg + lngToStr8(rdr("f_CardNo"))
 
-                    'iCardWeeks 2字节
-                    SendMsg = SendMsg + bytToStr(iCardWeeks(0) + (iCardWeeks(1) << 4))
+                    'iMoreCardsGrpID 2字节
+                    SendMsg = SendMsg + bytToStr(iMoreCardsGrpID(0) + (iMoreCardsGrpID(1) << 4))
                     ' Each byte holds the multi-card group IDs of two doors, with the lower door
                     ' in the low nibble, so an ID above 15 would spill into the other door.
                     ' Example: groups 2 and 3 give 2 + (3 << 4) = 50.
-                    SendMsg = SendMsg + bytToStr(iCardWeeks(2) + (iCardWeeks(3) << 4))
+                    SendMsg = SendMsg + bytToStr(iMoreCardsGrpID(2) + (iMoreCardsGrpID(3) << 4))
 
                     Dim byt1, byt2 As Byte
                     Dim byt3, byt4 As Byte
@@ -406,7 +406,6 @@ Partial Public Class dfrmCardLostRegister
                             commStatus = -53
                         Else
                             ''wg 门禁选择
-                            Dim beforeget As Date = Now()
                             ' The timeout is the seconds from getTimeout4UploadUpdateOneRegister
                             ' times 1000, plus 400 ms. For example, 3 seconds give 3400 ms.
                             commStatus = wgCommOp.comm_get(doorComPort, ip, Msgbody, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, iCom, sLog, getValidIPPort(ipport))
