@@ -207,7 +207,7 @@ Public Class dfrmManualCardRecordAdd
         End Try
     End Sub
 
-    Private Sub dfrmLeave_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmManualCardRecordAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' KeyPreview lets the form see Ctrl+F and F3 before the focused control does.
             Me.KeyPreview = True

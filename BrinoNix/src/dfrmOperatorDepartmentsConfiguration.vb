@@ -186,7 +186,7 @@ Public Class dfrmOperatorDepartmentsConfiguration
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dfrmSwitchGroupsConfiguration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmOperatorDepartmentsConfiguration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _dataTableLoad()
         replaceStr4Control(Me, True)
     End Sub

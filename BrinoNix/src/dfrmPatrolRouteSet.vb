@@ -180,7 +180,7 @@ Public Class dfrmPatrolRouteSet
         End Try
     End Sub
 
-    Private Sub dfrmPatrolConsumerSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmPatrolRouteSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         replaceStr4Control(Me, True)
         ' The thread only posts startSlow_Invoker back through BeginInvoke, so the data loading
         ' runs on the UI thread after Load has returned and the form can show first.

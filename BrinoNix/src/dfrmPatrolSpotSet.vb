@@ -92,7 +92,7 @@ Public Class dfrmPatrolSpotSet
         End Try
     End Sub
 
-    Private Sub dfrmPatrolConsumerSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmPatrolSpotSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         replaceStr4Control(Me, True)
         ' The thread only posts startSlow_Invoker back to the UI thread with BeginInvoke, so the
         ' data load runs after Load returns and the form can show first.

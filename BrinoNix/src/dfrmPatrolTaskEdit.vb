@@ -197,7 +197,7 @@ Public Class dfrmPatrolTaskEdit
         End Try
     End Sub
 
-    Private Sub dfrmPrivilegeUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmPatrolTaskEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         Me.ControlBox = False
         ' Callers must set taskId before showing the form. The default of -1 closes it at once.

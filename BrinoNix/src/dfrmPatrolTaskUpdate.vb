@@ -184,7 +184,7 @@ Public Class dfrmPatrolTaskUpdate
 
     End Sub
 
-    Private Sub dfrmPrivilegeUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmPatrolTaskUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' KeyPreview lets the form see Ctrl+F and F3 before the focused control does.
         Me.KeyPreview = True

@@ -293,7 +293,7 @@ Public Class dfrmPrivilegeQueryCreate
         checkUserValid(Me.cbof_ConsumerName)
     End Sub
     Private dfrmFind1 As New dfrmFind
-    Private Sub frmCardRecords_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
+    Private Sub dfrmPrivilegeQueryCreate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown, cbof_ConsumerName.KeyDown
         Try
             ' And binds tighter than OrElse, so this means Ctrl+F, or F3 alone.
             If e.Control And e.KeyCode = Asc("F") OrElse e.KeyCode = Keys.F3 Then

@@ -122,7 +122,7 @@ Public Class dfrmSelectConsumer
 
     End Sub
 
-    Private Sub dfrmFirstCard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmSelectConsumer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim x As Cursor = Cursor.Current
         Cursor.Current = Cursors.WaitCursor
         ' KeyPreview lets the form see Ctrl+F and F3 before the focused list box does.
@@ -254,7 +254,7 @@ Public Class dfrmSelectConsumer
         btnDeleteOneUser.PerformClick()
     End Sub
 
-    Private Sub dfrmFirstCard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dfrmSelectConsumer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
                 ' One search box is reused; a second shortcut press while it is showing does

@@ -157,7 +157,7 @@ Public Partial Class dfrmWarnOutputSet
         Me.Close()
     End Sub
 
-    Private Sub dfrmDirectWarnSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dfrmWarnOutputSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _loadData()
         _tdbDoorStyle()
         ' If loading the layout throws, the style block is skipped, so sorting is turned off here
