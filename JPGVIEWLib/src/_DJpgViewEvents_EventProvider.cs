@@ -91,6 +91,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_AddDurationOK(_DJpgViewEvents_AddDurationOKEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 // The count is taken before RemoveAt, so "len > 1" below means some other helper
                 // is still in the list after this one goes.
                 int len = m_aEventSinkHelpers.Count;
@@ -156,6 +157,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_CreateAVIFileStatus(_DJpgViewEvents_CreateAVIFileStatusEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -204,6 +206,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_CreateAVIStatus(_DJpgViewEvents_CreateAVIStatusEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -252,6 +255,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_SomeParamterChange(_DJpgViewEvents_SomeParamterChangeEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -300,6 +304,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_ImageComming(_DJpgViewEvents_ImageCommingEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -348,6 +353,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_ImageFactorChange(_DJpgViewEvents_ImageFactorChangeEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -395,6 +401,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_MouseUp(_DJpgViewEvents_MouseUpEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -443,6 +450,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_MouseDown(_DJpgViewEvents_MouseDownEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -490,6 +498,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_MouseMove(_DJpgViewEvents_MouseMoveEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -538,6 +547,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_DblClick(_DJpgViewEvents_DblClickEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
@@ -586,6 +596,7 @@ namespace JPGVIEWLib {
         /// </summary>
         public void remove_Click(_DJpgViewEvents_ClickEventHandler value) {
             lock (this) {
+                if ((m_aEventSinkHelpers == null)) { return; }
                 int len = m_aEventSinkHelpers.Count;
                 int index = 0;
                 if ((index < len)) {
