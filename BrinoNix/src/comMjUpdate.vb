@@ -46,7 +46,7 @@ Public Class comMjUpdate
         Dim versionDate As String = ""
         Dim lfile As String
         Try
-            Dim webClient As New System.Net.WebClient
+            Using webClient As New System.Net.WebClient
             lfile = Application.StartupPath & "\SOUND\mjver" & Now.Ticks & ".txt"
             webClient.DownloadFile(downweb & "mjver.txt", lfile)
             Dim lf As New FileInfo(lfile)
@@ -55,6 +55,7 @@ Public Class comMjUpdate
                 lf.Delete()
                 Return versionDate
             End If
+            End Using
         Catch ex As Exception
         End Try
         Return versionDate
@@ -64,7 +65,7 @@ Public Class comMjUpdate
         Dim downloadedFile As String = ""
         Dim lfilename As String
         Try
-            Dim webClient As New System.Net.WebClient
+            Using webClient As New System.Net.WebClient
             lfilename = Application.StartupPath & "\SOUND\mjsoftsp" & Now.ToString("yyyyMMddHHmmssfff") & ".exe"
             curDownloadFileName = lfilename
             webClient.DownloadFile(downweb & "mjsoftsp.bin", lfilename)
@@ -73,6 +74,7 @@ Public Class comMjUpdate
                 downloadedFile = lfilename
             End If
             curDownloadFileName = ""
+            End Using
         Catch ex As Exception
 
         End Try
@@ -128,7 +130,11 @@ Public Class comMjUpdate
                 iCCardGlobal.UpdateKeyVal("NewSoftwareVersionInfo", versionDate)
                 linfo = New FileInfo(lfilename)
                 If linfo.Exists Then
-                    linfo.Delete()
+                    Try
+                        linfo.Delete()
+                    Catch ex As Exception
+                        iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+                    End Try
                 End If
                 iCCardGlobal.wgLog("GetNewSoft: " & versionDate & "----" & lfilename, EventLogEntryType.Information, Nothing)
                 Return True
