@@ -71,7 +71,7 @@ Partial Class dfrmAntiBack
         Me.C1DockingTab1.Location = CType(resources.GetObject("C1DockingTab1.Location"), System.Drawing.Point)
         Me.C1DockingTab1.Name = "C1DockingTab1"
         Me.C1DockingTab1.RightToLeft = CType(resources.GetObject("C1DockingTab1.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.C1DockingTab1.SelectedIndex = 3
+        Me.C1DockingTab1.SelectedIndex = 0
         Me.C1DockingTab1.Size = CType(resources.GetObject("C1DockingTab1.Size"), System.Drawing.Size)
         Me.C1DockingTab1.TabIndex = CType(resources.GetObject("C1DockingTab1.TabIndex"), Integer)
         Me.C1DockingTab1.UIStrings.Content = CType(resources.GetObject("C1DockingTab1.UIStrings.Content"), String())
