@@ -151,7 +151,7 @@ Public Class dfrmAutoShift
             ' Twelve rows show the weekday for each of the first twelve positions of the shift
             ' sequence, starting from the start date.
             For i = 1 To 12
-                Me.lblShiftWeekday.Text = weekdayToChsName(tpWeekday) & vbCrLf
+                Me.lblShiftWeekday.Text = Me.lblShiftWeekday.Text & weekdayToChsName(tpWeekday) & vbCrLf
                 Me.lstShiftWeekday.Items.Add(weekdayToChsName(tpWeekday))
                 tpWeekday = tpWeekday + 1
                 ' Indices wrap within 0 to 6 to match DayOfWeek, where Sunday is 0; starting on 5
