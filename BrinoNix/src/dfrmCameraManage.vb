@@ -207,9 +207,13 @@ Public Class dfrmCameraManage
 				.Height *= 2
 			End With
 			' CameraRatio is stored as a fraction, so 1.5 shows as "150%". If the key is
-			' missing or not numeric, CDbl throws and the catch skips the border style and
-			' OnlyCapturePhoto steps below.
-			lblRatio.Text = CDbl(GetKeyVal("CameraRatio")) * 100 & "%"
+			' missing or not numeric, CDbl throws and only the label is left unset; the
+			' border style and OnlyCapturePhoto steps below still run.
+			Try
+				lblRatio.Text = CDbl(GetKeyVal("CameraRatio")) * 100 & "%"
+			Catch ex As Exception
+				wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+			End Try
 			Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
 			' The checkbox is shown here only when the key is "1". Otherwise it stays as the
 			' designer set it until Ctrl+Shift+Q.
@@ -405,9 +409,9 @@ Public Class dfrmCameraManage
 
 	Private Sub btnCameraServerSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCameraServerSearch.Click
 		Try
-			' The path is built from the current directory, not the executable's folder. The
+			' The path is built from the executable's folder, not the current directory. The
 			' quotes keep paths with spaces intact.
-			Call Shell(Chr(34) & System.Environment.CurrentDirectory & "\" & "IPCammeraSearch.exe" & Chr(34), AppWinStyle.NormalFocus)
+			Call Shell(Chr(34) & Application.StartupPath & "\" & "IPCammeraSearch.exe" & Chr(34), AppWinStyle.NormalFocus)
 		Catch ex As Exception
 			wgDebugWrite(ex.ToString, EventLogEntryType.Error)
 		Finally
