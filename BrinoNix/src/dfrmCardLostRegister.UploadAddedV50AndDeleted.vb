@@ -277,6 +277,7 @@ Partial Public Class dfrmCardLostRegister
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally
+            gBDealing = False
             ' The database connection and the link are both closed on every path. A close error is
             ' swallowed so it cannot replace the original outcome.
             If sncnn.State = ConnectionState.Open Then
@@ -409,6 +410,9 @@ Partial Public Class dfrmCardLostRegister
                             ' The timeout is the seconds from getTimeout4UploadUpdateOneRegister
                             ' times 1000, plus 400 ms. For example, 3 seconds give 3400 ms.
                             commStatus = wgCommOp.comm_get(doorComPort, ip, Msgbody, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, iCom, sLog, getValidIPPort(ipport))
+                        End If
+                        If commStatus <> 0 Then
+                            Exit For
                         End If
 
                     End If
