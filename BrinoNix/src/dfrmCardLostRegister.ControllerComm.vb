@@ -57,7 +57,7 @@ Partial Public Class dfrmCardLostRegister
             strControllerSN = getControllerSn(iControllerNo)
             strComport = getComPort(iControllerNo)
             ' A blank or non-numeric serial makes CLng throw here, and the outer Catch logs it.
-            Dim conSn_hex As String = Hex(CLng(strControllerSN))
+            Dim conSn_hex As String = Hex(CLng(strControllerSN)).PadLeft(4, "0"c)
             strIPAddr = getIP(iControllerNo)
             ipPort = getIPport(iControllerNo)
             If wgCommOp Is Nothing Then
@@ -91,7 +91,7 @@ Partial Public Class dfrmCardLostRegister
                             show = ""
                             ' The header takes only the first four hex digits of the serial, with
                             ' the two pairs swapped: serial 0x1234 gives "3412". Fewer than four
-                            ' digits gives a shorter header, and digits past the fourth are
+                            ' digits are padded with leading zeros, and digits past the fourth are
                             ' dropped.
                             show &= Mid(conSn_hex, 3, 2) & Mid(conSn_hex, 1, 2)
                             show &= "0811"
@@ -123,6 +123,7 @@ Partial Public Class dfrmCardLostRegister
                                 ' The per-card timeout comes from registerCardNum, not from
                                 ' commTimeOut: the helper's result times 1000 plus 400.
                                 iReturn = wgCommOp.comm_get(strComport, strIPAddr, sendCmd, CInt(getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400), byteCount, szrBuffer, getValidIPPort(ipPort))
+                                rowCount = rowCount + 1
 
                             End If
                         End If
@@ -136,9 +137,8 @@ Partial Public Class dfrmCardLostRegister
                 retValue = iReturn
 
                 If iReturn = 0 Then
-                    ' Without an early exit, i equals the number of rows, including rows with a
-                    ' blank card number.
-                    gRunInfo = Now() & resStr.GetString("strDownloadSuccessfullyTotal") & i
+                    ' rowCount counts only the cards that were actually sent.
+                    gRunInfo = Now() & resStr.GetString("strDownloadSuccessfullyTotal") & rowCount
                 Else
                     gRunInfo = Now() & resStr.GetString("strDownloadFailed") & "[" & iReturn & "]......" & resStr.GetString("strDownloaded") & ":" & (totalUploaded + i)
                 End If
@@ -484,8 +484,9 @@ Partial Public Class dfrmCardLostRegister
     Public Function getControllerSn(ByVal controllerNo As String) As String
         ' "0" is returned when the query throws.
         getControllerSn = "0"
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
+            cn = New OleDb.OleDbConnection(g_cnStrAcc)
             Dim cms As OleDb.OleDbCommand
             Dim cmd As String = "SELECT f_ControllerSN FROM t_b_Controller WHERE [f_ControllerNO]= " & PrepareStr(controllerNo, False, "")
 
@@ -498,6 +499,10 @@ Partial Public Class dfrmCardLostRegister
             cn = Nothing
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn IsNot Nothing Then
+                cn.Close()
+            End If
         End Try
     End Function
 
@@ -505,8 +510,9 @@ Partial Public Class dfrmCardLostRegister
     Public Function getComPort(ByVal controllerNo As String) As String
         ' "COM1" is returned when the query throws.
         getComPort = "COM1"
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
+            cn = New OleDb.OleDbConnection(g_cnStrAcc)
             Dim cms As OleDb.OleDbCommand
             Dim cmd As String = "SELECT f_ComPort FROM t_b_Controller WHERE [f_ControllerNO]= " & PrepareStr(controllerNo, False, "")
 
@@ -519,14 +525,19 @@ Partial Public Class dfrmCardLostRegister
             cn = Nothing
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn IsNot Nothing Then
+                cn.Close()
+            End If
         End Try
     End Function
 
     '获取IP
     Public Function getIP(ByVal controllerNo As String) As String
         getIP = ""
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
+            cn = New OleDb.OleDbConnection(g_cnStrAcc)
             Dim cms As OleDb.OleDbCommand
             Dim cmd As String = "SELECT f_IP FROM t_b_Controller WHERE [f_ControllerNO]= " & PrepareStr(controllerNo, False, "")
 
@@ -539,13 +550,18 @@ Partial Public Class dfrmCardLostRegister
             cn = Nothing
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn IsNot Nothing Then
+                cn.Close()
+            End If
         End Try
     End Function
     '获取Ipport
     Public Function getIPport(ByVal controllerNo As String) As String
         getIPport = ""
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
+            cn = New OleDb.OleDbConnection(g_cnStrAcc)
             Dim cms As OleDb.OleDbCommand
             Dim cmd As String = "SELECT f_Port FROM t_b_Controller WHERE [f_ControllerNO]= " & PrepareStr(controllerNo, False, "")
 
@@ -558,6 +574,10 @@ Partial Public Class dfrmCardLostRegister
             cn = Nothing
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn IsNot Nothing Then
+                cn.Close()
+            End If
         End Try
     End Function
 #End Region
