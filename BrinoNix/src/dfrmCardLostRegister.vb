@@ -288,7 +288,7 @@ Partial Public Class dfrmCardLostRegister
             Dim newcardStatus As Boolean
             newcardStatus = False
 
-            If IsNumeric(Me.txtNewCardNo.Text) Then
+            If IsNumeric(Me.txtNewCardNo.Text) AndAlso Math.Abs(CDbl(Me.txtNewCardNo.Text)) < Long.MaxValue Then
                 Dim lngtmp As Long
                 lngtmp = CLng(Me.txtNewCardNo.Text)
                 ' The number must be strictly greater than the minimum. With a minimum of 100, 100
@@ -409,7 +409,7 @@ Partial Public Class dfrmCardLostRegister
                                 End Try
 
                                 If oldPhotoFile.Exists Then
-                                    oldPhotoFile.CopyTo(gPath4Photo & Me.txtNewCardNo.Text & ".jpg")
+                                    oldPhotoFile.CopyTo(newPhotoFile.FullName, True)
                                     oldPhotoFile.Delete()
                                     ' The search stops at the first photo found and moved.
                                     Exit For
