@@ -476,7 +476,7 @@ Partial Public Class dfrmChangePrivilegeByConsumer
         ret = False
         Try
             SelectedDoor = ""
-            If Me.C1TDBMain.SelectedRows.Count = 0 Then
+            If Me.C1TDBMain.SelectedRows.Count = 0 AndAlso dv.Count > 0 Then
                 SelectedDoor = dv(dvCM.Position)("f_DoorID")
             Else
                 For i = 0 To Me.C1TDBMain.SelectedRows.Count - 1
