@@ -140,6 +140,14 @@ Public Class dfrmCheckCardNO
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            If TypeOf (curObjtofind) Is C1.Win.C1TrueDBGrid.C1TrueDBGrid Then
+                CType(curObjtofind, C1.Win.C1TrueDBGrid.C1TrueDBGrid).SelectedRows.Clear()
+            End If
+            cntFound = 0
+            lblCount.Text = cntFound
+            curRow = 0
+            curCol = 0
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, iCCardGlobal.MSGTITLE)
         End Try
     End Sub
 
