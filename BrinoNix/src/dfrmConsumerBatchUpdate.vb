@@ -59,7 +59,7 @@ Public Class dfrmConsumerBatchUpdate
             Try
                 ' The display name becomes the key. If two rows share it, setting the key fails,
                 ' the error is logged, and loading goes on without a key.
-                Dim cKey(1) As DataColumn
+                Dim cKey(0) As DataColumn
                 cKey(0) = dtConsumers.Columns("f_UserFullName")
                 dtConsumers.PrimaryKey = cKey
             Catch ex As Exception
@@ -157,7 +157,7 @@ Public Class dfrmConsumerBatchUpdate
             If cbof_Group.SelectedIndex = 0 AndAlso arrGroupID(0) = "" Then
                 dvConsumers.RowFilter = ""
             Else
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"  'consumer of group
+                dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"  'consumer of group
             End If
             cbof_ConsumerName.Items.Clear()
 
@@ -345,6 +345,7 @@ Public Class dfrmConsumerBatchUpdate
 
     Private Sub opt2b_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt2b.CheckedChanged
         If opt2b.Checked Then
+            chk3.Checked = False
             chk3.Visible = False
             GroupBox3.Visible = False
         Else
