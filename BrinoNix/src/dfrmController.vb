@@ -290,9 +290,9 @@ Partial Public Class dfrmController
                 For i = 0 To dtDoor.Rows.Count - 1
                     strDoorName = strDoorName & Trim(wgTools.SetObjToStr(dtDoor.Rows(i)("DoorName"))) & ";   "
                 Next
-                ' This statement sets only the number, serial, enabled flag, name, port, note, IP
-                ' and port columns. The anti-back, interlock, warning and card columns keep their
-                ' stored values.
+                ' This statement sets the number, serial, enabled flag, name, port, option, note,
+                ' IP and port columns. The anti-back, interlock, warning, card and password columns
+                ' take the values shown on the form.
                 sSQL = " update [t_b_Controller] "
                 sSQL = sSQL & "set [f_ControllerNO]=" & wgTools.PrepareStr(txtf_ControllerNO.Text, False, "")
                 sSQL = sSQL & "  , [f_ControllerSN]=" & wgTools.PrepareStr(txtf_ControllerSN.Text, False, "")
@@ -306,12 +306,32 @@ Partial Public Class dfrmController
                     sSQL = sSQL & "  ,[f_ComPort]=" & wgTools.PrepareStr(cbof_ComPort.Text, False, "")
                 End If
 
+                sSQL = sSQL & "  ,[f_AntiBack]=?"
+                sSQL = sSQL & "  ,[f_InterLock12]=?"
+                sSQL = sSQL & "  ,[f_InterLock34]=?"
+                sSQL = sSQL & "  ,[f_DoorInvalidOpen]=?"
+                sSQL = sSQL & "  ,[f_DoorOpenTooLong]=?"
+                sSQL = sSQL & "  ,[f_ForceWarn]=?"
+                sSQL = sSQL & "  ,[f_MoreCards]=?"
+                sSQL = sSQL & "  ,[f_MoreDoorsInterlock]=?"
+                sSQL = sSQL & "  ,[f_InvalidCardWarn]=?"
+                sSQL = sSQL & "  ,[f_DayNoPassword]=?"
                 sSQL = sSQL & "  ,[f_Note]=" & wgTools.PrepareStr(strDoorName, False, "")
                 sSQL = sSQL & "  ,[f_IP]=" & wgTools.PrepareStr(txtIPAddr.Text, False, "")
                 sSQL = sSQL & "  ,[f_PORT]=" & wgTools.PrepareStr(nudPort.Value, False, "")
                 ' The serial and number change in place, so the controller keeps its ID.
                 sSQL = sSQL & "  WHERE [f_ControllerID]=" & ControllerID
                 cmd = New OleDbCommand(sSQL, cnAdo)
+                cmd.Parameters.AddWithValue("@f_AntiBack", IIf(chkAntiBack.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_InterLock12", IIf(chkInterLock12.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_InterLock34", IIf(chkInterLock34.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_DoorInvalidOpen", IIf(chkDoorInvalidOpen.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_DoorOpenTooLong", IIf(chkDoorOpenTooLong.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_ForceWarn", IIf(chkForceWarn.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_MoreCards", nudCards.Value)
+                cmd.Parameters.AddWithValue("@f_MoreDoorsInterlock", (IIf(chkInterLock123.Checked = True, 7, 0) + IIf(chkInterLock1234.Checked = True, 15, 0)) * 16)
+                cmd.Parameters.AddWithValue("@f_InvalidCardWarn", IIf(chkInvalidCardWarn.Checked = True, 1, 0))
+                cmd.Parameters.AddWithValue("@f_DayNoPassword", IIf(chkDayNoPassword.Checked = True, 1, 0))
                 iRet = cmd.ExecuteNonQuery()
 
 

@@ -200,4 +200,20 @@ Public Class ControllerDialogsTests
         locate.btnQuery.PerformClick()
         Assert.True(waitFor(Function() locate.txtLocate.Text.Contains("Gate door")), "locate did not show the door: " & locate.txtLocate.Text)
     End Sub
+
+    <Fact>
+    Public Sub Controller_OptionsChangedInAnEdit_AreStored()
+        Sql("UPDATE t_s_FunctionOption SET f_Value = 1 WHERE f_No = 29")
+        getFunctionOption()
+        Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ComPort) VALUES ('1', '27123', 1, 'COM1')")
+        Dim frm As New dfrmController
+        frm.operateMode = "Edit"
+        frm.ControllerID = 1
+        frm.Show()
+        frm.btnNext.PerformClick()
+        frm.chkInterLock12.Checked = True
+        frm.btnOK.PerformClick()
+        Assert.Equal(1L, CLng(Sql("SELECT f_InterLock12 FROM t_b_Controller")))
+    End Sub
+
 End Class
