@@ -481,7 +481,7 @@ Partial Public Class dfrmControllerOtherSet
                         ' Both tables must hold the same rows in the same order. A difference in
                         ' any column writes the whole row once, and Exit For then leaves only the
                         ' column loop and goes on to the next row.
-                        If dtInterLock.Rows(i2)(ix2) <> dtInterLockBackUp.Rows(i2)(ix2) Then
+                        If Not Object.Equals(dtInterLock.Rows(i2)(ix2), dtInterLockBackUp.Rows(i2)(ix2)) Then
                             strExecD = " UPDATE t_b_Controller SET "
                             strExecD &= " f_InterLock12 = " & dtInterLock.Rows(i2)("f_InterLock12")
                             strExecD &= ", f_InterLock34 = " & dtInterLock.Rows(i2)("f_InterLock34")
@@ -495,6 +495,7 @@ Partial Public Class dfrmControllerOtherSet
                             strExecD &= " WHERE f_ControllerNO = " & wgTools.PrepareStr(dtInterLock.Rows(i2).Item(0), False, "")
                             cmdD = New OleDbCommand(strExecD, cntD)
                             iRet = cmdD.ExecuteNonQuery
+                            bCntNeedUpload = True
                             Exit For
                         End If
                     Next

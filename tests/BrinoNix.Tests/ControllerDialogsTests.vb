@@ -216,4 +216,17 @@ Public Class ControllerDialogsTests
         Assert.Equal(1L, CLng(Sql("SELECT f_InterLock12 FROM t_b_Controller")))
     End Sub
 
+    <Fact>
+    Public Sub InterLock_IsStoredAndMarkedForUpload_WhereControllersHaveNoNote()
+        Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled) VALUES ('1', '27123', 1), ('2', '27124', 1)")
+        Dim main As New frmMainMj
+        main.Show()
+        Dim frm As New dfrmControllerOtherSet
+        frm.C1DockingTab1.SelectedTab = frm.C1DockingTabPage2
+        frm.Show()
+        CType(frm.C1TDBInterLock.DataSource, DataTable).Rows(0)("f_InterLock12") = 1
+        frm.btnOK.PerformClick()
+        Assert.Equal("1,0", Sql("SELECT group_concat(f_InterLock12) FROM (SELECT f_InterLock12 FROM t_b_Controller ORDER BY f_ControllerNO)"))
+        Assert.True(main.grpNeedUpload.Visible)
+    End Sub
 End Class
