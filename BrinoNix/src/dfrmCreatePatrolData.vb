@@ -281,6 +281,7 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
         End Try
 
         Dim dbConnection As OleDbConnection = New OleDbConnection(g_cnStrAcc)
+        Me.Enabled = False
         Dim da1 As New OleDbDataAdapter("SELECT * FROM v_d_CardRecord4Patrol  " + strFilter, dbConnection) '卡记录，将按照读卡流水排序
         Dim daConsumers As New OleDbDataAdapter("SELECT * FROM v_b_ConsumerIDCard " + strFilter4Card, dbConnection) '员工表，将按照员工编号排序
         Dim daData As New OleDbDataAdapter("SELECT * FROM t_d_Patrol_Data WHERE 1<0", dbConnection) '拟创建的汇总表
@@ -406,12 +407,8 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
                     '##### 检索排班列表，以判定是否排班。如果排班，获取路线ID
                     dvTaskList.RowFilter = "f_ConsumerID= " + WgTools.PrepareStr(dtConsumers.Rows(dr1Index)("f_ConsumerID"), False, "") + " AND f_StartDate <= " + Microsoft.VisualBasic.Format(tNextRecDateTime, "#yyyy-MM-dd 23:59:59#")
                     '##### 检索路线中已经包含的读卡器ID，并按顺序进行排序,
-                    If dvTaskList.Count <= 0 Then
+                    If dvTaskList.Count <= 0 OrElse dvTaskList(0)("f_RouteID") = 0 Then
                         '##### 找不到排班，该天将该员工列入公休
-                        dr("f_TaskID") = 0
-                        dr("f_EventDesc") = resStr.GetString("strRest")
-                        dr("f_ReaderID") = 0
-                    ElseIf dvTaskList(0)("f_RouteID") = 0 Then
                         '排班列表的路线ID 是0，此时表示公休 ，将公休的读卡器参数更新为0
                         dr("f_TaskID") = 0
                         dr("f_EventDesc") = resStr.GetString("strRest")
@@ -611,13 +608,16 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             _HideProc()
             ' The form closes with OK only when everything succeeded. On an exception it stays
-            ' open and the error is only logged.
+            ' open and the error is logged and shown.
             Me.DialogResult = DialogResult.OK
             Me.Close()
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
+        If dbConnection.State <> ConnectionState.Closed Then dbConnection.Close()
+        If Not Me.IsDisposed Then Me.Enabled = True
         ' The cursor and progress form are reset on both the success and the error path.
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         _HideProc()
@@ -666,7 +666,7 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
             Else
                 ' Uses the same exact-or-subgroup match as the report filter, so the list and the
                 ' generated data agree.
-                dvConsumers.RowFilter = " (f_GroupName = '" + cbof_Group.Text + "' ) OR (f_GroupName like '" + cbof_Group.Text + "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" + cbof_Group.Text.Replace("'", "''") + "' ) OR (f_GroupName like '" + cbof_Group.Text.Replace("'", "''") + "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))

@@ -4,7 +4,8 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' Through the list screens: a controller added from the list shows at once, the
-' privileges given are listed, and a patrol route is given its spots in the route's own grid.
+' privileges given are listed, a patrol route is given its spots in the route's own grid, and
+' the patrol data gives a person without a task a rest day.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests
     Inherits TestDb
@@ -87,5 +88,17 @@ Public Class ListJobsTests
         f.cmdOK.PerformClick()
         Assert.Equal(DialogResult.OK, f.DialogResult)
         Assert.Equal("1:12 2:11", Sql("SELECT group_concat(f_Sn || ':' || f_ReaderID, ' ') FROM (SELECT * FROM t_b_Patrol_RouteDetail ORDER BY f_Sn)"))
+    End Sub
+
+    <Fact>
+    Public Sub PatrolData_APersonWithoutATask_GetsARestRowForEachDay()
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerNO, f_ConsumerName, f_PatrolEnabled) VALUES (1, 7, 'Ann', 1)")
+        Dim f As New dfrmCreatePatrolData
+        f.Show()
+        f.dtpStartDate.Value = New Date(2024, 6, 1)
+        f.dtpEndDate.Value = New Date(2024, 6, 3)
+        f.cmdCreateAttendenceData.PerformClick()
+        Assert.Empty(ui.Seen)
+        Assert.Equal("2024-06-01,2024-06-02,2024-06-03", Sql("SELECT group_concat(d, ',') FROM (SELECT substr(f_PatrolDate, 1, 10) AS d FROM t_d_Patrol_Data WHERE f_ConsumerID = 1 AND f_TaskID = 0 ORDER BY f_PatrolDate)"))
     End Sub
 End Class
