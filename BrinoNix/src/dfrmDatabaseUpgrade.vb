@@ -89,9 +89,9 @@ Public Class dfrmDatabaseUpgrade
 
         strSql = "            "
         strSql += "        CREATE PROCEDURE DeleteCustomers"
-        strSql += "      (CustomerID INTEGER) AS"
+        strSql += "      (prmCustomerID INTEGER) AS"
         strSql += "      DELETE FROM tblCustomers"
-        strSql += "           WHERE(tblCustomers.CustomerID < CustomerID)"
+        strSql += "           WHERE(tblCustomers.CustomerID < prmCustomerID)"
 
         If runSql(strSql) = "1" Then
             MsgBox("OK", MsgBoxStyle.OKOnly, MSGTITLE)
@@ -137,7 +137,7 @@ Public Class dfrmDatabaseUpgrade
             Next
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, MSGTITLE)
         End Try
 
     End Sub
