@@ -77,6 +77,7 @@ Public Class dfrmDbCompact
             legstr = legstr.Replace("User ID", "uid")
             legstr = legstr.Replace("Data Source", "data source")
             legstr = legstr.Replace("Persist Security Info=True", "persist security info=True")
+            legstr = legstr.Replace("Initial Catalog", "initial catalog")
             With objDMOSQLServer
                 intStartNo = legstr.IndexOf("initial catalog=")
                 If intStartNo >= 0 Then
@@ -158,9 +159,9 @@ Public Class dfrmDbCompact
 
                 End If
 
-                ' Only the exact text "persist security info=True" selects a secure login with no
-                ' user name or password.
-                If legstr.IndexOf("persist security info=True") >= 0 Then
+                ' Only the exact text "persist security info=True" with no user name selects a
+                ' secure login.
+                If legstr.IndexOf("persist security info=True") >= 0 AndAlso strLoginName = "" Then
                     .LoginSecure = True
                     .AutoReConnect = False
                     .Connect(strServer)
@@ -194,6 +195,13 @@ Public Class dfrmDbCompact
             If Not objDMOBackup Is Nothing Then
                 objDMOBackup = Nothing
             End If
+            If Not objDMOSQLServer Is Nothing Then
+                Try
+                    objDMOSQLServer.DisConnect()
+                Catch exDisc As Exception
+                End Try
+                objDMOSQLServer = Nothing
+            End If
         End Try
     End Sub
     Public Sub cmdCompactDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCompactDatabase.Click
@@ -217,9 +225,9 @@ Public Class dfrmDbCompact
             Try
                 jetEngine = New JRO.JetEngine
             Catch ex As Exception
-                ' Shell returns without waiting, and a second failure here falls through to the
-                ' outer handler.
-                Shell("regsvr32 /s """ & System.Windows.Forms.Application.StartupPath & "\" & "msjro.dll" & """")
+                ' Shell waits for the registration to finish, and a second failure here falls
+                ' through to the outer handler.
+                Shell("regsvr32 /s """ & System.Windows.Forms.Application.StartupPath & "\" & "msjro.dll" & """", AppWinStyle.MinimizedFocus, True)
                 jetEngine = New JRO.JetEngine
             End Try
 
