@@ -126,13 +126,14 @@ Public Class dfrmDbDelCardRecord
                 dbCommand = New OleDbCommand(strSelect, dbConnection)
                 Dim dbreader As OleDbDataReader = dbCommand.ExecuteReader()
 
-                ' Each record ID names the files to remove. A failure here is only logged, so the
-                ' success message below is still shown.
+                ' Each record ID names the files to remove. A failure here is logged and passed on,
+                ' so the success message below is not shown.
                 Do While dbreader.Read()
                     deleteFile(CStr(dbreader.Item("f_CardRecordID")))
                 Loop
             Catch myerror As Exception
                 wgDebugWrite(strSelect & vbCrLf & myerror.ToString, EventLogEntryType.Error)
+                Throw
             Finally
                 If dbConnection.State <> ConnectionState.Closed Then
                     dbConnection.Close()
