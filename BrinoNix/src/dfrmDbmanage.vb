@@ -53,7 +53,7 @@ Partial Public Class dfrmDbmanage
                 oJro = New JRO.JetEngineClass()
             Catch ex As Exception
 
-                Call Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """", vbHide)
+                Call Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """", vbHide, True)
                 oJro = New JRO.JetEngineClass()
             End Try
             ' Communication is stopped and the code waits 500 ms before compacting, because Jet
@@ -327,7 +327,7 @@ Partial Public Class dfrmDbmanage
                 oJro = New JRO.JetEngineClass()
             Catch ex As Exception
 
-                Call Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """", vbHide)
+                Call Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """", vbHide, True)
                 oJro = New JRO.JetEngineClass()
             End Try
             gbStopComm = True
