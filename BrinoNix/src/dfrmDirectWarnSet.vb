@@ -46,6 +46,8 @@ Partial Public Class dfrmDirectWarnSet
       C1TDBDoor.SetDataBinding(dtDoor, "", True)
     Catch er As Exception
       wgDebugWrite(er.ToString, EventLogEntryType.Error)
+      btnOK.Enabled = False
+      MsgBox(er.Message, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, MSGTITLE)
     Finally
       If cnAccess.State <> ConnectionState.Closed Then
         cnAccess.Close()
