@@ -43,7 +43,9 @@ Partial Public Class dfrmExtBoard
             For i As Integer = 0 To clbEvents.Items.Count - 1
                 ' The width is measured with the list's own font, so localized strings of any
                 ' length fit in one column.
-                itmpWidth = CInt(clbEvents.CreateGraphics.MeasureString(clbEvents.Items(i).ToString(), clbEvents.Font).Width)
+                Using g As System.Drawing.Graphics = clbEvents.CreateGraphics()
+                    itmpWidth = CInt(g.MeasureString(clbEvents.Items(i).ToString(), clbEvents.Font).Width)
+                End Using
                 If itmpWidth > tmpWidth Then
                     tmpWidth = itmpWidth
                 End If
@@ -299,6 +301,10 @@ Partial Public Class dfrmExtBoard
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If cn.State <> ConnectionState.Closed Then
+                cn.Close()
+            End If
         End Try
     End Sub
 
