@@ -40,12 +40,10 @@ Public Class dfrmHireParamSet
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            If wgTools.GetKeyVal("HIRE_ENABLE") = "1" Then
-                If chkLocalPCSendData.Checked Then
-                    UpdateKeyVal("HIRE_ENABLE", "1")
-                Else
-                    UpdateKeyVal("HIRE_ENABLE", "0")
-                End If
+            If chkLocalPCSendData.Checked Then
+                UpdateKeyVal("HIRE_ENABLE", "1")
+            Else
+                UpdateKeyVal("HIRE_ENABLE", "0")
             End If
             ' Values are stored trimmed and take effect only after the software restarts.
             UpdateKeyVal("HIRE_XML_DIRECTORY", txtHireXmlDirectory.Text.Trim)
@@ -53,7 +51,7 @@ Public Class dfrmHireParamSet
             MsgBox("操作成功。 用户必须退出此软件，重新进入后新的设置才生效！", MsgBoxStyle.Information, MSGTITLE)
             Me.Close()
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         End Try
     End Sub
 End Class
