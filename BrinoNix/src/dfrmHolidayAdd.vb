@@ -93,9 +93,9 @@ Public Class dfrmHolidayAdd
             strSql += ", " & wgTools.PrepareStr(txtf_Notes.Text, False, "")
             strSql += " )"
             If runSql(strSql) = "1" Then
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                Me.Close()
             End If
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            Me.Close()
         Catch ex As System.Exception
             wgDebugWrite(ex.ToString, System.Diagnostics.EventLogEntryType.Error)
         End Try
