@@ -117,6 +117,7 @@ Public Class dfrmHolidayControlSet
         Try
             Dim dlg As New dfrmHolidayControlAdd
             dlg.ShowDialog(Me)
+            dlg.Dispose()
             dlg = Nothing
 
             ' The table is reloaded whatever the add dialog returned.
