@@ -43,6 +43,7 @@ Public Class dfrmHolidayType
             arrDefaultList.Add("事假")
             arrDefaultList.Add("Private Leave")
 
+            cmdNew.Enabled = True
             If dt.Rows.Count > 0 Then
                 cmdDelete.Enabled = True
                 cmdEdit.Enabled = True
@@ -51,9 +52,13 @@ Public Class dfrmHolidayType
                 cmdEdit.Enabled = False
             End If
         Catch ex As Exception
-            ' Errors are only logged. dt may still hold the previous load, or Nothing on the first
-            ' load.
+            ' Errors are logged and shown, and the commands are disabled. dt may still hold the
+            ' previous load, or Nothing on the first load.
             iCCardGlobal.wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
+            cmdNew.Enabled = False
+            cmdDelete.Enabled = False
+            cmdEdit.Enabled = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, iCCardGlobal.MSGTITLE)
         End Try
     End Sub
 
