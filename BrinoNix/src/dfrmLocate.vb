@@ -96,6 +96,8 @@ Public Class dfrmLocate
     Dim dtConsumers As DataTable
     Private startDealThread As System.Threading.Thread
     Private strInOutInfo As String
+    Private ReadOnly startDealLock As New Object
+    Private Delegate Sub SetDealProgress_Invoker(ByVal iValue As Int32, ByVal iMaximum As Int32)
 
     Private Sub _dataTableLoad()
         Dim cn2 As New OleDb.OleDbConnection(g_cnStrAcc)
@@ -268,7 +270,7 @@ Public Class dfrmLocate
             Else
                 ' Matches the group itself and any group whose name starts with it followed by a
                 ' backslash, such as "A" and "A\B".
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')" '置数据行过滤方式
+                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text.Replace("'", "''") & "' ) OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%')" '置数据行过滤方式
             End If
 
             cbof_ConsumerName.Items.Clear()
@@ -352,39 +354,49 @@ Public Class dfrmLocate
     End Sub
 
 
+    Private Sub setDealProgress(ByVal iValue As Int32, ByVal iMaximum As Int32)
+        If Me.InvokeRequired Then
+            Me.Invoke(New SetDealProgress_Invoker(AddressOf setDealProgress), iValue, iMaximum)
+        Else
+            If iMaximum > 0 Then ProgressBar1.Maximum = iMaximum
+            ProgressBar1.Value = Math.Min(iValue, ProgressBar1.Maximum)
+        End If
+    End Sub
+
     Public Sub startDeal()
 
         Dim sqlcmd As OleDb.OleDbCommand
         Dim r() As DataRow
         Dim I As Int32
         Dim invoker As MethodInvoker
-        Dim cn As OleDb.OleDbConnection
+        Dim cn As OleDb.OleDbConnection = Nothing
         Dim I2 As Int32
         Dim minStr As String
         Dim tspSpan As TimeSpan
         Dim startDoorArr() As String
         Dim startDoorNoArr() As String
-        strInOutInfo = ""
         Try
+            SyncLock startDealLock
+            strInOutInfo = ""
+            Dim iConsumer As Int32 = Me.Invoke(New Func(Of Int32)(Function() cbof_ConsumerName.SelectedIndex))
             invoker = New MethodInvoker(AddressOf startDeal_Invoker)
             cn = New OleDb.OleDbConnection(g_cnStrAcc)
-            ProgressBar1.Value = 0
-            ProgressBar1.Maximum = 100
+            setDealProgress(0, 100)
 
             Dim startStr As String = DEFAULT_ALL
-            ProgressBar1.Value = Math.Min(30, ProgressBar1.Maximum)
+            setDealProgress(30, 0)
 
             If cn.State <> ConnectionState.Open Then
                 cn.Open()
             End If
 
-            startStr = dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_ConsumerID")
+            startStr = dvConsumers.Item(iConsumer).Item("f_ConsumerID")
             sqlcmd = New OleDb.OleDbCommand
             sqlcmd.Connection = cn
             sqlcmd.CommandText = " SELECT * FROM t_d_CardRecord WHERE f_Character >0 AND f_ConsumerID = ? ORDER BY f_ReadDate DESC "
             ' The OLE DB provider binds the ? placeholder by position, so this must stay the only
             ' parameter.
-            sqlcmd.Parameters.AddWithValue("f_ConsumerID", dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_ConsumerID"))
+            sqlcmd.Parameters.AddWithValue("f_ConsumerID", dvConsumers.Item(iConsumer).Item("f_ConsumerID"))
             ' The wait is raised to 180 seconds because the whole swipe history of the person is
             ' read newest first.
             sqlcmd.CommandTimeout = 180
@@ -398,7 +410,7 @@ Public Class dfrmLocate
             r(0) = ds.Tables("cardrecord").NewRow
             r(1) = ds.Tables("cardrecord").NewRow
 
-            ProgressBar1.Value = Math.Min(40, ProgressBar1.Maximum)
+            setDealProgress(40, 0)
             Do While dr.Read
                 ' Records dated more than two days after the current time are skipped without
                 ' using a slot.
@@ -430,12 +442,12 @@ Public Class dfrmLocate
                 End If
             Loop
             dr.Close()
-            ProgressBar1.Value = Math.Min(80, ProgressBar1.Maximum)
+            setDealProgress(80, 0)
 
-            minStr = wgTools.SetObjToStr(dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_GroupName"))
-            minStr &= IIf(minStr = "", "", "  ") & dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_ConsumerName")
-            minStr = minStr & "  " & resStr.GetString("strCardNo") & " " & wgTools.SetObjToStr(dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_CardNO"))
-            minStr = minStr & "  " & resStr.GetString("strWorkNo") & " " & wgTools.SetObjToStr(dvConsumers.Item(cbof_ConsumerName.SelectedIndex).Item("f_WorkNo"))
+            minStr = wgTools.SetObjToStr(dvConsumers.Item(iConsumer).Item("f_GroupName"))
+            minStr &= IIf(minStr = "", "", "  ") & dvConsumers.Item(iConsumer).Item("f_ConsumerName")
+            minStr = minStr & "  " & resStr.GetString("strCardNo") & " " & wgTools.SetObjToStr(dvConsumers.Item(iConsumer).Item("f_CardNO"))
+            minStr = minStr & "  " & resStr.GetString("strWorkNo") & " " & wgTools.SetObjToStr(dvConsumers.Item(iConsumer).Item("f_WorkNo"))
 
 
             minStr = minStr & vbCrLf
@@ -515,10 +527,13 @@ Public Class dfrmLocate
 
             strInOutInfo = minStr
 
-            ProgressBar1.Value = Math.Min(100, ProgressBar1.Maximum)
+            setDealProgress(100, 0)
             Me.BeginInvoke(invoker)
+            End SyncLock
         Catch eX As Exception
             iCCardGlobal.wgDebugWrite(eX.ToString, EventLogEntryType.Error)
+        Finally
+            If Not cn Is Nothing Then cn.Dispose()
         End Try
 
     End Sub
@@ -553,7 +568,7 @@ Public Class dfrmLocate
     Private Sub StopStartDealThread()
         If Not startDealThread Is Nothing Then
             ' Interrupt only takes effect while the thread waits, sleeps or joins. A query that is
-            ' already running keeps going.
+            ' already running stops at its next wait, such as a progress step handed to the form.
             startDealThread.Interrupt()
             startDealThread = Nothing
         End If
