@@ -97,9 +97,6 @@ Public Class dfrmManualCardRecordAdd
 
             'Customize Optional users ListBox
             dvOptionalUsers = New DataView(dtOptionalUsers)
-            lstOptionalUsers.DisplayMember = "f_UserFullName"
-
-            lstOptionalUsers.DataSource = dvOptionalUsers
             dvOptionalUsers.RowFilter = ""
             dvOptionalUsers.Sort = "f_ConsumerNO ASC"
             'ensure primary key is created
@@ -115,8 +112,6 @@ Public Class dfrmManualCardRecordAdd
 
             'Customize Selected users ListBox
             dvSelectedUsers = New DataView(dtSelectedUsers)
-            lstSelectedUsers.DataSource = dvSelectedUsers
-            lstSelectedUsers.DisplayMember = "f_UserFullName"
             dvSelectedUsers.RowFilter = ""
             dvSelectedUsers.Sort = "f_ConsumerNO ASC"
 
@@ -186,6 +181,10 @@ Public Class dfrmManualCardRecordAdd
         cur_Cursor = Cursor.Current
         Try
             Cursor.Current = Cursors.WaitCursor
+            lstOptionalUsers.DisplayMember = "f_UserFullName"
+            lstOptionalUsers.DataSource = dvOptionalUsers
+            lstSelectedUsers.DataSource = dvSelectedUsers
+            lstSelectedUsers.DisplayMember = "f_UserFullName"
             ' Group filtering is suppressed while combo items are added and index 0 is selected.
             ' After that, a single explicit call at 715 applies the filter.
             bFirstGroupChanged = True
