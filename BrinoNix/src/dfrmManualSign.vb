@@ -31,6 +31,8 @@ Public Class dfrmManualSign
 
         Me.KeyPreview = True
 
+        Dim cnAcc As OleDb.OleDbConnection = Nothing
+        Dim dr As OleDb.OleDbDataReader = Nothing
         Try
 
             If curMeetingNo = "" Then
@@ -43,7 +45,7 @@ Public Class dfrmManualSign
             dtpMeetingTime.Value = CDate(Format(Now, "yyyy-MM-dd HH:mm:ss"))
 
 
-            Dim cnAcc As New OleDb.OleDbConnection(g_cnStrAcc)
+            cnAcc = New OleDb.OleDbConnection(g_cnStrAcc)
             If cnAcc.State = ConnectionState.Closed Then
                 cnAcc.Open()
             End If
@@ -81,7 +83,7 @@ Public Class dfrmManualSign
             strSQL = " SELECT * FROM t_d_MeetingConsumer "
             strSQL &= " WHERE f_MeetingNO = " & wgTools.PrepareStr(curMeetingNo, False, "")
             cmd = New OleDb.OleDbCommand(strSQL, cnAcc)
-            Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            dr = cmd.ExecuteReader
             While dr.Read
                 ' Filters on the numeric consumer ID to find its row. Writing the meeting identity
                 ' into that row is what later moves it from the non-attendee view to the attendee
@@ -115,8 +117,17 @@ Public Class dfrmManualSign
                 cnAcc.Close()
             End If
         Catch ex As Exception
-            ' On failure the error is logged and the dialog stays open with whatever loaded.
+            ' On failure the error is logged and shown, and the dialog closes.
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+        Finally
+            If Not dr Is Nothing AndAlso Not dr.IsClosed Then
+                dr.Close()
+            End If
+            If Not cnAcc Is Nothing Then
+                cnAcc.Dispose()
+            End If
         End Try
 
         Cursor.Current = preCursor
