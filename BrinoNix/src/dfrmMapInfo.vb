@@ -27,7 +27,7 @@ Public Class dfrmMapInfo
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         Try
             Try
-                If txtMapFileName.Text <> "" Then OpenFileDialog1.InitialDirectory = txtMapFileName.Text
+                If txtMapFileName.Text <> "" Then OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(txtMapFileName.Text)
             Catch ex As Exception
 
             End Try
