@@ -63,6 +63,7 @@ Public Class dfrmMeetingAdr
             If ff.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 loadData()
             End If
+            ff.Dispose()
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
@@ -98,6 +99,7 @@ Public Class dfrmMeetingAdr
                 If ff.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     loadData()
                 End If
+                ff.Dispose()
             End If
 
         Catch ex As Exception
