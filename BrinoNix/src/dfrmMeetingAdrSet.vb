@@ -175,10 +175,12 @@ Public Class dfrmMeetingAdrSet
                 ' belongs to.
                 If dr.Read Then
                     dr.Close()
+                    cn.Dispose()
                     MsgBox("会议名称不能重复..", MsgBoxStyle.Exclamation Or MsgBoxStyle.OKOnly, MSGTITLE)
                     Exit Sub
                 End If
                 dr.Close()
+                cn.Dispose()
             End If
             UserCurs = Windows.Forms.Cursor.Current
             dtOptional = Me.dtOptionalReaders
