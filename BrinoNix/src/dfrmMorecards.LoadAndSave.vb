@@ -33,8 +33,9 @@ Partial Public Class dfrmMorecards
         Cursor.Current = Cursors.WaitCursor
         Dim CurTempSlow As Cursor = Cursor.Current
         Cursor.Current = Cursors.WaitCursor
+        Dim oleDbConnection1 As System.Data.OleDb.OleDbConnection = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
-            Dim oleDbConnection1 As System.Data.OleDb.OleDbConnection
             oleDbConnection1 = New System.Data.OleDb.OleDbConnection(g_cnStrAcc)
             If oleDbConnection1.State = ConnectionState.Closed Then
                 oleDbConnection1.Open()
@@ -71,7 +72,7 @@ Partial Public Class dfrmMorecards
             'Read group info from DB.
             sqlstr = " SELECT * FROM t_d_doorMoreCardsUsers  WHERE f_DoorID= " & CLng(DoorID)
             oleDbCmd = New System.Data.OleDb.OleDbCommand(sqlstr, oleDbConnection1)
-            Dim dr As OleDbDataReader = oleDbCmd.ExecuteReader()
+            dr = oleDbCmd.ExecuteReader()
             While dr.Read()
                 ' This filter is used as a lookup for the stored consumer. Stored users missing
                 ' from the view (door disabled or no name) are ignored.
@@ -100,6 +101,13 @@ Partial Public Class dfrmMorecards
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
+            If oleDbConnection1 IsNot Nothing Then
+                oleDbConnection1.Close()
+            End If
         End Try
         Cursor.Current = Cursors.Default
     End Sub
@@ -134,10 +142,12 @@ Partial Public Class dfrmMorecards
         ' Checked is already False, so no CheckedChanged event fires. This call hides the groups
         ' explicitly.
         chkActive_CheckedChanged(Nothing, Nothing)
+        Dim oleDbConnection1 As OleDbConnection = Nothing
+        Dim dataReader As OleDbDataReader = Nothing
         Try
             Dim sqlstr As String
             Dim oleDbCmd As OleDbCommand
-            Dim oleDbConnection1 As New OleDbConnection(g_cnStrAcc)
+            oleDbConnection1 = New OleDbConnection(g_cnStrAcc)
 
             sqlstr = "SELECT t_b_Door.*,t_b_Controller.f_ControllerSN, t_b_Controller.f_MoreCards_GoInOut  FROM  t_b_Controller,t_b_Door  "
             sqlstr += " Where  t_b_Controller.f_ControllerID=t_b_Door.f_ControllerID and t_b_door.f_DoorID = " & CLng(DoorID)
@@ -145,7 +155,7 @@ Partial Public Class dfrmMorecards
                 oleDbConnection1.Open()
             End If
             oleDbCmd = New OleDbCommand(sqlstr, oleDbConnection1)
-            Dim dataReader As OleDbDataReader = oleDbCmd.ExecuteReader()
+            dataReader = oleDbCmd.ExecuteReader()
             If dataReader.Read Then
                 controllerID = dataReader("f_ControllerID")
                 controllerSN = dataReader("f_ControllerSN")
@@ -238,6 +248,13 @@ Partial Public Class dfrmMorecards
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If dataReader IsNot Nothing Then
+                dataReader.Close()
+            End If
+            If oleDbConnection1 IsNot Nothing Then
+                oleDbConnection1.Close()
+            End If
         End Try
         Cursor.Current = CurTemp
     End Sub
@@ -248,9 +265,10 @@ Partial Public Class dfrmMorecards
         Cursor.Current = Cursors.WaitCursor
 
         Dim active As Long = 0
+        Dim oleDbConnection1 As OleDbConnection = Nothing
         Try
 
-            Dim oleDbConnection1 As New OleDbConnection(g_cnStrAcc)
+            oleDbConnection1 = New OleDbConnection(g_cnStrAcc)
 
             If oleDbConnection1.State = ConnectionState.Closed Then
                 oleDbConnection1.Open()
@@ -413,6 +431,10 @@ Partial Public Class dfrmMorecards
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             ' Any database error returns Cancel, and the form still closes below.
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Finally
+            If oleDbConnection1 IsNot Nothing Then
+                oleDbConnection1.Close()
+            End If
         End Try
         Cursor.Current = CurTemp
         Me.Close()
@@ -428,8 +450,8 @@ Partial Public Class dfrmMorecards
         If Not Me.btnAddOneUser.Enabled Then Exit Sub
         Try
             If cmOptionConsumers.Position >= 0 Then
-                dvOptionConsumers(cmOptionConsumers.Position).Item("f_MoreCards_GrpID") = Me.nudGroupToAdd.Value
                 dvOptionConsumers(cmOptionConsumers.Position).Item("f_UserFullNameWithGroup") = "[" & Me.nudGroupToAdd.Value & "] " & dvOptionConsumers(cmOptionConsumers.Position).Item("f_UserFullName")
+                dvOptionConsumers(cmOptionConsumers.Position).Item("f_MoreCards_GrpID") = Me.nudGroupToAdd.Value
                 ' Group edits stay in memory. The database is written only in btnOK_Click, which
                 ' the flag tells to rewrite membership.
                 dtConsumers.AcceptChanges()
