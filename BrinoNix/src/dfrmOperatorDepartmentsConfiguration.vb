@@ -42,6 +42,7 @@ Public Class dfrmOperatorDepartmentsConfiguration
 
         Catch exp As Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+            Me.btnOk.Enabled = False
         Finally
         End Try
     End Sub
@@ -160,7 +161,11 @@ Public Class dfrmOperatorDepartmentsConfiguration
             ' inserted per department in the selected list. For example, with three selected
             ' departments, one delete and three inserts run.
             sqlStr = " DELETE FROM t_b_Group4Operator Where f_OperatorId = " & operatorId
-            runSql(sqlStr)
+            Using cn As New OleDbConnection(g_cnStrAcc)
+                cn.Open()
+                Dim tr As OleDbTransaction = cn.BeginTransaction()
+                Dim cmd As New OleDbCommand(sqlStr, cn, tr)
+                cmd.ExecuteNonQuery()
             ' When the selected list is empty, only the delete runs, and the operator is left with
             ' no departments.
             If (dtDestination.Rows.Count > 0) Then
@@ -173,15 +178,19 @@ Public Class dfrmOperatorDepartmentsConfiguration
 
                     sqlStr &= " ," & operatorId
                     sqlStr &= " )"
-                    runSql(sqlStr)
+                    cmd.CommandText = sqlStr
+                    cmd.ExecuteNonQuery()
                 Next
 
             End If
+                tr.Commit()
+            End Using
 
             Me.Close()
 
         Catch exp As Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+            MessageBox.Show(exp.Message)
         End Try
         Me.Cursor = Cursors.Default
     End Sub
