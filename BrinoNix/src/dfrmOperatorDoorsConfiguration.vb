@@ -73,6 +73,7 @@ Partial Public Class dfrmOperatorDoorsConfiguration
             dtOptionalDoors.AcceptChanges()
         Catch ex As System.Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            btnOk.Enabled = False
         Finally
 
         End Try
