@@ -126,7 +126,9 @@ Public Class dfrmOperatorMode
 
         ' The f_Type ceiling narrows with the caller's privilege: all types for a super manager,
         ' up to 1 for a manager, and only 0 otherwise.
-        If isSuperManager(operatorPrivilege) Then
+        If dvOperatorMode Is Nothing Then
+            ' Loading failed and was logged; there is no view to filter.
+        ElseIf isSuperManager(operatorPrivilege) Then
             dvOperatorMode.RowFilter = " f_OperatorID = " & operatorId
         ElseIf isManager(operatorPrivilege) Then
             dvOperatorMode.RowFilter = " f_OperatorID = " & operatorId & " AND f_Type <=1 "
