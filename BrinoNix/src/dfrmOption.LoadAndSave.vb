@@ -311,6 +311,7 @@ nextRow1:
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim i As Integer
         Dim strSql As String
+        Dim bStoredSense As Boolean = False
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim objFNo As Object
@@ -344,6 +345,7 @@ nextRow1:
 nextRow1:
                 Next
 
+                bStoredSense = True
                 For i = 0 To dtFunction.Rows.Count - 1
                     If IsNumeric(dtFunction.Rows(i)("f_Value")) Then
                         strSql = " UPDATE t_s_FunctionOption SET [f_Value]= " & dtFunction.Rows(i)("f_Value")
@@ -510,6 +512,7 @@ nextRow1:
                     End Try
 nextRow:
                 Next
+                bStoredSense = False
 
 
             End If
@@ -525,6 +528,17 @@ nextRow:
             Me.Close()
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            If bStoredSense Then
+                For i = 0 To dtFunction.Rows.Count - 1
+                    Try
+                        Dim objNo As Object = dtFunction.Rows(i)("f_No")
+                        If objNo = 21 Or objNo = 22 Or objNo = 23 Then
+                            dtFunction.Rows(i)("f_Value") = dtFunction.Rows(i)("f_Value") Xor 1
+                        End If
+                    Catch ex2 As Exception
+                    End Try
+                Next
+            End If
         Finally
             ' Reset here so the wait cursor is cleared even when saving throws.
             Windows.Forms.Cursor.Current = Cursors.Default
