@@ -240,6 +240,7 @@ Partial Public Class dfrmOptionalNew
                     Dim cnDBcard As New OleDb.OleDbConnection(iCCardGlobal.g_cnStrAcc)
                     Dim cmdDBcard As OleDb.OleDbCommand
                     Dim readerCard As OleDb.OleDbDataReader
+                    Try
 
                     ' OLE DB binds ? placeholders by position, not by the parameter name, so the
                     ' order of AddWithValue calls must match the placeholders.
@@ -252,7 +253,7 @@ Partial Public Class dfrmOptionalNew
                     If readerCard.Read = True Then
 
                         ' CStr raises on a DBNull name. The outer Catch then skips the language
-                        ' save and the Close call.
+                        ' save.
                         If iCCardGlobal.UpdateKeyVal("autologinName", CStr(readerCard("f_OperatorName"))) = True Then
 
                             If iCCardGlobal.UpdateKeyVal("autologinPassword", wgTools.SetObjToStr(readerCard("f_Password"))) = True Then
@@ -271,6 +272,10 @@ Partial Public Class dfrmOptionalNew
                             End If
                         End If
                     End If
+                    readerCard.Close()
+                    Finally
+                        cnDBcard.Dispose()
+                    End Try
                 End If
             End If
             ' Precedence is CHS, then CHT, then English. If no language box is ticked, "en" is
@@ -397,6 +402,7 @@ Partial Public Class dfrmOptionalNew
             ' Shift can only be chosen while attendance is on. Turning attendance off also clears
             ' the shift box.
             If chkAttendance.Checked Then
+                chkShift.Visible = True
                 chkShift.Enabled = True
             Else
                 chkShift.Checked = False
