@@ -56,8 +56,8 @@ Partial Public Class dfrmPCCheckAccess
 
     Private Sub dfrmPCCheckAccess_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Dim cmd As OleDb.OleDbCommand
-        Dim cn As OleDb.OleDbConnection
-        Dim dr As OleDb.OleDbDataReader
+        Dim cn As OleDb.OleDbConnection = Nothing
+        Dim dr As OleDb.OleDbDataReader = Nothing
         Dim strSql As String
         Try
             If Me.Visible Then
@@ -76,6 +76,7 @@ Partial Public Class dfrmPCCheckAccess
                     cmd.Parameters.AddWithValue("f_GroupName", strGroupname)
                     cn.Open()
                     dr = cmd.ExecuteReader
+                    wavfile = ""
                     If dr.Read Then
                         wavfile = SetObjToStr(dr("f_SoundFileName"))
                     End If
@@ -97,6 +98,9 @@ Partial Public Class dfrmPCCheckAccess
             End If
         Catch Exp As Exception
             wgDebugWrite(Exp.ToString, EventLogEntryType.Error)
+        Finally
+            If Not dr Is Nothing Then dr.Close()
+            If Not cn Is Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -236,6 +240,7 @@ Partial Public Class dfrmPCCheckAccess
             readTimeThread = New Thread(AddressOf serial_deal)
             readTimeThread.IsBackground = True
             readTimeThread.CurrentUICulture = New CultureInfo(g_CultureInfoStr, False)
+            bStopSerial = False
             readTimeThread.Start()
         Catch Exp As Exception
         End Try
@@ -283,8 +288,7 @@ Partial Public Class dfrmPCCheckAccess
             Dim lastTime As Long
             Dim ibLen As Long
             Dim strBuf As String
-            ' The stop flag is reset here because serial_start leaves it True.
-            bStopSerial = False
+            ' The stop flag is cleared by serial_start before this thread starts.
             If GetKeyVal("pccheck_com232") = "" Then
                 Return
             End If
@@ -317,12 +321,7 @@ Partial Public Class dfrmPCCheckAccess
                                 nStart = 0
                                 ' A serial card number is taken only while no keyboard entry is
                                 ' pending. Otherwise the frame is discarded.
-                                If inputCard.Length = 0 Then
-                                    inputCardDate = Now
-                                    Timer1.Interval = 500
-                                    Timer1.Enabled = True
-                                    inputCard = strBuf
-                                End If
+                                Me.BeginInvoke(New Action(Of String)(AddressOf AcceptSerialCard), strBuf)
                             End If
                         End If
                     Else
@@ -341,6 +340,14 @@ Partial Public Class dfrmPCCheckAccess
             End If
         Catch Exp As Exception
         End Try
+    End Sub
+    Private Sub AcceptSerialCard(ByVal cardNo As String)
+        If inputCard.Length = 0 Then
+            inputCardDate = Now
+            Timer1.Interval = 500
+            Timer1.Enabled = True
+            inputCard = cardNo
+        End If
     End Sub
 #End Region
 
