@@ -229,6 +229,7 @@ Public Class dfrmPatrolRouteSet
             Dim i As Integer
             Dim RouteID As Integer
             Dim strCmd As String
+            Dim tr As System.Data.OleDb.OleDbTransaction = Nothing
             Try
                 ' An empty routeName inserts a new route. Otherwise the existing route is updated.
                 If Me.routeName = "" Then
@@ -279,7 +280,8 @@ Public Class dfrmPatrolRouteSet
                     ' then read by the new name.
                     strCmd &= " WHERE [f_RouteName]= ?"
                     If cn.State = ConnectionState.Closed Then cn.Open()
-                    cmd = New OleDb.OleDbCommand(strCmd, cn)
+                    tr = cn.BeginTransaction()
+                    cmd = New OleDb.OleDbCommand(strCmd, cn, tr)
                     cmd.Parameters.AddWithValue("@f_RouteName", Trim(Me.txtRouteName.Text))
                     cmd.Parameters.AddWithValue("@f_Description", Trim(Me.txtNotes.Text))
                     cmd.Parameters.AddWithValue("@f_OldRouteName", routeName)
@@ -288,14 +290,14 @@ Public Class dfrmPatrolRouteSet
                     '读取要更新的路线ID
                     strCmd = "Select [f_RouteID] from t_b_Patrol_Routelist "
                     strCmd &= " WHERE f_RouteName= ?"
-                    cmd = New OleDb.OleDbCommand(strCmd, cn)
+                    cmd = New OleDb.OleDbCommand(strCmd, cn, tr)
                     cmd.Parameters.AddWithValue("@f_RouteName", Trim(Me.txtRouteName.Text))
                     RouteID = CType(cmd.ExecuteScalar, Integer)
 
                     '删除相关联的路线站点
                     strCmd = " DELETE  from t_b_Patrol_RouteDetail "
                     strCmd &= " WHERE f_RouteID=" & RouteID
-                    cmd = New OleDb.OleDbCommand(strCmd, cn)
+                    cmd = New OleDb.OleDbCommand(strCmd, cn, tr)
                     cmd.ExecuteNonQuery()
 
                     '重新增加相关联的路线站点
@@ -306,7 +308,7 @@ Public Class dfrmPatrolRouteSet
                             strCmd = " Insert Into t_b_Patrol_RouteDetail(f_RouteID, f_Sn, f_ReaderID, f_Interval) "
                             strCmd &= " Values ( ?, ?, ?, ? )"
                             If cn.State = ConnectionState.Closed Then cn.Open()
-                            cmd = New OleDb.OleDbCommand(strCmd, cn)
+                            cmd = New OleDb.OleDbCommand(strCmd, cn, tr)
                             cmd.Parameters.AddWithValue("@f_RouteID", RouteID)
                             cmd.Parameters.AddWithValue("@f_Sn", ii)
                             cmd.Parameters.AddWithValue("@f_ReaderID", dvr.Item("f_ReaderID"))
@@ -315,6 +317,7 @@ Public Class dfrmPatrolRouteSet
                             ii = ii + 1
                         End If
                     Next
+                    tr.Commit()
                 End If
 
                 ' Set only after every write has succeeded.
@@ -324,6 +327,7 @@ Public Class dfrmPatrolRouteSet
             Catch ex As Exception
                 ' Every failure while saving shows the duplicate-name message and leaves the
                 ' dialog open without setting DialogResult.
+                If tr IsNot Nothing AndAlso tr.Connection IsNot Nothing Then tr.Rollback()
                 MsgBox(resStr.GetString("strNameIsDuplicated"), MsgBoxStyle.OkOnly, MSGTITLE)
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
                 Exit Sub
@@ -375,7 +379,7 @@ Public Class dfrmPatrolRouteSet
     Private Sub dv_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles dv.ListChanged
         ' Assumes the row that changed is the grid's current row. A new row without f_Sn gets the
         ' next number so it sorts last.
-        If IsDBNull(Me.dv(Me.C1TDBMain.Row).Item("f_Sn")) Then
+        If Me.C1TDBMain.Row >= 0 AndAlso Me.C1TDBMain.Row < Me.dv.Count AndAlso IsDBNull(Me.dv(Me.C1TDBMain.Row).Item("f_Sn")) Then
             autoIncrement4Sn = autoIncrement4Sn + 1
             Me.dv(Me.C1TDBMain.Row).Item("f_Sn") = autoIncrement4Sn
         End If
