@@ -88,10 +88,9 @@ Public Class dfrmPatrolTaskEdit
             If dvTask.Count > 0 Then
                 Dim i As Integer
                 For i = 0 To dvRoute.Count - 1
-                    ' The route is matched by ID, then selected through its display text. If two
-                    ' routes share a full name, the first one in the list is selected.
+                    ' The route is matched by ID, then selected by its position in the list.
                     If dvRoute.Item(i).Item("f_RouteID") = dvTask.Item(0).Item("f_RouteID") Then
-                        Me.cboRoute.Text = dvRoute.Item(i).Item("f_RouteFullName")
+                        Me.cboRoute.SelectedIndex = i
                         Exit For
                     End If
                 Next
@@ -111,6 +110,7 @@ Public Class dfrmPatrolTaskEdit
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            Me.Close()
         Finally
 
         End Try
@@ -216,6 +216,7 @@ Public Class dfrmPatrolTaskEdit
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        If cboRoute.SelectedIndex < 0 OrElse cboPatrolUsers.SelectedIndex < 0 Then Exit Sub
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim cmd As String = " UPDATE t_d_Patrol_TaskList "
         ' The combo is bound to dvRoute, so SelectedIndex is a position in that sorted view, not

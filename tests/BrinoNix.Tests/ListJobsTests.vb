@@ -4,8 +4,8 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' Through the list screens: a controller added from the list shows at once, the
-' privileges given are listed, a patrol route is given its spots in the route's own grid, and
-' the patrol data gives a person without a task a rest day.
+' privileges given are listed, a patrol route is given its spots in the route's own grid, an
+' edited patrol task keeps its route, and the patrol data gives a person without a task a rest day.
 <Collection(TestDb.Collection)>
 Public Class ListJobsTests
     Inherits TestDb
@@ -88,6 +88,17 @@ Public Class ListJobsTests
         f.cmdOK.PerformClick()
         Assert.Equal(DialogResult.OK, f.DialogResult)
         Assert.Equal("1:12 2:11", Sql("SELECT group_concat(f_Sn || ':' || f_ReaderID, ' ') FROM (SELECT * FROM t_b_Patrol_RouteDetail ORDER BY f_Sn)"))
+    End Sub
+
+    <Fact>
+    Public Sub PatrolTask_KeepsItsRoute_WhenAnotherRouteShowsTheSameName()
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerNO, f_ConsumerName, f_PatrolEnabled) VALUES (1, 7, 'Ann', 1)")
+        Sql("INSERT INTO t_b_Patrol_RouteList (f_RouteID, f_RouteName, f_Description) VALUES (1, 'North-Gate', NULL), (2, 'North', 'Gate')")
+        Sql("INSERT INTO t_d_Patrol_TaskList (f_TaskID, f_ConsumerID, f_RouteID, f_StartDate, f_StartTime) VALUES (1, 1, 2, '2026-01-05', '08:00:00')")
+        Dim f As New dfrmPatrolTaskEdit With {.taskId = 1}
+        f.Show()
+        f.btnOk.PerformClick()
+        Assert.Equal(2L, Sql("SELECT f_RouteID FROM t_d_Patrol_TaskList WHERE f_TaskID = 1"))
     End Sub
 
     <Fact>
