@@ -211,7 +211,7 @@ Public Class dfrmPatrolTaskUpdate
             Else
                 ' Matches the chosen group and any group whose name starts with it followed by a
                 ' backslash, e.g. "A" also matches "A\B".
-                dvOptionalUsers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                dvOptionalUsers.RowFilter = " (f_GroupName = '" & cbof_Group.Text.Replace("'", "''") & "' ) OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%')"
             End If
 
         Catch ex As Exception
