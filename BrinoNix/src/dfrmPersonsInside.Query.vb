@@ -241,6 +241,26 @@ Partial Public Class dfrmPersonsInside
             startDealThread = Nothing
         End If
     End Sub
+
+    Private Delegate Sub _setQueryProgressDelegate(ByVal iValue As Integer, ByVal iMaximum As Integer)
+    Private Delegate Sub _setQueryEnabledDelegate(ByVal bEnabled As Boolean)
+
+    Private Sub _setQueryProgress(ByVal iValue As Integer, ByVal iMaximum As Integer)
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New _setQueryProgressDelegate(AddressOf _setQueryProgress), iValue, iMaximum)
+        Else
+            ProgressBar1.Maximum = iMaximum
+            ProgressBar1.Value = Math.Min(iValue, iMaximum)
+        End If
+    End Sub
+
+    Private Sub _setQueryEnabled(ByVal bEnabled As Boolean)
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New _setQueryEnabledDelegate(AddressOf _setQueryEnabled), bEnabled)
+        Else
+            Me.cmdQuery.Enabled = bEnabled
+        End If
+    End Sub
     Private Sub cmdQuery_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdQuery.Click
 
         '查询一个时段的记录
@@ -364,32 +384,32 @@ Partial Public Class dfrmPersonsInside
     Public Sub startDeal()
         Dim cancelQueryThread As System.Windows.Forms.MethodInvoker = New System.Windows.Forms.MethodInvoker(AddressOf startDeal_Invoker)
 
-        Me.cmdQuery.Enabled = False
+        _setQueryEnabled(False)
 
         Dim currentCursor As Cursor = Windows.Forms.Cursor.Current
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Me.cmdQuery.Enabled = False
+        _setQueryEnabled(False)
         Try
 
             Dim strSQLSelect As String
 
             '步骤1:查询指定时间区间的刷卡者
             '==============================================
+            Dim cn As OleDb.OleDbConnection = Nothing
             Try
 
                 Dim dtInsideCard As DataTable
                 Dim dtOutsideCard As DataTable
                 Dim drNew As DataRow
 
-                ProgressBar1.Value = 0
-                ProgressBar1.Maximum = 100
-                ProgressBar1.Value = 30
+                _setQueryProgress(0, 100)
+                _setQueryProgress(30, 100)
 
-                Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(g_cnStrAcc)
+                cn = New OleDb.OleDbConnection(g_cnStrAcc)
 
                 Dim strDoorNO As String = DEFAULT_ALL
 
-                ProgressBar1.Value = Math.Min(30, ProgressBar1.Maximum)
+                _setQueryProgress(30, 100)
                 If cn.State <> ConnectionState.Open Then
                     cn.Open()
                 End If
@@ -432,10 +452,10 @@ Partial Public Class dfrmPersonsInside
 
 
                 '显示进度
-                ProgressBar1.Value = Math.Min(0, ProgressBar1.Maximum)
+                _setQueryProgress(0, 100)
                 ' The bar's maximum becomes the consumer count, and each value is clamped with
                 ' Math.Min so it never goes past it.
-                ProgressBar1.Maximum = Me.dvConsumers.Count
+                _setQueryProgress(0, Me.dvConsumers.Count)
 
                 Dim strFoundConsumers As String
                 strFoundConsumers = ""
@@ -482,7 +502,7 @@ Partial Public Class dfrmPersonsInside
 
                             Me.CountInsideTheDoor += 1
                             '显示进度.
-                            ProgressBar1.Value = Math.Min(Me.CountInsideTheDoor, ProgressBar1.Maximum)
+                            _setQueryProgress(Me.CountInsideTheDoor, maxConsumersReadCount)
                             ' Once every consumer is counted inside, no further row can add
                             ' anyone, so reading stops early.
                             If Me.CountInsideTheDoor >= maxConsumersReadCount Then
@@ -493,7 +513,7 @@ Partial Public Class dfrmPersonsInside
                 End While
                 rdInsideCard.Close()
 
-                ProgressBar1.Value = Math.Min(Me.CountInsideTheDoor, ProgressBar1.Maximum)
+                _setQueryProgress(Me.CountInsideTheDoor, maxConsumersReadCount)
 
                 dtOutsideCard = ds.Tables("OutsideDetail")
                 ' The per-row filter from the loop above must be cleared before walking all
@@ -519,18 +539,22 @@ Partial Public Class dfrmPersonsInside
                     End If
                 Next
 
-                ProgressBar1.Value = 0
+                _setQueryProgress(0, maxConsumersReadCount)
 
                 ' The grids are rebound through BeginInvoke so that startDeal_Invoker runs on the
                 ' form's thread after the tables are filled.
                 Me.BeginInvoke(cancelQueryThread)
             Catch ex As Exception
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            Finally
+                If Not cn Is Nothing Then
+                    cn.Close()
+                End If
             End Try
 
         Finally
             ' The query button is re-enabled here even when the query failed.
-            Me.cmdQuery.Enabled = True
+            _setQueryEnabled(True)
             Windows.Forms.Cursor.Current = currentCursor
         End Try
     End Sub
