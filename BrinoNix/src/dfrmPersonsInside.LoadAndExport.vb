@@ -210,6 +210,7 @@ Partial Public Class dfrmPersonsInside
                 dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") + "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             ' The "all" entry is paired with "", and each person with their position in the
             ' filtered view.
@@ -247,7 +248,7 @@ Partial Public Class dfrmPersonsInside
             End If
             ' An .xls sheet holds at most 65536 rows and one goes to the header, so large results
             ' are refused before any work starts.
-            If grid.Splits(0).Rows.Count >= 65535 Then
+            If grid.Splits(0).Rows.Count > 65535 Then
                 MsgBox(resStr.GetString("strExcelMaximRecord"), MsgBoxStyle.Exclamation, MSGTITLE)
                 Exit Sub
             End If
