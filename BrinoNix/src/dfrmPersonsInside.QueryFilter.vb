@@ -64,15 +64,17 @@ Partial Public Class dfrmPersonsInside
                     ' are appended before the final ")" below.
                     AdpCmd = New OleDbCommand("SELECT DISTINCT f_DoorName from v_b_Reader WHERE f_ReaderNO IN ('R1-A','R2-A','R3-A','R4-A') AND " & sFilterByDoorNameList & ")", myConn)
 
-                    myConn.Open()
-                    AdpDr = AdpCmd.ExecuteReader
-                    Do While AdpDr.Read()
-                        sSql = sSql & "," & wgTools.PrepareStr(AdpDr(0), False, "")
-                        sFilterByDoorNameList = sFilterByDoorNameList & "," & wgTools.PrepareStr(AdpDr(0), False, "")
-                    Loop
-                    AdpDr.Close()
-
-                    myConn.Close()
+                    Try
+                        myConn.Open()
+                        AdpDr = AdpCmd.ExecuteReader
+                        Do While AdpDr.Read()
+                            sSql = sSql & "," & wgTools.PrepareStr(AdpDr(0), False, "")
+                            sFilterByDoorNameList = sFilterByDoorNameList & "," & wgTools.PrepareStr(AdpDr(0), False, "")
+                        Loop
+                    Finally
+                        If AdpDr IsNot Nothing Then AdpDr.Close()
+                        myConn.Close()
+                    End Try
                     sSql = sSql & ")"
                     sFilterByDoorNameList = sFilterByDoorNameList & ")"
                     '新建一个数据库connection
@@ -106,14 +108,17 @@ Partial Public Class dfrmPersonsInside
                     myConn = New OleDbConnection(g_cnStrAcc)
                     AdpCmd = New OleDbCommand("SELECT DISTINCT f_DoorName from v_b_Reader WHERE f_ReaderNO IN ('R1-A','R2-A','R3-A','R4-A') AND " & sFilterByDoorNameList & ")", myConn)
 
-                    myConn.Open()
-                    AdpDr = AdpCmd.ExecuteReader
-                    Do While AdpDr.Read()
-                        sSql = sSql & "," & wgTools.PrepareStr(AdpDr(0), False, "")
-                        sFilterByDoorNameList = sFilterByDoorNameList & "," & wgTools.PrepareStr(AdpDr(0), False, "")
-                    Loop
-                    AdpDr.Close()
-                    myConn.Close()
+                    Try
+                        myConn.Open()
+                        AdpDr = AdpCmd.ExecuteReader
+                        Do While AdpDr.Read()
+                            sSql = sSql & "," & wgTools.PrepareStr(AdpDr(0), False, "")
+                            sFilterByDoorNameList = sFilterByDoorNameList & "," & wgTools.PrepareStr(AdpDr(0), False, "")
+                        Loop
+                    Finally
+                        If AdpDr IsNot Nothing Then AdpDr.Close()
+                        myConn.Close()
+                    End Try
                     sSql = sSql & ")"
                     sFilterByDoorNameList = sFilterByDoorNameList & ")"
                     '新建一个数据库connection
