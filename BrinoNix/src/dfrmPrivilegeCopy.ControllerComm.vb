@@ -78,6 +78,7 @@ Partial Public Class dfrmPrivilegeCopy
             ' reports its own code.
             receiveStatus = CStr(result)
         Catch exp As System.Exception
+            receiveStatus = ""
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
         Finally
             ' The port is closed on every exit, including after an exception, and any error from
@@ -231,9 +232,9 @@ Partial Public Class dfrmPrivilegeCopy
     ''' </summary>
     Public Function getControllerSn(ByVal controllerNo As String) As String
         Dim strReturn As String = "0"
+        Dim cnAccess As OleDbConnection = Nothing
 
         Try
-            Dim cnAccess As OleDbConnection
 
             Dim mySelectQuery As String = "SELECT f_ControllerSN FROM t_b_Controller WHERE [f_ControllerNO]= ?"
             cnAccess = New OleDbConnection(g_cnStrAcc)
@@ -248,6 +249,8 @@ Partial Public Class dfrmPrivilegeCopy
             cnAccess = Nothing
         Catch exp As System.Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+        Finally
+            If cnAccess IsNot Nothing Then cnAccess.Close()
         End Try
 
         Return strReturn
@@ -255,9 +258,9 @@ Partial Public Class dfrmPrivilegeCopy
 
     Public Function getComPort(ByVal controllerNo As String) As String
         Dim strReturn As String = "COM1"
+        Dim cnAccess As OleDbConnection = Nothing
 
         Try
-            Dim cnAccess As OleDbConnection
 
             Dim mySelectQuery As String = "SELECT f_ComPort FROM t_b_Controller WHERE [f_ControllerNO]= ?"
             cnAccess = New OleDbConnection(g_cnStrAcc)
@@ -271,6 +274,8 @@ Partial Public Class dfrmPrivilegeCopy
             cnAccess = Nothing
         Catch exp As System.Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+        Finally
+            If cnAccess IsNot Nothing Then cnAccess.Close()
         End Try
 
         Return strReturn
@@ -278,9 +283,9 @@ Partial Public Class dfrmPrivilegeCopy
 
     Public Function getIP(ByVal controllerNo As String) As String
         Dim strReturn As String = ""
+        Dim cnAccess As OleDbConnection = Nothing
 
         Try
-            Dim cnAccess As OleDbConnection
 
             Dim mySelectQuery As String = "SELECT f_IP FROM t_b_Controller WHERE [f_ControllerNO]= ?"
             cnAccess = New OleDbConnection(g_cnStrAcc)
@@ -294,6 +299,8 @@ Partial Public Class dfrmPrivilegeCopy
             cnAccess = Nothing
         Catch exp As System.Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+        Finally
+            If cnAccess IsNot Nothing Then cnAccess.Close()
         End Try
 
         Return strReturn
@@ -301,9 +308,9 @@ Partial Public Class dfrmPrivilegeCopy
 
     Public Function getIPport(ByVal controllerNo As String) As String
         Dim strReturn As String = ""
+        Dim cnAccess As OleDbConnection = Nothing
 
         Try
-            Dim cnAccess As OleDbConnection
 
             Dim mySelectQuery As String = "SELECT f_Port FROM t_b_Controller WHERE [f_ControllerNO]= ?"
             cnAccess = New OleDbConnection(g_cnStrAcc)
@@ -317,6 +324,8 @@ Partial Public Class dfrmPrivilegeCopy
             cnAccess = Nothing
         Catch exp As System.Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+        Finally
+            If cnAccess IsNot Nothing Then cnAccess.Close()
         End Try
 
         Return strReturn
