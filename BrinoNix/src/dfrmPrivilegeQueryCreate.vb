@@ -396,9 +396,10 @@ Public Class dfrmPrivilegeQueryCreate
             End If
 
         Catch ex As Exception
-
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSGTITLE)
         End Try
-        ' Errors above are swallowed, so the button is always re-enabled here.
+        ' Errors above are caught and reported, so the button is always re-enabled here.
         btnQuery.Enabled = True
     End Sub
 
