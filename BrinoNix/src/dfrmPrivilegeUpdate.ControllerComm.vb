@@ -328,7 +328,7 @@ Partial Public Class dfrmPrivilegeUpdate
     Public Function getControllerSn(ByVal controllerNo As String) As String
         ' "0" is returned when the query throws.
         Dim result As String = "0"
-        Dim cnDB As OleDbConnection
+        Dim cnDB As OleDbConnection = Nothing
         Dim sql As String
         Dim cmdOle As OleDbCommand
         Try
@@ -344,6 +344,10 @@ Partial Public Class dfrmPrivilegeUpdate
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             '-------------------------------------------------------
+        Finally
+            If Not cnDB Is Nothing Then
+                cnDB.Close()
+            End If
         End Try
         Return result
     End Function
@@ -352,7 +356,7 @@ Partial Public Class dfrmPrivilegeUpdate
         ' "COM1" is returned only when the query throws. A missing row gives what SetObjToStr
         ' makes of Nothing.
         Dim result As String = "COM1"
-        Dim cnDB As OleDbConnection
+        Dim cnDB As OleDbConnection = Nothing
         Dim sql As String
         Dim cmdOle As OleDbCommand
         Try
@@ -368,13 +372,17 @@ Partial Public Class dfrmPrivilegeUpdate
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             '-------------------------------------------------------
+        Finally
+            If Not cnDB Is Nothing Then
+                cnDB.Close()
+            End If
         End Try
         Return result
     End Function
 
     Public Function getIP(ByVal controllerNo As String) As String
         Dim result As String = ""
-        Dim cnDB As OleDbConnection
+        Dim cnDB As OleDbConnection = Nothing
         Dim sql As String
         Dim cmdOle As OleDbCommand
         Try
@@ -389,13 +397,17 @@ Partial Public Class dfrmPrivilegeUpdate
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             '-------------------------------------------------------
+        Finally
+            If Not cnDB Is Nothing Then
+                cnDB.Close()
+            End If
         End Try
         Return result
     End Function
 
     Public Function getIPport(ByVal controllerNo As String) As String
         Dim result As String = ""
-        Dim cnDB As OleDbConnection
+        Dim cnDB As OleDbConnection = Nothing
         Dim sql As String
         Dim cmdOle As OleDbCommand
         Try
@@ -410,6 +422,10 @@ Partial Public Class dfrmPrivilegeUpdate
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             '-------------------------------------------------------
+        Finally
+            If Not cnDB Is Nothing Then
+                cnDB.Close()
+            End If
         End Try
         Return result
     End Function
