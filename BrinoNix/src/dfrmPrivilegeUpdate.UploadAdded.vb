@@ -307,6 +307,10 @@ Partial Public Class dfrmPrivilegeUpdate
 
         Catch oneErr
             wgDebugWrite(oneErr.ToString, System.Diagnostics.EventLogEntryType.Error)
+            Me.bHaveErrorID = True
+            gRunInfo = Now & resStr.GetString("strDownloadFailed") & "......" & resStr.GetString("strDownloaded") & ":" & totalUploaded + userNum
+            totalUploaded = totalUploaded + userNum
+            gProcVal = totalUploaded
         Finally
             ' Runs on every path, including exceptions, so the database connection and the comm
             ' link are always released. Errors from comm_close are ignored.
