@@ -198,7 +198,7 @@ Partial Public Class dfrmPrivilegeUpdate
 
         ' The user is asked to confirm only when the estimate is above 5.
         If time4upload > 5 Then
-            If MsgBox(resStr.GetString("strProbablyTime") & time4upload & resStr.GetString("strContinueUpload"), MsgBoxStyle.YesNo, MSGTITLE) = MsgBoxResult.No Then Return
+            If MsgBox(resStr.GetString("strProbablyTime") & time4upload & resStr.GetString("strContinueUpload"), MsgBoxStyle.YesNo, MSGTITLE) = MsgBoxResult.No Then _HideProc() : Return
         End If
 
 
