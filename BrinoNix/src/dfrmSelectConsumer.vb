@@ -57,9 +57,10 @@ Public Class dfrmSelectConsumer
         Cursor.Current = Cursors.WaitCursor
         Dim x As Cursor = Cursor.Current
         Cursor.Current = Cursors.WaitCursor
+        Dim cn As OleDb.OleDbConnection = Nothing
         Try
             Dim cmd As OleDb.OleDbCommand
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
+            cn = New OleDb.OleDbConnection(g_cnStrAcc)
             If cn.State = ConnectionState.Closed Then cn.Open()
 
             Dim cmdText As String
@@ -93,6 +94,7 @@ Public Class dfrmSelectConsumer
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            If cn IsNot Nothing AndAlso cn.State = ConnectionState.Open Then cn.Close()
         End Try
         Cursor.Current = Cursors.Default
     End Sub
@@ -146,8 +148,6 @@ Public Class dfrmSelectConsumer
         Cursor.Current = Cursors.WaitCursor
         Dim rowCount As Long = 0
         Try
-            Dim cn As New OleDb.OleDbConnection(g_cnStrAcc)
-            If cn.State = ConnectionState.Closed Then cn.Open()
             Dim i As Long
             Dim strTemp As String = ""
             ' Builds the list of selected IDs with a closing 0 after the last comma, e.g. IDs 5
