@@ -30,7 +30,7 @@ Public Class dfrmSetCommPassword
     End Sub
 
     ''' <summary>
-    ''' Returns True when the key already exists, and its value is then left unchanged. Returns
+    ''' Returns True when the key already exists, and its value is then replaced by keyVal. Returns
     ''' False when the file is missing or any step throws.
     ''' </summary>
     Public Function InsertKeyValSpecial4CommPassword(ByVal key As String, ByVal keyVal As String) As Boolean
@@ -50,6 +50,8 @@ Public Class dfrmSetCommPassword
                     ' An "add" element without a "key" attribute makes GetNamedItem return
                     ' Nothing, which throws and ends in the Catch with False.
                     If xmlCustNode.Name = "add" AndAlso xmlCustNode.Attributes.GetNamedItem("key").Value = key Then
+                        CType(xmlCustNode, Xml.XmlElement).SetAttribute("value", keyVal)
+                        xmlCustDoc.Save(customFileName)
                         bSuccess = True
                         Exit For
                     End If
@@ -133,6 +135,7 @@ Public Class dfrmSetCommPassword
             End If
         Catch exp As Exception
             wgDebugWrite(exp.ToString(), EventLogEntryType.Error)
+            MsgBox(exp.Message, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation, MSGTITLE)
         End Try
     End Sub
 

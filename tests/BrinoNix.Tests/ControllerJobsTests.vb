@@ -184,4 +184,19 @@ Public Class ControllerJobsTests
         Assert.Contains(SN & "." & resStr.GetString("strNetControlWrongPassword"), messages)
         Assert.Empty(cards())
     End Sub
+
+    <Fact>
+    Public Sub SetCommPassword_Save_ReplacesThePasswordInTheReportCopyToo()
+        Dim report As String = Path.Combine(WorkFolder, "REPORT", "iCCardCust.config")
+        Directory.CreateDirectory(Path.GetDirectoryName(report))
+        File.WriteAllText(report, "<?xml version=""1.0""?><configuration><appSettings><add key=""CommCurrent"" value=""12345"" /></appSettings></configuration>")
+        Dim pwd As New dfrmSetCommPassword
+        pwd.Show()
+        pwd.txtCurrentPassword.Text = "54321"
+        pwd.txtCurrentPasswordConfirm.Text = "54321"
+        pwd.btnSave.PerformClick()
+        Dim doc As New Xml.XmlDocument
+        doc.Load(report)
+        Assert.Equal(wgTools.GetKeyVal("CommCurrent"), doc.SelectSingleNode("/configuration/appSettings/add[@key='CommCurrent']/@value").Value)
+    End Sub
 End Class
