@@ -243,7 +243,7 @@ Partial Class dfrmSetSamePort
         Me.nudPort.Font = CType(resources.GetObject("nudPort.Font"), System.Drawing.Font)
         Me.nudPort.ImeMode = CType(resources.GetObject("nudPort.ImeMode"), System.Windows.Forms.ImeMode)
         Me.nudPort.Location = CType(resources.GetObject("nudPort.Location"), System.Drawing.Point)
-        Me.nudPort.Maximum = New Decimal(New Integer() {65536, 0, 0, 0})
+        Me.nudPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudPort.Name = "nudPort"
         Me.nudPort.RightToLeft = CType(resources.GetObject("nudPort.RightToLeft"), System.Windows.Forms.RightToLeft)
         Me.nudPort.Size = CType(resources.GetObject("nudPort.Size"), System.Drawing.Size)
