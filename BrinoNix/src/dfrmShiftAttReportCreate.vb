@@ -235,7 +235,7 @@ Public Class dfrmShiftAttReportCreate
             Thread.Sleep(500)
             ' When runCreate is set, the form starts generating on its own after the preset group
             ' and user are applied, with no click needed.
-            btnOK.PerformClick()
+            If runCreate = True Then btnOK.PerformClick()
 
             Application.DoEvents()
 
@@ -258,15 +258,13 @@ Public Class dfrmShiftAttReportCreate
         '设置控件的语言
         replaceStr4Control(Me, True)
 
-        If runCreate = True Then
-            Cursor.Current = Cursors.WaitCursor
-            startSlowThread = New Thread(AddressOf startSlow)
-            ' The thread's UI culture decides which language resStr returns for the strings this
-            ' thread reads.
-            startSlowThread.CurrentUICulture = New CultureInfo(g_CultureInfoStr, False)
-            startSlowThread.IsBackground = True
-            startSlowThread.Start()
-        End If
+        Cursor.Current = Cursors.WaitCursor
+        startSlowThread = New Thread(AddressOf startSlow)
+        ' The thread's UI culture decides which language resStr returns for the strings this
+        ' thread reads.
+        startSlowThread.CurrentUICulture = New CultureInfo(g_CultureInfoStr, False)
+        startSlowThread.IsBackground = True
+        startSlowThread.Start()
         Me.Refresh()
 
     End Sub
@@ -418,7 +416,7 @@ Public Class dfrmShiftAttReportCreate
             Dim startDateTime As Date = dtpStartDate_Value
             Dim endDateTime As Date = dtpEndDate_Value
 
-            ProgressBar1.Maximum = shiftUserID.Length
+            Me.BeginInvoke(New setProgress_Invoker(AddressOf setProgressMaximum), New Object() {shiftUserID.Length})
 
             shiftConsumerNum = 0
             shiftOK = True
@@ -437,7 +435,7 @@ Public Class dfrmShiftAttReportCreate
                 If comShiftWork.bStopCreate = True Then GoTo start_deal_fail
 
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-                ProgressBar1.Value = nProgressValue
+                Me.BeginInvoke(New setProgress_Invoker(AddressOf setProgressValue), New Object() {nProgressValue})
                 ' Only users flagged 1 go through the shift pipeline; the rest are left to
                 ' comCreateData.startCreate.
                 If CDbl(shiftShiftID(i00)) = 1 And gbShift = True Then
@@ -501,7 +499,7 @@ Public Class dfrmShiftAttReportCreate
                     If lngErr = 0 Then lngErr = comShiftWork.shift_AttStatistic_writetodb(dtShifAttStatistic)
 
 
-                    If lngErr = 0 Then lngErr = comShiftWork.logCreateReport(startDateTime, endDateTime, cbof_Group.Text, cbof_ConsumerName.Text)
+                    If lngErr = 0 Then lngErr = comShiftWork.logCreateReport(startDateTime, endDateTime, cbof_Group_Text, cbof_ConsumerName_Text)
 
 
                     If lngErr <> 0 Then Exit For
@@ -516,7 +514,7 @@ Public Class dfrmShiftAttReportCreate
                     ' This value becomes the base for the create pass, so
                     ' DealingNumHandler_Realize continues the bar from here instead of restarting
                     ' it at 0.
-                    shiftConsumerNum = ProgressBar1.Value
+                    shiftConsumerNum = Me.Invoke(New getProgress_Invoker(AddressOf getProgressValue))
 
                     With comCreateData
                         .startDateTime = dtpStartDate_Value
@@ -544,14 +542,14 @@ Public Class dfrmShiftAttReportCreate
                         End If
                     End With
 
-                    comCreateData.startCreate()
                     ' The controls stay disabled until CreateCompleteHandler_Realize runs. Exit
                     ' Sub skips the reset at start_deal_fail on purpose.
-                    btnOK.Enabled = False
-                    GroupBox1.Enabled = False
+                    Me.BeginInvoke(New MethodInvoker(AddressOf disableRunControls))
+                    comCreateData.startCreate()
 
                     Exit Sub
                 Else
+                    If consumerIDSelected = "" AndAlso cbof_ConsumerName_Text <> resStr.GetString("strALL") Then i00 = cbof_ConsumerName_SelectedIndex - 1
 
                     If showErr And 1 Then
                         MsgBox(dvConsumers(i00).Item("f_ConsumerName") & vbCrLf & resStr.GetString("strNotArrange") & vbCrLf & resStr.GetString("strReArrange"), MsgBoxStyle.Information, MSGTITLE)
@@ -577,10 +575,11 @@ start_deal_end:
         Finally
         End Try
 start_deal_fail:
-        btnOK.Enabled = True
-        GroupBox1.Enabled = True
-        System.Windows.Forms.Cursor.Current = Cursors.Default
-        ProgressBar1.Value = 0
+        Try
+            Me.BeginInvoke(New MethodInvoker(AddressOf resetRunControls))
+        Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        End Try
     End Sub
 
     Public Sub startDeal_Invoker()
@@ -589,6 +588,33 @@ start_deal_fail:
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
+    End Sub
+
+    Private Delegate Sub setProgress_Invoker(ByVal num As Integer)
+    Private Delegate Function getProgress_Invoker() As Integer
+
+    Private Sub setProgressMaximum(ByVal num As Integer)
+        ProgressBar1.Maximum = num
+    End Sub
+
+    Private Sub setProgressValue(ByVal num As Integer)
+        ProgressBar1.Value = num
+    End Sub
+
+    Private Function getProgressValue() As Integer
+        Return ProgressBar1.Value
+    End Function
+
+    Private Sub disableRunControls()
+        btnOK.Enabled = False
+        GroupBox1.Enabled = False
+    End Sub
+
+    Private Sub resetRunControls()
+        btnOK.Enabled = True
+        GroupBox1.Enabled = True
+        System.Windows.Forms.Cursor.Current = Cursors.Default
+        ProgressBar1.Value = 0
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
