@@ -66,15 +66,15 @@ Partial Public Class dfrmShiftEdit
             End If
 
             Try
-                Dim OleDa As New OleDbDataAdapter(OleCm)
-                OleDa.Fill(dsConsumers, "OptionalShift")
-                Me.dtOptionalShift = dsConsumers.Tables("OptionalShift")
                 Me.arrShiftID.Clear()
                 Me.cbof_shift.Items.Clear()
                 ' arrShiftID must stay parallel to the combo items, because OK looks up the ID by
                 ' the combo's SelectedIndex. The rest entry is always index 0 with ID 0.
                 Me.arrShiftID.Add("0")
                 Me.cbof_shift.Items.Add("0*-" + Me.resStr.GetString("strRest"))
+                Dim OleDa As New OleDbDataAdapter(OleCm)
+                OleDa.Fill(dsConsumers, "OptionalShift")
+                Me.dtOptionalShift = dsConsumers.Tables("OptionalShift")
                 If Me.dtOptionalShift.Rows.Count > 0 Then
                     For i As Integer = 0 To Me.dtOptionalShift.Rows.Count - 1
                         Me.cbof_shift.Items.Add(Me.dtOptionalShift.Rows(i).Item(0))
