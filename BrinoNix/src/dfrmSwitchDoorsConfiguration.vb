@@ -27,7 +27,7 @@ Public Class dfrmSwitchDoorsConfiguration
 #End Region
 
     ''' <summary>
-    ''' Fills both lists from the database. A failure is only logged and leaves the lists unbound.
+    ''' Fills both lists from the database. A failure is logged, leaves the lists unbound and disables OK.
     ''' </summary>
     Private Sub _dataTableLoad()
 
@@ -66,6 +66,7 @@ Public Class dfrmSwitchDoorsConfiguration
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            btnOk.Enabled = False
         Finally
 
         End Try
