@@ -188,7 +188,7 @@ Public Class dfrmTCPIPEdit
                 strDataserverPort = txtDataserverPort.Text
                 strDataserverRemotePort = txtControllerPort.Text
                 strDataserverCycle = txtSendDataCycle.Text
-            Else
+            ElseIf strDataserverIP = "" Then
                 strDataserverIP = "192.0.0.0"
                 strDataserverPort = "61001"
                 strDataserverRemotePort = "61002"

@@ -165,6 +165,14 @@ Public Class ControllerDialogsTests
         Assert.Equal(resStr.GetString("strClearLostCards") & "?", messages(1))
     End Sub
     <Fact>
+    Public Sub TCPIPEdit_KeepsTheDataServerSettingsRead_WhenTheirSectionStaysHidden()
+        Dim d As New dfrmTCPIPEdit With {.strSN = "17123", .strMac = "00-57-47-01-42-E3", .strIP = "127.0.0.1", .strMask = "255.0.0.0", .strGateway = "127.0.0.1", .strTCPPort = "60000",
+                                         .strDataserverIP = "0.0.0.0", .strDataserverPort = "62001", .strDataserverRemotePort = "62002", .strDataserverCycle = "5"}
+        d.Show()
+        d.btnOK.PerformClick()
+        Assert.Equal("0.0.0.0 62001 62002 5", String.Join(" ", d.strDataserverIP, d.strDataserverPort, d.strDataserverRemotePort, d.strDataserverCycle))
+    End Sub
+    <Fact>
     Public Sub Console_OpensDoorSettingsPersonsInsideAndLocate_WithTheDatabasesData()
         Sql("INSERT INTO t_b_IDCard (f_CardNO, f_ConsumerID) VALUES ('1234567', 1)")
         Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', '17123', 1, 'Gate', 'IP', '127.0.0.1', '60000')")
