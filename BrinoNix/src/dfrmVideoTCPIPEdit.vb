@@ -202,6 +202,7 @@ Public Class dfrmVideoTCPIPEdit
             End If
             Dim deviceinfo As HIK.NET_DVR_DEVICEINFO
             Dim hasLogin As Integer = -1
+            Dim cleanedUp As Boolean = False
 
             Cursor.Current = Cursors.WaitCursor
             Try
@@ -282,7 +283,9 @@ Public Class dfrmVideoTCPIPEdit
                         MsgBox(resStr.GetString("strUpdateIPSuccess"), MsgBoxStyle.Information, MSGTITLE)
                     End If
                     .NET_DVR_Logout(hasLogin)
+                    hasLogin = -1
                     NET_DVR_Cleanup()
+                    cleanedUp = True
                     If r Then
                         Me.DialogResult = DialogResult.OK
                         Me.Close()
@@ -292,6 +295,13 @@ Public Class dfrmVideoTCPIPEdit
                 End With
             Catch err_ As Exception
                 wgDebugWrite(err_.ToString, EventLogEntryType.Error)
+            Finally
+                If hasLogin >= 0 Then
+                    HIKdefaultVideo.NET_DVR_Logout(hasLogin)
+                End If
+                If Not cleanedUp Then
+                    NET_DVR_Cleanup()
+                End If
             End Try
         Catch err_ As Exception
             wgDebugWrite(err_.ToString, EventLogEntryType.Error)
