@@ -281,7 +281,7 @@ Public Class dfrmWarnSet
                         ' Rows are paired with dtActiveWarnOld by position. This relies on both
                         ' tables coming from the same fill with no rows added or removed since.
                         ' The first differing column is enough to know the controller changed.
-                        If (dtActiveWarn.Rows(irow).Item(icol) <> dtActiveWarnOld.Rows(irow).Item(icol)) Then
+                        If Not Object.Equals(dtActiveWarn.Rows(irow).Item(icol), dtActiveWarnOld.Rows(irow).Item(icol)) Then
                             strCmd = " UPDATE t_b_Controller SET "
                             strCmd = strCmd & " f_DoorInvalidOpen = " & dtActiveWarn.Rows(irow).Item("f_DoorInvalidOpen")
                             strCmd = strCmd & ", f_DoorOpenTooLong = " & dtActiveWarn.Rows(irow).Item("f_DoorOpenTooLong")

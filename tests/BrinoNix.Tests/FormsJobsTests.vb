@@ -255,6 +255,16 @@ Public Class FormsJobsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub AlarmFlags_AreSaved_WhenAControllerHasNoNote()
+        Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled) VALUES ('1', '17123', 1), ('2', '23456', 1)")
+        Dim f As New dfrmWarnSet
+        f.Show()
+        CType(f.C1TDBActiveWarn.DataSource, DataTable).Rows(1)("f_ForceWarn") = 1
+        f.btnOK.PerformClick()
+        Assert.Equal(1L, Sql("SELECT f_ForceWarn FROM t_b_Controller WHERE f_ControllerNO = '2'"))
+    End Sub
+
     ' A hotkey held with Ctrl and Shift reaches the form's own KeyDown handler.
     <Fact>
     Public Sub Consumers_CtrlShiftQ_ThroughTheFormsKeyDown_ShowsTheImportCommand()
