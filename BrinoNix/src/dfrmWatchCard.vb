@@ -167,8 +167,12 @@ Public Class dfrmWatchCard
             readTimeThread = Nothing
         End If
     End Sub
+    Private Delegate Sub SetConnectStatusInvoker(ByVal text As String)
+    Private Sub _SetConnectStatus(ByVal text As String)
+        Me.sbpConnectStatus.Text = text
+    End Sub
     ''' <summary>
-    ''' Runs on the UI thread through BeginInvoke and reads newInfo as it is when it runs.
+    ''' Runs on the UI thread through Invoke and reads newInfo as it is when it runs.
     ''' </summary>
     Private Sub _UpdateRunInfo()
         Dim parameter_Value As String
@@ -252,22 +256,22 @@ Public Class dfrmWatchCard
                     thisTime = System.DateTime.Now.Ticks
                     endTime = thisTime + cycleTick
                     Me._Watch()
-                    Me.BeginInvoke(updateShow2ControlInvokerDelegate)
+                    Me.Invoke(updateShow2ControlInvokerDelegate)
                     System.Windows.Forms.Application.DoEvents()
                     If connected Then
                         ' Turns the status panel into a four-step spinner while the controller
                         ' answers.
                         Select Case watchCnt Mod 4
                             Case 0
-                                Me.sbpConnectStatus.Text = " - "
+                                Me.BeginInvoke(New SetConnectStatusInvoker(AddressOf _SetConnectStatus), " - ")
                             Case 1
-                                Me.sbpConnectStatus.Text = " \ "
+                                Me.BeginInvoke(New SetConnectStatusInvoker(AddressOf _SetConnectStatus), " \ ")
                             Case 2
-                                Me.sbpConnectStatus.Text = " | "
+                                Me.BeginInvoke(New SetConnectStatusInvoker(AddressOf _SetConnectStatus), " | ")
                             Case 3
-                                Me.sbpConnectStatus.Text = " / "
+                                Me.BeginInvoke(New SetConnectStatusInvoker(AddressOf _SetConnectStatus), " / ")
                             Case Else
-                                Me.sbpConnectStatus.Text = " - "
+                                Me.BeginInvoke(New SetConnectStatusInvoker(AddressOf _SetConnectStatus), " - ")
                         End Select
                     End If
 
@@ -694,12 +698,12 @@ Public Class dfrmWatchCard
         End If
     End Sub
     Private Sub _manualInput()
+        Dim cn As OleDbConnection = Nothing
         Try
             Dim startCardNO As Long
             Dim endCardNO As Long
             Dim i As Long
             Dim cmd As OleDbCommand
-            Dim cn As OleDbConnection
             Dim objRetVal As Object
             Dim consumerNO As Integer
             Dim newConsumerID As Integer
@@ -836,6 +840,9 @@ Public Class dfrmWatchCard
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally
             _HideProc()
+            If Not cn Is Nothing AndAlso cn.State <> ConnectionState.Closed Then
+                cn.Close()
+            End If
         End Try
     End Sub
 
@@ -885,6 +892,8 @@ Public Class dfrmWatchCard
 
     Private Sub dfrmWatchCard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, cbof_Group.KeyDown
         Try
+            ' With KeyPreview on, the form already handles keys typed in the combo.
+            If sender Is cbof_Group AndAlso Me.KeyPreview Then Exit Sub
             ' Ctrl+F or F3 (key value 114) opens the find window on the active list or combo, or
             ' else on the card list.
             If (e.Control And e.KeyCode = Keys.F) OrElse e.KeyCode = Keys.F3 Then
