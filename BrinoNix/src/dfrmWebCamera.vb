@@ -22,6 +22,7 @@ Public Class dfrmWebCamera
 
 
     Public Declare Function GetDC Lib "user32" (ByVal hwnd As Integer) As Integer
+    Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As Integer, ByVal hDC As Integer) As Integer
 
     Private hDC As Integer
     Private hMDC As Integer
@@ -128,7 +129,7 @@ Public Class dfrmWebCamera
         Catch ex As Exception
             iCCardGlobal.wgDebugWrite(ex.ToString, System.Diagnostics.EventLogEntryType.Error)
         End Try
-        Return True
+        Return False
     End Function
 
     ''' <summary>
@@ -165,26 +166,28 @@ Public Class dfrmWebCamera
     Public Sub capturePhoto(ByVal filename As String)
         Try
             Me.capturePhoto_Begin()
-            ' Every "avi" in the path is replaced, including any in folder names.
-            Dim filenamejpg As String = filename.Replace("avi", "jpg")
+            ' Every "avi" in the file name is replaced; the folder part is kept as it is.
+            Dim filenamejpg As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(filename), System.IO.Path.GetFileName(filename).Replace("avi", "jpg"))
 
             BitBlt(hMDC, 0, 0, sw, sh, hDC, 0, 0, SRCCOPY)
             ' The bitmap is deselected before FromHbitmap, and the returned handle is kept in hBMP
             ' so that capturePhoto_End can delete it.
             hBMP = SelectObject(hMDC, hBMPOld)
             Dim bmpIntPtr As System.IntPtr = New System.IntPtr(hBMP)
-            Dim bmp As Image = Image.FromHbitmap(bmpIntPtr)
-            bmp.Save(filenamejpg, System.Drawing.Imaging.ImageFormat.Jpeg)
-            capturePhoto_End()
+            Using bmp As Image = Image.FromHbitmap(bmpIntPtr)
+                bmp.Save(filenamejpg, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         Catch ex As Exception
 
+        Finally
+            capturePhoto_End()
         End Try
     End Sub
     '结束拍照
     Public Sub capturePhoto_End()
 
         Try
-            DeleteDC(hDC)
+            ReleaseDC(AxJpgView2.Handle.ToInt64, hDC)
             DeleteDC(hMDC)
             DeleteObject(hBMP)
         Catch ex As Exception
