@@ -42,6 +42,7 @@ Public Class dfrmWebCameraConfigure
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim aConn As OleDb.OleDbConnection = Nothing
         Try
 
             ' The trimmed text is written back so that the duplicate check and the saved value use
@@ -71,7 +72,7 @@ Public Class dfrmWebCameraConfigure
             End If
 
             Dim aCmd As OleDb.OleDbCommand
-            Dim aConn As New OleDb.OleDbConnection(g_cnStrAcc)
+            aConn = New OleDb.OleDbConnection(g_cnStrAcc)
 
             Dim iSQLStr As String
             Dim iRet As Long
@@ -134,6 +135,10 @@ Public Class dfrmWebCameraConfigure
             End If
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+        Finally
+            If aConn IsNot Nothing Then
+                aConn.Dispose()
+            End If
         End Try
     End Sub
 
