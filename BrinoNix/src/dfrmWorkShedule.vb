@@ -44,6 +44,7 @@ Public Class dfrmWorkShedule
             Dim iRows As Integer = sqlCommand.ExecuteNonQuery()
         Catch e As Exception
             wgDebugWrite(e.ToString, EventLogEntryType.Error)
+            Throw
         Finally
             If cn.State <> ConnectionState.Closed Then
                 cn.Close()
@@ -177,7 +178,7 @@ Public Class dfrmWorkShedule
                 Return
             End If
             '增加上班时间的比较
-            If dtpOffduty2.Value <= dtpOnduty1.Value Then
+            If dtpOnduty2.Value <= dtpOffduty1.Value Then
                 MsgBox(resStr.GetString("strTwo"), MsgBoxStyle.Information, MSGTITLE)
                 Return
             End If
@@ -185,7 +186,7 @@ Public Class dfrmWorkShedule
         Try
             Dim i As Integer
             ' Each row is written on its own connection. A failed UPDATE is logged inside
-            ' setAttendanceParam and the loop continues, so the dialog still closes with OK.
+            ' setAttendanceParam and raised again, which ends the loop and leaves the dialog open.
             For i = 1 To 14
                 Select Case i
                     Case 1

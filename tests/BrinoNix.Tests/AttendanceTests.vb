@@ -156,6 +156,17 @@ Public Class AttendanceTests
     End Sub
 
     <Fact>
+    Public Sub DutyTimes_OfFourSwipes_AreRefused_WhenTheSecondStartsBeforeTheFirstEnds()
+        Dim f As New dfrmWorkShedule
+        f.Show()
+        f.optReadCardFourTimes.Checked = True
+        f.dtpOnduty2.Value = f.dtpOffduty1.Value.AddHours(-1)
+        f.btnOK.PerformClick()
+        Assert.Equal("2 2004-07-18 13:30:00", Sql("SELECT (SELECT f_Value FROM t_a_Attendence WHERE f_No = 14) || ' ' || f_Value FROM t_a_Attendence WHERE f_No = 12"))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub MealReport_CountsOneMealAPeriod_AtTheMealReaders_AtThePeriodsPrices()
         Dim setup As New dfrmMealSetup
         setup.Show()
