@@ -174,9 +174,9 @@ Partial Public Class frmCardRecords
                 Dim sReaderName As String
                 While myReader.Read
                     sReaderName = SetObjToStr(myReader("f_ReaderName"))
-                    ' A name is added only when no existing item starts with it, so repeated
+                    ' A name is added only when no existing item equals it, so repeated
                     ' reader names are listed once.
-                    If cboReader.FindString(sReaderName) < 0 Then
+                    If Not cboReader.Items.Contains(sReaderName) Then
                         cboReader.Items.Add(sReaderName)
                     End If
                 End While
@@ -225,7 +225,7 @@ Partial Public Class frmCardRecords
                 Dim sReaderName As String
                 While myReader.Read
                     sReaderName = SetObjToStr(myReader("f_ReaderName"))
-                    If clbReader.FindString(sReaderName) < 0 Then
+                    If Not clbReader.Items.Contains(sReaderName) Then
                         clbReader.Items.Add(sReaderName)
                     End If
                 End While
