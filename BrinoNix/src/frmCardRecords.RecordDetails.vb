@@ -268,6 +268,7 @@ Partial Public Class frmCardRecords
 
 
         Catch ex As Exception
+            wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
         End Try
     End Sub
 
@@ -378,6 +379,12 @@ Partial Public Class frmCardRecords
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
+            ' An abort by a new query is no end of loading: the new load has begun.
+            If Not TypeOf ex Is Threading.ThreadAbortException Then
+                iCCardGlobal.gRunInfoQueryRecordIndex = ""
+                Me.bAllDataLoaded = True
+                If Me.IsHandleCreated Then Me.BeginInvoke(updateGrid)
+            End If
         Finally
         End Try
     End Sub
