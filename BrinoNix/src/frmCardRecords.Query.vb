@@ -15,7 +15,7 @@ Partial Public Class frmCardRecords
 
     Private Sub cmdQuery_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles cmdQuery.Click
         ' Set before the query. startSlow_Invoker sets it just before calling this method.
-        bDontDisplayMsg = False
+        If sender IsNot Nothing Then bDontDisplayMsg = False
         cmdQuery.Enabled = False
         Dim sCurrentCursor As Cursor = Cursor.Current
         Dim strFiterStr As String
@@ -204,8 +204,11 @@ Partial Public Class frmCardRecords
 
             End If
             drMaxRecID.Close()
-            ' This is the span of record IDs, not a row count. For example, IDs 5 to 120 give 115.
-            cardRecCount = cardRecIDMax - cardRecIDMin
+            ' This is the inclusive span of record IDs, not a row count. For example, IDs 5 to 120
+            ' give 116, and no records give 0.
+            If cardRecIDMax > 0 Then
+                cardRecCount = cardRecIDMax - cardRecIDMin + 1
+            End If
 
 
             If cboStart.SelectedIndex = 2 Then 'last 100
@@ -228,6 +231,15 @@ Partial Public Class frmCardRecords
                 gRunInfo = resStr.GetString("strNoRecord")
                 gBDealing = False
 
+            End If
+
+            ' A running load is aborted and waited for first, so two threads never fill the table at once.
+            If loadDataThread IsNot Nothing Then
+                If loadDataThread.IsAlive Then
+                    loadDataThread.Abort()
+                    loadDataThread.Join()
+                End If
+                loadDataThread = Nothing
             End If
 
             Try
@@ -279,14 +291,6 @@ Partial Public Class frmCardRecords
             cmd.Parameters(6).Value = strUserRecID
 
             Me.sqlcmdGetRec = cmd
-
-            ' A running load is aborted first, so two threads never fill the table at once.
-            If loadDataThread IsNot Nothing Then
-                If loadDataThread.IsAlive Then
-                    loadDataThread.Abort()
-                End If
-                loadDataThread = Nothing
-            End If
 
             loadDataThread = New Thread(AddressOf Me.loadData)
             ' The thread reads resource strings, so it gets the application's UI culture rather
@@ -623,7 +627,7 @@ Partial Public Class frmCardRecords
                 dvConsumers.RowFilter = ""
 
             Else
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
