@@ -108,6 +108,7 @@ Partial Public Class frmCardRecords
                     ire = objCmd.ExecuteReader
                     If ire.Read Then cardRecIDMin = CLng("0" & SetObjToStr(ire.Item(0)))
                     ire.Close()
+                    mcnDB1.Close()
                     If Me.cboStart.SelectedIndex = 2 Then
                         ' Index 2 is the "last 100" choice. With a max ID of 5000 the lower bound
                         ' becomes 4901, but never below the table's real minimum.
@@ -243,6 +244,7 @@ Partial Public Class frmCardRecords
                     Loop
                     ireader.Close()
                     sr.Close()
+                    mcnDB.Close()
                 Catch ex As Exception
                     wgDebugWrite(ex.ToString, EventLogEntryType.Error)
                 End Try
