@@ -42,7 +42,7 @@ Partial Public Class frmCardRecords
     Private Sub C1TDBMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles C1TDBMain.DoubleClick
         If cmdCameraView.Visible Then
             ' Double-click only opens the window; once it is open, row changes keep it updated.
-            If photoAvi Is Nothing = True Then
+            If photoAvi Is Nothing OrElse photoAvi.IsDisposed Then
                 cmdCameraView.PerformClick()
             End If
         End If
