@@ -199,6 +199,7 @@ Public Class frmConsumers
                 cmdNew.Enabled = True
             End If
         Catch ex As Exception
+            wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally
             Cursor.Current = preCursor
         End Try
@@ -279,13 +280,14 @@ Public Class frmConsumers
                             ' In the partial-load branch the saved values are cleared only once
                             ' the position is actually restored. They stay set so a later chunk
                             ' can restore them.
+                            Dim savedFirstRow As Long = firstRow4Edit
                             If prevPosition >= 0 AndAlso prevPosition < Me.C1TDBMain.Splits(0).Rows.Count Then
                                 Me.CM.Position = prevPosition
                                 prevPosition = -1
                                 firstRow4Edit = -1
                             End If
 
-                            Me.C1TDBMain.FirstRow = Math.Max(firstRow4Edit, 0)
+                            Me.C1TDBMain.FirstRow = Math.Max(savedFirstRow, 0)
                         Else
                             Me.C1TDBMain.FirstRow = Math.Max(first, 0)
                         End If
@@ -416,29 +418,45 @@ Public Class frmConsumers
         Try
             Dim sqlConn As OleDb.OleDbConnection
             Dim sqlCmd As OleDb.OleDbCommand
-            Dim rd As OleDb.OleDbDataReader
+            Dim rd As OleDb.OleDbDataReader = Nothing
             sqlConn = New OleDb.OleDbConnection(g_cnStrAcc)
-            If sqlConn.State = ConnectionState.Closed Then sqlConn.Open()
-            Dim str As String
-            Me.RecIDMax = 0
-            Me.RecIDMin = 0
-            str = "SELECT MAX(f_ConsumerID) from t_b_Consumer "
-            sqlCmd = New OleDb.OleDbCommand(str, sqlConn)
-            rd = sqlCmd.ExecuteReader
-            If rd.Read Then
-                ' "0" is prefixed so a NULL result from an empty table becomes 0. Example: "57"
-                ' becomes "057", which is 57.
-                Me.RecIDMax = CLng("0" & wgTools.SetObjToStr(rd(0)))
+            Try
+                If sqlConn.State = ConnectionState.Closed Then sqlConn.Open()
+                Dim str As String
+                Me.RecIDMax = 0
+                Me.RecIDMin = 0
+                str = "SELECT MAX(f_ConsumerID) from t_b_Consumer "
+                sqlCmd = New OleDb.OleDbCommand(str, sqlConn)
+                rd = sqlCmd.ExecuteReader
+                If rd.Read Then
+                    ' "0" is prefixed so a NULL result from an empty table becomes 0. Example: "57"
+                    ' becomes "057", which is 57.
+                    Me.RecIDMax = CLng("0" & wgTools.SetObjToStr(rd(0)))
+                End If
+                rd.Close()
+                str = "SELECT MIN(f_ConsumerID) from t_b_Consumer "
+                sqlCmd = New OleDb.OleDbCommand(str, sqlConn)
+                rd = sqlCmd.ExecuteReader
+                If rd.Read Then
+                    Me.RecIDMin = CLng("0" & wgTools.SetObjToStr(rd(0)))
+                End If
+                rd.Close()
+                sqlConn.Close()
+            Finally
+                If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+                sqlConn.Close()
+            End Try
+
+            ' An unfinished load is aborted and waited for before the old rows are cleared and a new
+            ' one starts, because both would write to dsAll, bDsAllLoaded and loadedDsIndex.
+            If Not IsNothing(loadDataThread) Then
+                If loadDataThread.IsAlive Then
+                    loadDataThread.Abort()
+                    loadDataThread.Join()
+                End If
+
+                loadDataThread = Nothing
             End If
-            rd.Close()
-            str = "SELECT MIN(f_ConsumerID) from t_b_Consumer "
-            sqlCmd = New OleDb.OleDbCommand(str, sqlConn)
-            rd = sqlCmd.ExecuteReader
-            If rd.Read Then
-                Me.RecIDMin = CLng("0" & wgTools.SetObjToStr(rd(0)))
-            End If
-            rd.Close()
-            sqlConn.Close()
 
             Try
                 Me.loadedDsIndex = 0
@@ -457,15 +475,6 @@ Public Class frmConsumers
             ' loadData takes this command and sets its connection and query text itself.
             sqlcmdGetRec = cmdGetRec
 
-            ' An unfinished load is aborted before a new one starts, because both would write to
-            ' dsAll, bDsAllLoaded and loadedDsIndex.
-            If Not IsNothing(loadDataThread) Then
-                If loadDataThread.IsAlive Then
-                    loadDataThread.Abort()
-                End If
-
-                loadDataThread = Nothing
-            End If
             loadDataThread = New System.Threading.Thread(AddressOf loadData)
             ' ResourceManager lookups use the calling thread's UI culture, so the loader thread
             ' gets the application's culture for its messages.
@@ -779,7 +788,7 @@ Public Class frmConsumers
     '---------------------导入
     Public Sub FuncCtrlShiftQ()
         cmdImportFromExcel.Visible = True
-        cmdImportFromExcel.Text.Replace("(10)", "")
+        cmdImportFromExcel.Text = cmdImportFromExcel.Text.Replace("(10)", "")
         cmdCheckCardNO.Visible = True
     End Sub
     Private Sub frmConsumers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -1073,6 +1082,7 @@ Public Class frmConsumers
         Catch exp As Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
         Finally
+            _HideProc()
             System.IO.Directory.SetCurrentDirectory(Application.StartupPath)
             Cursor.Current = Cursors.Default
         End Try
