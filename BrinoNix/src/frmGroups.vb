@@ -62,11 +62,17 @@ Public Class frmGroups
                     newNode = New wgGroupTreeNode
                     newNode.Text = strGroupName.Substring(strGroupName.LastIndexOf("\") + 1)
                     newNode.groupID = strGroupID
-                    ' This relies on the ORDER BY on the name: each "Dept\Section" row sorts
-                    ' after its "Dept" row, so the last department read is its parent. A
-                    ' section row read before any department fails here, and the exception is
-                    ' logged with the tree only partly filled.
-                    topLevelNode.Nodes.Add(newNode)
+                    ' The parent is the department whose name matches the text before the
+                    ' backslash; another department can sort between a department and its
+                    ' sections. Without a match the last department read is used. A section
+                    ' row read before any department fails here, and the exception is logged
+                    ' with the tree only partly filled.
+                    Dim parentNode As wgGroupTreeNode = topLevelNode
+                    Dim strParentName As String = strGroupName.Substring(0, strGroupName.LastIndexOf("\"))
+                    For Each tn As wgGroupTreeNode In TreeView1.Nodes
+                        If tn.Text = strParentName Then parentNode = tn
+                    Next
+                    parentNode.Nodes.Add(newNode)
                 Else
                     ' A department node joins the tree only when the next department row
                     ' appears, so all of its sections are attached first.
@@ -198,6 +204,19 @@ Public Class frmGroups
         End Try
     End Sub
 
+    Private Function _nameUsed(ByVal groupName As String, ByVal groupID As Integer) As Boolean
+        Dim cn As New System.Data.OleDb.OleDbConnection(g_cnStrAcc)
+        Dim cmd As New System.Data.OleDb.OleDbCommand(" SELECT COUNT(*) FROM t_b_Group WHERE [f_GroupName] = ?  AND f_groupID<> ?", cn)
+        cmd.Parameters.AddWithValue("@groupName", groupName)
+        cmd.Parameters.AddWithValue("@groupID", groupID)
+        Try
+            cn.Open()
+            Return CInt(cmd.ExecuteScalar()) > 0
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
     ''' <summary>
     ''' This runs on the background thread started in Load. BeginInvoke moves the real work to
     ''' the UI thread, because the controls may only be touched there.
@@ -317,10 +336,14 @@ Public Class frmGroups
                         ' rewritten first. Renaming "Sales" to "Trade" turns "Sales\East" into
                         ' "Trade\East". A section rejected as a duplicate shows a message, and
                         ' the loop goes on with the rest.
-                        For Each subnode As wgGroupTreeNode In selectedNode.Nodes
-                            _dataUpdate(str & "\" & subnode.Text, subnode.groupID)
-                        Next
-                        _dataUpdate(str, selectedNode.groupID)
+                        If _nameUsed(str, selectedNode.groupID) Then
+                            MsgBox(resStr.GetString("strNameUsed"), MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, MSGTITLE)
+                        Else
+                            For Each subnode As wgGroupTreeNode In selectedNode.Nodes
+                                _dataUpdate(str & "\" & subnode.Text, subnode.groupID)
+                            Next
+                            _dataUpdate(str, selectedNode.groupID)
+                        End If
                     Else
                         ' A section keeps its parent prefix and changes only the part after
                         ' the backslash.

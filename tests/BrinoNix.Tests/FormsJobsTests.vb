@@ -285,6 +285,8 @@ Friend Class Answerer
     Implements IDisposable
 
     Public Button As String = "OK"
+    ' Typed into the text box of an input box before its button is clicked.
+    Public Input As String
     Public Dialog As Action(Of Form) = Sub(f As Form) f.Close()
     Public ReadOnly Seen As New List(Of String)
     Private ReadOnly deadline As Date = Now.AddSeconds(30)
@@ -302,6 +304,7 @@ Friend Class Answerer
                     answered.Add(f)
                     Dim text As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                     Seen.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                    If Input IsNot Nothing Then f.Controls.OfType(Of TextBox)().ToList.ForEach(Sub(t) t.Text = Input)
                     Dim buttons As Button() = f.Controls.OfType(Of Button)().ToArray
                     Dim named As Button = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Button)
                     If named IsNot Nothing Then named.PerformClick() Else buttons(0).PerformClick()

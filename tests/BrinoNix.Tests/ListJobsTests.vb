@@ -102,6 +102,18 @@ Public Class ListJobsTests
     End Sub
 
     <Fact>
+    Public Sub Groups_ADepartmentRenamedToATakenName_KeepsItsSections()
+        Sql("INSERT INTO t_b_Group (f_GroupID, f_GroupName) VALUES (1, 'Sales'), (2, 'Sales\East'), (3, 'Trade')")
+        Dim list As New frmGroups
+        list.Show()
+        Assert.True(ui.Until(Function() list.TreeView1.Nodes.Count = 2))
+        list.TreeView1.SelectedNode = list.TreeView1.Nodes(0)
+        ui.Input = "Trade"
+        list.cmdEdit.PerformClick()
+        Assert.Equal("Sales Sales\East Trade", Sql("SELECT group_concat(f_GroupName, ' ') FROM (SELECT * FROM t_b_Group ORDER BY f_GroupID)"))
+    End Sub
+
+    <Fact>
     Public Sub PatrolData_APersonWithoutATask_GetsARestRowForEachDay()
         Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerNO, f_ConsumerName, f_PatrolEnabled) VALUES (1, 7, 'Ann', 1)")
         Dim f As New dfrmCreatePatrolData
