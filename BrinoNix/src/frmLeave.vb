@@ -246,10 +246,10 @@ Public Class frmLeave
                     ' This matches the group and any group whose name starts with it followed by a
                     ' backslash. For example, "Sales" matches "Sales" and "Sales\East" but not
                     ' "SalesEast".
-                    dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                    dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"
                 End If
             Else
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
