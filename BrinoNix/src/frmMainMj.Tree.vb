@@ -415,9 +415,9 @@ Partial Public Class frmMainMj
                         End If
                     End If
 
-                    ' GetNodeCount(True) counts all descendants, and the test is > 1. A parent
-                    ' with exactly one descendant is therefore not searched.
-                    If ParentNode.GetNodeCount(True) > 1 Then
+                    ' GetNodeCount(True) counts all descendants, and the test is > 0. Any parent
+                    ' with at least one descendant is therefore searched.
+                    If ParentNode.GetNodeCount(True) > 0 Then
                         For Each node In ParentNode.Nodes
                             If TypeOf node Is wgTreeNodeWithName Then
                                 selNode = CType(node, wgTreeNodeWithName)
@@ -441,7 +441,7 @@ Partial Public Class frmMainMj
                         End If
                     End If
 
-                    If ParentNode.GetNodeCount(True) > 1 Then
+                    If ParentNode.GetNodeCount(True) > 0 Then
                         For Each node In ParentNode.Nodes
                             If TypeOf node Is wgTreeNodeWithName Then
                                 selNode = CType(node, wgTreeNodeWithName)
