@@ -279,6 +279,8 @@ Partial Public Class frmMainMj
 
                 fs.Read(photoImageData, 0, fs.Length())
                 fs.Close()
+                Dim newStream As New IO.MemoryStream(photoImageData)
+                Dim newImage As Image = Image.FromStream(newStream)
                 If Not photoMemoryStream Is Nothing Then
                     Try
                         photoMemoryStream.Close()
@@ -286,7 +288,7 @@ Partial Public Class frmMainMj
                     End Try
                     photoMemoryStream = Nothing
                 End If
-                photoMemoryStream = New IO.MemoryStream(photoImageData)
+                photoMemoryStream = newStream
 
                 Try ' memory leak
                     If Not Me.BackgroundImage Is Nothing Then
@@ -298,7 +300,7 @@ Partial Public Class frmMainMj
 
                 ' The GDI+ image reads from its stream for as long as it lives, so
                 ' photoMemoryStream is kept in a field rather than a local.
-                Me.BackgroundImage = Image.FromStream(photoMemoryStream)
+                Me.BackgroundImage = newImage
             End If
         Catch ex As Exception
 
@@ -322,10 +324,11 @@ Partial Public Class frmMainMj
         Dim tmpCF As Form
         Try
             If MdiChildren.Length > 0 Then
-                For i = 0 To MdiChildren.Length - 1
-                    ' MdiChildren is read again on each pass, and children are closed from the
+                Dim allChildren As Form() = MdiChildren
+                For i = 0 To allChildren.Length - 1
+                    ' MdiChildren is read once before the loop, and children are closed from the
                     ' last array entry toward the first.
-                    tmpCF = MdiChildren(MdiChildren.Length - 1 - i)
+                    tmpCF = allChildren(allChildren.Length - 1 - i)
                     tmpCF.Close()
                     tmpCF = Nothing
                 Next
