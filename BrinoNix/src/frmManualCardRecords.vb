@@ -360,7 +360,7 @@ Public Class frmManualCardRecords
             Else
                 ' The same group rule is applied to the consumer list, so the name box only offers
                 ' people the query filter can return.
-                dvConsumers.RowFilter = " (f_GroupName = '" + cbof_Group.Text + "' ) OR (f_GroupName like '" + cbof_Group.Text + "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" + Replace(cbof_Group.Text, "'", "''") + "' ) OR (f_GroupName like '" + Replace(cbof_Group.Text, "'", "''") + "\%')"
             End If
 
             ' The list is rebuilt in dvConsumers order after the filter changes, which keeps the
