@@ -83,6 +83,7 @@ Public Class frmMeetings
                 Dim ifrm As dfrmMeetingSet = New dfrmMeetingSet
                 ifrm.curMeetingNo = dv(CM.Position)("f_MeetingNO")
                 ifrm.ShowDialog(Me)
+                ifrm.Dispose()
                 ifrm = Nothing
                 Me._dataRefresh()
                 CM.Position = curPos
