@@ -35,7 +35,7 @@ Public Class frmPasswordCheck
                 '/ Open the file in a stream, read the stream into
                 '/ a byte array, close the stream.
                 fStream = New System.IO.FileStream(fileToDisplay, IO.FileMode.Open, IO.FileAccess.Read)
-                ReDim photoImageData(fStream.Length)
+                ReDim photoImageData(fStream.Length - 1)
                 fStream.Read(photoImageData, 0, fStream.Length)
                 fStream.Close()
 
@@ -218,7 +218,7 @@ Public Class frmPasswordCheck
             comLogin.Parameters.AddWithValue("@Password", txtPassword.Text)
         End If
         comLogin.Connection = cnLogin
-        Dim rdrLogin As OleDbDataReader
+        Dim rdrLogin As OleDbDataReader = Nothing
         Try
             cnLogin.Open()
             comLogin.Connection = cnLogin
@@ -250,6 +250,9 @@ Public Class frmPasswordCheck
         Catch exp As Exception
             wgDebugWrite(exp.ToString, EventLogEntryType.Error)
             MsgBox(exp.Message, MsgBoxStyle.OkOnly, MSGTITLE)
+        Finally
+            If Not rdrLogin Is Nothing Then rdrLogin.Close()
+            cnLogin.Close()
         End Try
     End Sub
 
