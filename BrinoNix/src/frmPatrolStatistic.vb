@@ -191,8 +191,8 @@ Public Class frmPatrolStatistic
             Else
                 ' Same group-plus-subgroups match as in the query, applied to the in-memory
                 ' consumer list.
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' )" & _
-                   " OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text.Replace("'", "''") & "' )" & _
+                   " OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
