@@ -498,29 +498,33 @@ Public Class frmPrivilege
             Dim Con As OleDb.OleDbConnection
             Dim sql_condition As String = " WHERE 1>0 "
             Con = New OleDb.OleDbConnection(iCCardGlobal.g_cnStrAcc)
-            If Con.State = ConnectionState.Closed Then Con.Open()
+            Dim dr As OleDb.OleDbDataReader = Nothing
+            Try
+                If Con.State = ConnectionState.Closed Then Con.Open()
 
 
-            'get the maxid and minid
-            RecIDMax = 0
-            RecIDMin = 0
-            Dim dr As OleDb.OleDbDataReader
-            Dim sql_selection As String = "SELECT MAX(f_RecID) from t_d_Privilege "
-            cmd = New OleDb.OleDbCommand(sql_selection, Con)
-            dr = cmd.ExecuteReader
+                'get the maxid and minid
+                RecIDMax = 0
+                RecIDMin = 0
+                Dim sql_selection As String = "SELECT MAX(f_RecID) from t_d_Privilege "
+                cmd = New OleDb.OleDbCommand(sql_selection, Con)
+                dr = cmd.ExecuteReader
 
-            If dr.Read() Then
-                RecIDMax = ("0" + (wgTools.SetObjToStr(dr.Item(0))))
-            End If
-            dr.Close()
-            sql_selection = "SELECT MIN(f_RecID) from t_d_Privilege "
-            cmd = New OleDb.OleDbCommand(sql_selection, Con)
-            dr = cmd.ExecuteReader
-            If dr.Read() Then
-                RecIDMin = ("0" + (wgTools.SetObjToStr(dr.Item(0))))
-            End If
-            dr.Close()
-            Con.Close()
+                If dr.Read() Then
+                    RecIDMax = ("0" + (wgTools.SetObjToStr(dr.Item(0))))
+                End If
+                dr.Close()
+                sql_selection = "SELECT MIN(f_RecID) from t_d_Privilege "
+                cmd = New OleDb.OleDbCommand(sql_selection, Con)
+                dr = cmd.ExecuteReader
+                If dr.Read() Then
+                    RecIDMin = ("0" + (wgTools.SetObjToStr(dr.Item(0))))
+                End If
+                dr.Close()
+            Finally
+                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+                Con.Close()
+            End Try
 
             Try
                 loadedDsIndex = 0
