@@ -434,7 +434,7 @@ Public Class frmShiftData
             If cbof_Group.SelectedIndex = 0 AndAlso arrGroupID(0) = "" Then
                 dvConsumers.RowFilter = ""
             Else
-                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%')"
+                dvConsumers.RowFilter = " (f_GroupName = '" & cbof_Group.Text.Replace("'", "''") & "' ) OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%')"
             End If
             '3 refresh users cbo
             Dim i As Integer
@@ -529,6 +529,9 @@ Public Class frmShiftData
             ' The custom export runs only when its key is configured. Its date filter uses
             ' f_ReadDate with full date and time, unlike the month filter of the grid query.
             If GetKeyVal(IIf(isSqlServer, "custCardRecordExport4Sql", "custCardRecordExport")) <> "" Then
+                Dim cnOLEDB As OleDb.OleDbConnection = Nothing
+                Dim dtr As OleDb.OleDbDataReader = Nothing
+                Dim tw As System.IO.StreamWriter = Nothing
                 Try
                     Dim sSql1, sOrder As String
 
@@ -558,7 +561,6 @@ Public Class frmShiftData
                     End If
                     sSql1 &= " " & whereStr & " " & sOrder
 
-                    Dim cnOLEDB As OleDb.OleDbConnection
                     cnOLEDB = New OleDb.OleDbConnection(g_cnStrAcc)
                     Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(sSql1, cnOLEDB)
                     If bGroupFilter Then
@@ -567,7 +569,7 @@ Public Class frmShiftData
                     End If
 
                     If cnOLEDB.State = ConnectionState.Closed Then cnOLEDB.Open()
-                    Dim dtr As OleDb.OleDbDataReader = cmd.ExecuteReader
+                    dtr = cmd.ExecuteReader
                     Dim exportFileName As String
 
                     exportFileName = GetKeyVal("custCardRecordExportFileName")
@@ -575,7 +577,7 @@ Public Class frmShiftData
                         exportFileName = "cardRecord.txt"
                         exportFileName = ".\REPORT\" & exportFileName
                     End If
-                    Dim tw As New System.IO.StreamWriter(exportFileName, False)
+                    tw = New System.IO.StreamWriter(exportFileName, False)
 
                     'Append the record to the file 
                     While dtr.Read
@@ -587,6 +589,10 @@ Public Class frmShiftData
                     tw.Close() 'Close the file
                 Catch ex As Exception
                     wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+                Finally
+                    If dtr IsNot Nothing Then dtr.Close()
+                    If tw IsNot Nothing Then tw.Close()
+                    If cnOLEDB IsNot Nothing Then cnOLEDB.Close()
                 End Try
 
             End If

@@ -210,4 +210,15 @@ Public Class AttendanceTests
         Assert.Equal("Participants: 2   Signed: 1   Leave: 0   Not signed: 1", stat.lblCount.Text)
         Assert.Equal("Ann Card,Bob Not signed", String.Join(",", CType(stat.C1TDBMain.DataSource, DataView).Cast(Of DataRowView).Select(Function(x) x("f_ConsumerName") & " " & x("f_SignState"))))
     End Sub
+
+    <Fact>
+    Public Sub ShiftData_AGroupNamedWithAnApostrophe_ListsItsPeopleOnly()
+        Sql("INSERT INTO t_b_Group (f_GroupID, f_GroupName) VALUES (2, 'O''Neill')")
+        Sql("UPDATE t_b_Consumer SET f_GroupID = 2 WHERE f_ConsumerID = 2")
+        Dim f As New frmShiftData
+        f.Show()
+        Assert.True(ui.Until(Function() f.cbof_ConsumerName.Items.Count = 3 AndAlso f.cmdQuery.Enabled), "shift data did not list the people")
+        f.cbof_Group.SelectedIndex = f.cbof_Group.Items.IndexOf("O'Neill")
+        Assert.Equal("102- Bob", String.Join(",", f.cbof_ConsumerName.Items.Cast(Of Object).Skip(1)))
+    End Sub
 End Class
