@@ -40,6 +40,7 @@ Partial Module iCCardGlobal
             ' happens later.
             LocalMachineKey = LocalMachineKey.OpenSubKey("SOFTWARE\Microsoft\Jet\4.0\Engines\Jet 4.0", False)
             OldMaxLocksPerFile = LocalMachineKey.GetValue("MaxLocksPerFile")
+            LocalMachineKey.Close()
         Catch ex As Exception
         End Try
 
@@ -166,7 +167,9 @@ Partial Module iCCardGlobal
 
 
             Finally
-
+                If LocalMachineKey IsNot Nothing Then
+                    LocalMachineKey.Close()
+                End If
             End Try
 
             ' Reopened here after the backup copy. Every step below uses this one connection.
@@ -973,7 +976,7 @@ Partial Module iCCardGlobal
 
                         Dim strENames() As String = _
                         {"LateTimeout" _
-                        , "  LateAbsenceTimeout" _
+                        , "LateAbsenceTimeout" _
                          , "LateAbsenceDay" _
                         , "LeaveTimeout" _
                         , "LeaveAbsenceTimeout" _
@@ -1731,9 +1734,9 @@ Partial Module iCCardGlobal
                     End While
                     rdPeople.Close()
                     Dim j As Long
-                    ' The list starts with 0, so operator id 0 is included as well as every row of
-                    ' t_s_Operator.
-                    For j = 0 To listId.Count - 1
+                    ' The list starts with 0, which already got these rights above, so the loop
+                    ' starts at index 1 and covers every row of t_s_Operator.
+                    For j = 1 To listId.Count - 1
 
                         strSql = "INSERT INTO t_s_OperatorMode (f_OperatorID, f_FunctionEName, f_FunctionName, f_Read, f_Write, f_FullControl, f_Type, f_SerialNo, f_Note) "
                         strSql = strSql & " VALUES(" & listId(j) & ",'dfrmShiftRule'," & PrepareStr(resStr.GetString("strPrivilege_dfrmShiftRule"), False, "") & ",1,1,1,0,71,'' )"
@@ -3234,6 +3237,7 @@ Partial Module iCCardGlobal
                 If OldMaxLocksPerFile <> LocalMachineKey.GetValue("MaxLocksPerFile") AndAlso OldMaxLocksPerFile <> "" Then
                     LocalMachineKey.SetValue("MaxLocksPerFile", OldMaxLocksPerFile)
                 End If
+                LocalMachineKey.Close()
             End If
         Catch ex As Exception
             wgDebugWrite(ex.ToString(), EventLogEntryType.Error)
