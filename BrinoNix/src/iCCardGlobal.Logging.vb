@@ -61,6 +61,7 @@ Partial Module iCCardGlobal
             ' g_cnStrAcc for the next call.
             wgDebugWrite(ex.ToString)
             Try
+                If Not cnAccLog Is Nothing Then cnAccLog.Close()
                 cnAccLog = New OleDbConnection(g_cnStrAcc)
             Catch ex2 As Exception
             End Try
