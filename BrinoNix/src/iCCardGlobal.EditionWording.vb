@@ -130,7 +130,7 @@ Partial Module iCCardGlobal
                         sNew = resStr4ReplaceNew.GetString(sKey & applicationType)
                         If sNew <> "" Then
                             If CType(mainControl, C1CommandLink).Text <> "-" Then
-                                mainControl.Text = mainControl.Text.Replace(resStr4ReplaceNew.GetString(sKey), resStr4ReplaceNew.GetString(sKey & applicationType))
+                                CType(mainControl, C1CommandLink).Command.Text = mainControl.Text.Replace(resStr4ReplaceNew.GetString(sKey), resStr4ReplaceNew.GetString(sKey & applicationType))
                             End If
                         End If
                     Catch ex As Exception
@@ -173,7 +173,7 @@ Partial Module iCCardGlobal
                 replaceStr4Control(objTmp)
                 tControl = CType(objTmp, Control)
             Next
-        ElseIf TypeOf mainControl Is TabControl Then
+        ElseIf TypeOf mainControl Is TabControl OrElse TypeOf mainControl Is TabPage Then
             Dim objTmp As Object
             For Each tControl In mainControl.Controls
                 objTmp = tControl
