@@ -76,6 +76,7 @@ Friend Module mdlGroupsManager
         Dim connG As New OleDb.OleDbConnection(g_cnStrAcc)
         Dim cmdG As OleDb.OleDbCommand
         Dim retVal As Boolean = False
+        Dim connGS As OleDb.OleDbConnection = Nothing
 
         Try
             cmdG = New OleDb.OleDbCommand("SELECT t_b_Group.* from t_b_Group,t_b_Group4Operator WHERE t_b_Group4Operator.f_GroupID = t_b_Group.f_GroupID " _
@@ -86,7 +87,6 @@ Friend Module mdlGroupsManager
                 Dim rdG As OleDb.OleDbDataReader = cmdG.ExecuteReader
                 Dim p_b_readG As Boolean = False
                 Dim cmdGS As OleDb.OleDbCommand
-                Dim connGS As OleDb.OleDbConnection
                 ' A second connection is needed because rdG keeps connG busy, and an OLE DB
                 ' connection serves one open reader at a time.
                 connGS = New OleDb.OleDbConnection(g_cnStrAcc)
@@ -137,6 +137,7 @@ Friend Module mdlGroupsManager
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             Finally
                 connG.Close()
+                If connGS IsNot Nothing Then connGS.Close()
             End Try
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
@@ -153,7 +154,7 @@ Friend Module mdlGroupsManager
         Dim retVal As String = ""
         Dim cmdG As OleDb.OleDbCommand
         Dim cmdGS As OleDb.OleDbCommand
-        Dim connGS As OleDb.OleDbConnection
+        Dim connGS As OleDb.OleDbConnection = Nothing
         Dim arrGroupID As New ArrayList
         Try
             cmdG = New OleDb.OleDbCommand("SELECT t_b_Group.* from t_b_Group,t_b_Group4Operator WHERE t_b_Group4Operator.f_GroupID = t_b_Group.f_GroupID " _
@@ -198,6 +199,7 @@ Friend Module mdlGroupsManager
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             Finally
                 connG.Close()
+                If connGS IsNot Nothing Then connGS.Close()
             End Try
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
