@@ -40,16 +40,17 @@ Module mdlHouseHire
 
     Public Function HireInit() As Boolean
         Try
+            Dim iCycle As Integer
             If (GetKeyVal("HIRE_outputXmlUserInfoCycle") <> "") Then
-                outputXmlUserInfoCycle = Integer.Parse(GetKeyVal("HIRE_outputXmlUserInfoCycle"))
+                If Integer.TryParse(GetKeyVal("HIRE_outputXmlUserInfoCycle"), iCycle) Then outputXmlUserInfoCycle = iCycle
             End If
 
             If (GetKeyVal("HIRE_outputXmlSwipeCycle") <> "") Then
-                outputXmlSwipeCycle = Integer.Parse(GetKeyVal("HIRE_outputXmlSwipeCycle"))
+                If Integer.TryParse(GetKeyVal("HIRE_outputXmlSwipeCycle"), iCycle) Then outputXmlSwipeCycle = iCycle
             End If
 
             If (GetKeyVal("HIRE_outputTestXmlCycle") <> "") Then
-                outputTestXmlCycle = Integer.Parse(GetKeyVal("HIRE_outputTestXmlCycle"))
+                If Integer.TryParse(GetKeyVal("HIRE_outputTestXmlCycle"), iCycle) Then outputTestXmlCycle = iCycle
             End If
 
             getXmlFilePath()
