@@ -34,7 +34,11 @@ Public Class WGUDPComm
                 udpListenServer.Send(verifyString, verifyString.Length, sendEndpoint)                     '发出UDP检测命令
                 Do
 
-                    UDPListenMsg = udpListenServer.Receive(ipEndpoint)
+                    Try
+                        UDPListenMsg = udpListenServer.Receive(ipEndpoint)
+                    Catch ex As SocketException
+                        Continue Do
+                    End Try
                     recLenth = UDPListenMsg.Length
                     If recLenth = 34 Then
                         onereceive = ""
