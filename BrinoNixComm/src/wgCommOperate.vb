@@ -67,8 +67,8 @@ Public Class wgCommOperate
                     wgSerialPort.ClosePort()
                     ' "COM3" selects port 3; any text that is not a number once "COM" is removed
                     ' falls back to port 1.
-                    If IsNumeric(commMode.Replace("COM", "")) Then
-                        wgSerialPort.CommPort = CByte(commMode.Replace("COM", ""))
+                    If IsNumeric(UCase(commMode).Replace("COM", "")) Then
+                        wgSerialPort.CommPort = CByte(UCase(commMode).Replace("COM", ""))
                     Else
                         wgSerialPort.CommPort = 1
                     End If
