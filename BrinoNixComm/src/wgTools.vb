@@ -114,7 +114,7 @@ Public Class wgTools
         Dim returnLng As Long = 0
         Try
             tmpStr = strVal.PadRight(8, "0")
-            returnLng = CInt("&H" & Mid(tmpStr, 7, 2) & Mid(tmpStr, 5, 2) & Mid(tmpStr, 3, 2) & Mid(tmpStr, 1, 2))
+            returnLng = Convert.ToInt64(Mid(tmpStr, 7, 2) & Mid(tmpStr, 5, 2) & Mid(tmpStr, 3, 2) & Mid(tmpStr, 1, 2), 16)
         Catch ex As Exception
 
         End Try
@@ -359,6 +359,7 @@ Public Class wgTools
                 End If
             Else
                 If dateFormat = "" Then
+                    If Not IsDate(str.Trim) Then Throw New ArgumentException("obj")
                     Return "#" & str.Trim & "#"
                 Else
                     Return "#" & Format(CType(obj, Date), dateFormat) & "#"
@@ -371,13 +372,15 @@ Public Class wgTools
 #Region "ReadTextFile()"
     Public Shared Function ReadTextFile(ByVal path As String) As String
         Dim retStr As String = ""
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Try
             sr = New StreamReader(path)
             retStr = sr.ReadToEnd()
             sr.Close()
             Exit Try
         Catch ex As Exception
+        Finally
+            If Not sr Is Nothing Then sr.Close()
         End Try
         Return retStr
     End Function
@@ -492,7 +495,8 @@ Public Class wgTools
     Public Shared Function streamDecrypt(ByVal strEncryptedText As String) As String
         Dim stm As FileStream = Nothing
         Dim strFilename As String = "EncryptedFile.txt"
-        Dim EncryptedText(100) As Byte
+        Dim fstrm As FileStream = Nothing
+        Dim EncryptedText(Len(strEncryptedText) \ 2) As Byte
         Dim returnStr As String = ""
         Dim originalByte As Byte() = ConvertStringToByteArray(strEncryptedText)
 
@@ -507,7 +511,7 @@ Public Class wgTools
             stm.Close()
 
             Dim objASCIIEncoder As New ASCIIEncoding
-            Dim fstrm As New FileStream(strFilename, FileMode.Open, FileAccess.Read)
+            fstrm = New FileStream(strFilename, FileMode.Open, FileAccess.Read)
             Dim des As New DESCryptoServiceProvider
             Dim desdecrypt As ICryptoTransform = des.CreateDecryptor(objASCIIEncoder.GetBytes("PLCHKEY1"), objASCIIEncoder.GetBytes("PLCHIV01"))
             Dim cstream As New CryptoStream(fstrm, desdecrypt, CryptoStreamMode.Read)
@@ -524,6 +528,7 @@ Public Class wgTools
                 stm.Close()
                 stm = Nothing
             End If
+            If Not fstrm Is Nothing Then fstrm.Close()
         End Try
     End Function
 #End Region
@@ -547,6 +552,8 @@ Public Class wgTools
 #Region "EncryptByAES "
     Public Shared Function EncryptByAES(ByVal strFileNameSource As String, ByVal strEncryptedFileName As String) As Boolean
         Dim res As Boolean = False
+        Dim fsIn As FileStream = Nothing
+        Dim fsOut As FileStream = Nothing
         Try
             Dim fs As New FileInfo(strEncryptedFileName)
             Try
@@ -558,8 +565,8 @@ Public Class wgTools
             End Try
 
             Dim desEncrypt As ICryptoTransform = RMCrypto.CreateEncryptor(Key, IV)
-            Dim fsIn As New FileStream(strFileNameSource, FileMode.Open, FileAccess.Read)
-            Dim fsOut As New FileStream(strEncryptedFileName, FileMode.OpenOrCreate, FileAccess.Write)
+            fsIn = New FileStream(strFileNameSource, FileMode.Open, FileAccess.Read)
+            fsOut = New FileStream(strEncryptedFileName, FileMode.OpenOrCreate, FileAccess.Write)
             Dim encStream As New CryptoStream(fsOut, desEncrypt, CryptoStreamMode.Write)
 
             Dim inBytes() As Byte
@@ -582,6 +589,9 @@ Public Class wgTools
             Exit Try
         Catch ex As Exception
             Throw ex
+        Finally
+            If Not fsIn Is Nothing Then fsIn.Close()
+            If Not fsOut Is Nothing Then fsOut.Close()
         End Try
         EncryptByAES = res
     End Function
@@ -590,6 +600,8 @@ Public Class wgTools
 #Region "DecryptByAES"
     Public Shared Function DecryptByAES(ByVal strProcessFileName As String, ByVal strResultFileName As String) As Boolean
         Dim res As Boolean = False
+        Dim fsin As FileStream = Nothing
+        Dim fsw As System.IO.StreamWriter = Nothing
         Try
             Dim fs As New FileInfo(strResultFileName)
             Try
@@ -601,11 +613,11 @@ Public Class wgTools
                 Throw ex
             End Try
 
-            Dim fsin As New FileStream(strProcessFileName, FileMode.Open, FileAccess.Read)
+            fsin = New FileStream(strProcessFileName, FileMode.Open, FileAccess.Read)
             Dim desDecrypt As ICryptoTransform = RMCrypto.CreateDecryptor(Key, IV)
             Dim cs As New CryptoStream(fsin, desDecrypt, CryptoStreamMode.Read)
             Dim csr As New System.IO.StreamReader(cs)
-            Dim fsw As New System.IO.StreamWriter(strResultFileName)
+            fsw = New System.IO.StreamWriter(strResultFileName)
             Dim str As String = csr.ReadToEnd()
 
             fsw.Write(str)
@@ -617,6 +629,9 @@ Public Class wgTools
             Exit Try
         Catch ex As Exception
             Throw ex
+        Finally
+            If Not fsin Is Nothing Then fsin.Close()
+            If Not fsw Is Nothing Then fsw.Close()
         End Try
         DecryptByAES = res
     End Function

@@ -29,6 +29,11 @@ Public Class wgToolsTests
     End Sub
 
     <Fact>
+    Public Sub StrToLng_ReadsFourBytesOf2Pow31AndAbove()
+        Assert.Equal(&H80000000L, wgTools.strToLng("00000080"))
+    End Sub
+
+    <Fact>
     Public Sub MsDateToWgDate_PacksDateAndTimeIntoFourBytes()
         Dim ymdh, ymdl, hmsh, hmsl As Byte
         wgTools.msDateToWgDate(New Date(2024, 3, 15, 5, 14, 30), ymdh, ymdl, hmsh, hmsl)
