@@ -313,6 +313,7 @@ Public Class frmCreateDatabase
 
       ShowDatabases()
     Catch ex As Exception
+      MsgBox(Err.Description)
     End Try
   End Sub
 
@@ -344,6 +345,7 @@ Public Class frmCreateDatabase
       End If
       ShowDatabases()
     Catch ex As Exception
+      MsgBox(Err.Description)
     End Try
   End Sub
 
