@@ -41,8 +41,8 @@ Public Class frmDBBackupRest
             ' a named backup device.
             oBack.Files = gBkupRstrFileName
 
-            If Len(Dir(gBkupRstrFileName)) > 0 Then
-                Kill(gBkupRstrFileName)
+            If Len(Dir(txtDataFileName.Text)) > 0 Then
+                Kill(txtDataFileName.Text)
             End If
 
             'Perform Backup of the database
@@ -82,8 +82,8 @@ Public Class frmDBBackupRest
             gBkupRstrFileName = "[" & txtDataFileName.Text & "]"
             oBack.Files = gBkupRstrFileName
 
-            If Len(Dir(gBkupRstrFileName)) > 0 Then
-                Kill(gBkupRstrFileName)
+            If Len(Dir(txtDataFileName.Text)) > 0 Then
+                Kill(txtDataFileName.Text)
             End If
 
             'Perform Backup of the database
@@ -98,6 +98,7 @@ Public Class frmDBBackupRest
             ' Clean up
             oBack = Nothing
         Catch Exp As Exception
+            Throw
         Finally
             If Not oBack Is Nothing Then oBack = Nothing
         End Try
