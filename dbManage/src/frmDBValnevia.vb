@@ -112,6 +112,7 @@ Partial Public Class frmDBValnevia
 
             If createDatabase(database) Then
                 bDbExisted = True
+                Me.btnDBUpgrade.Enabled = True
                 ' Scripts are looked up in the current working directory, so the tool must be
                 ' started from the folder that holds them.
                 Dim fileName As String = CurDir() & "\valnevia-Default.sql"
