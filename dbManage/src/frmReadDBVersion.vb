@@ -63,6 +63,7 @@ Public Class frmReadDBVersion
             conn.Dispose()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Critical)
         Finally
             If conn Is Nothing Then
             Else
