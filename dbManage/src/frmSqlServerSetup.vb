@@ -80,16 +80,19 @@ Public Class frmSqlServerSetup
             Try
                 db = sqlSvr.Databases.Item(wgDatabaseName)
             Catch ex As Exception
+                sqlSvr.DisConnect()
                 GoTo CheckDbExist
             End Try
             Try
                 txtDBFile.Text = db.FileGroups.Item("PRIMARY").DBFiles.Item(1).PhysicalName.Trim
             Catch ex As Exception
+                sqlSvr.DisConnect()
                 GoTo CheckDbExist
             End Try
             Try
                 txtDBLogFile.Text = db.TransactionLog.LogFiles.Item(1).PhysicalName.Trim
             Catch ex As Exception
+                sqlSvr.DisConnect()
                 GoTo CheckDbExist
             End Try
             doesDBExist = True
@@ -422,14 +425,14 @@ CheckDbExist:
                 strDbConnection = strDbConnection & "; packet size=4096"
             End If
             ' With bCreate False, nothing touches the database; only the dbConnection setting is
-            ' rewritten. The result of UpdateKeyVal is not checked, so this path returns True even
+            ' rewritten. The result of UpdateKeyVal is the result of this path, so it returns False
             ' when the key was not found.
             If Not bCreate Then
-                UpdateKeyVal("dbConnection", strDbConnection)
+                sqlSvr.DisConnect()
                 ' bRet must be set before Return, because the Finally block assigns bRet as the
                 ' function result after Return.
-                bRet = True
-                Return True
+                bRet = UpdateKeyVal("dbConnection", strDbConnection)
+                Return bRet
             End If
             Dim sqlCmd As String
             Dim defaultSqlFile As String = CurDir() + "\" + "iCCard_Default.sql"
@@ -456,7 +459,9 @@ CheckDbExist:
                 ' renamed too. With the default name the script runs unchanged.
                 sqlCmd = sqlCmd.Replace("iCCard", wgDatabaseName)
                 sqlSvr.ExecuteImmediate(sqlCmd)
-                UpdateKeyVal("dbConnection", strDbConnection)
+                If Not UpdateKeyVal("dbConnection", strDbConnection) Then
+                    Throw New IOException(customConfigureFileName)
+                End If
                 txtDBFile.Text = sqlSvr.Registry.SQLDataRoot & "\DATA\" & wgDatabaseName & "_Data.MDF"
                 txtDBLogFile.Text = sqlSvr.Registry.SQLDataRoot & "\data\" & wgDatabaseName & "_Log.LDF"
                 sqlSvr.DisConnect()
@@ -470,6 +475,7 @@ CheckDbExist:
                     Case Else
                         MsgBox("Failed to Create database.  iCCard_Default.sql not exist. ", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, MSGTITLE)
                 End Select
+                sqlSvr.DisConnect()
 
             End If
             ' This line is also reached when iCCard_Default.sql is missing, so the caller gets
@@ -484,6 +490,9 @@ CheckDbExist:
                 Case Else
                     MsgBox("Failed to Create database. Try 'New Connection' or Install SQL Server2000. " & vbCrLf & ex.ToString, MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, MSGTITLE)
             End Select
+            If Not sqlSvr Is Nothing Then
+                sqlSvr.Close()
+            End If
         Finally
             db = Nothing
             dbFile = Nothing
@@ -495,7 +504,7 @@ CheckDbExist:
 
     Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirm.Click
         ' This only rewrites the saved connection string from the current form fields. It reports
-        ' OK even when the key was not in the file.
+        ' failure when the key was not in the file.
         If createDatabase(wgDatabaseName, False) Then
             MsgBox("OK", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, MSGTITLE)
         Else
@@ -529,7 +538,9 @@ CheckDbExist:
             cnn = dl.PromptNew()
 
             If Not cnn Is Nothing Then
-                UpdateKeyVal("dbConnection", cnn.ConnectionString)
+                If Not UpdateKeyVal("dbConnection", cnn.ConnectionString) Then
+                    Throw New IOException(customConfigureFileName)
+                End If
                 MsgBox("OK", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, MSGTITLE)
                 Me.Close()
                 Exit Sub
