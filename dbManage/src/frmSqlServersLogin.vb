@@ -42,8 +42,8 @@ Public Class frmSqlServersLogin
                 strSQLString = "data source=" & oSQLServer.Name
                 strSQLString = strSQLString & ";initial catalog=valnevia"
                 strSQLString = strSQLString & ";integrated security=;persist security info=" & oSQLServer.LoginSecure
-                strSQLString = strSQLString & ";uid=" & txtUsername.Text
-                strSQLString = strSQLString & ";pwd=" & txtPasswd.Text
+                strSQLString = strSQLString & ";uid=" & QuoteConnValue(txtUsername.Text)
+                strSQLString = strSQLString & ";pwd=" & QuoteConnValue(txtPasswd.Text)
                 strSQLString = strSQLString & "; workstation id=" & oSQLServer.HostName
                 strSQLString = strSQLString & "; packet size=4096"
             End If
@@ -90,6 +90,11 @@ Public Class frmSqlServersLogin
             oApps = Nothing
         End Try
     End Sub
+
+    Friend Shared Function QuoteConnValue(ByVal value As String) As String
+        If value.IndexOfAny(New Char() {";"c, "="c, """"c, "'"c}) < 0 AndAlso value.Trim = value Then Return value
+        Return """" & value.Replace("""", """""") & """"
+    End Function
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
