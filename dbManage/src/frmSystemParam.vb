@@ -46,7 +46,7 @@ Public Class frmSystemParam
         Dim strSql As String
 
         Try
-            strSql = "SELECT * FROM t_a_SystemParam "
+            strSql = "SELECT * FROM t_a_SystemParam ORDER BY f_No "
             cn = New SqlConnection(strCn)
             If cn.State <> ConnectionState.Open Then
                 cn.Open()
@@ -68,14 +68,15 @@ Public Class frmSystemParam
                     ' The stored port number is one more than the list index, so "3" selects index
                     ' 2, which is COM3.
                     cbof_ComPort.SelectedIndex = CType(tmpVal, Double) - 1
-                    ' Reading stops at row 11, so row 10 is applied only if it comes back before
-                    ' row 11.
+                    ' Reading stops at row 11; rows come in f_No order, so row 10 is applied
+                    ' before it.
                     Exit While
                 End If
             End While
 
             dr.Close()
         Catch excpt As Exception
+            MsgBox("failed to load: " + excpt.Message, MsgBoxStyle.Critical)
 
         Finally
 
@@ -146,6 +147,7 @@ Public Class frmSystemParam
             MsgBox("设置成功!")
 
         Catch excpt As Exception
+            MsgBox("failed to save: " + excpt.Message, MsgBoxStyle.Critical)
 
         Finally
 

@@ -127,4 +127,21 @@ Public Class DbManageTests
         Assert.Equal("250", param(10))
         Assert.Equal("5", param(11))
     End Sub
+
+    <Fact>
+    Public Sub SystemParam_KeepsTheCycle_WhenItsRowIsStoredAfterThePort()
+        createValnevia()
+        Using cn As New SqliteConnection("Data Source=MSSQL/DATA/valnevia.mdf;FailIfMissing=True"),
+              cmd As New SqliteCommand("DELETE FROM t_a_SystemParam WHERE f_No = 10; INSERT INTO t_a_SystemParam (f_No, f_Name, f_EName, f_Value) VALUES (10, 'Cycle', 'Cycle', '250')", cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Add(Of frmDbOtion)(Sub(f) f.btnSystemParam.PerformClick())
+        Add(Of frmSystemParam)(Sub(f)
+                                   f.btnOK.PerformClick()
+                                   f.btnCancel.PerformClick()
+                               End Sub)
+        runToolAndCloseTheMenu()
+        Assert.Equal("250", param(10))
+    End Sub
 End Class
