@@ -65,6 +65,7 @@ Namespace Global.System.Data.OleDb
 
         Public CommandText As String
         Public Connection As OleDbConnection
+        Public Transaction As OleDbTransaction
         Public CommandType As CommandType = CommandType.Text
         Public CommandTimeout As Integer = 30
         Public ReadOnly Parameters As New OleDbParameterCollection
@@ -77,12 +78,18 @@ Namespace Global.System.Data.OleDb
             Connection = conn
         End Sub
 
+        Public Sub New(ByVal cmdText As String, ByVal conn As OleDbConnection, ByVal tr As OleDbTransaction)
+            Me.New(cmdText, conn)
+            Transaction = tr
+        End Sub
+
         ' Builds the SQLite command for the open connection, with the translated text and the
         ' parameters bound in order.
         Friend Function Prepare() As SqliteCommand
             If Connection Is Nothing OrElse Connection.Sqlite Is Nothing Then Throw New InvalidOperationException("The connection is not open.")
             Dim cmd As SqliteCommand = Connection.Sqlite.CreateCommand()
             cmd.CommandTimeout = CommandTimeout
+            If Transaction IsNot Nothing Then cmd.Transaction = Transaction.Sqlite
             Dim i As Integer
             If CommandType = CommandType.StoredProcedure Then
                 cmd.CommandText = JetSql.StoredQuery(CommandText)

@@ -14,6 +14,7 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
+        Implements IDisposable
 
         Private Shared ReadOnly createLock As New Object
         Private ReadOnly connString As String
@@ -89,8 +90,39 @@ Namespace Global.System.Data.OleDb
             Excel = Nothing
         End Sub
 
-        Public Sub Dispose()
+        Public Sub Dispose() Implements IDisposable.Dispose
             Close()
+        End Sub
+
+        Public Function BeginTransaction() As OleDbTransaction
+            If Sqlite Is Nothing Then Throw New InvalidOperationException("The connection is not open.")
+            Return New OleDbTransaction(Me, Sqlite.BeginTransaction())
+        End Function
+    End Class
+
+    ' A transaction of the SQLite connection: commands given it run inside it until Commit or Rollback.
+    Public Class OleDbTransaction
+        Friend ReadOnly Sqlite As SqliteTransaction
+        Private ReadOnly conn As OleDbConnection
+
+        Friend Sub New(ByVal cn As OleDbConnection, ByVal tr As SqliteTransaction)
+            conn = cn
+            Sqlite = tr
+        End Sub
+
+        ' The connection while the transaction is open, Nothing once it is committed or rolled back.
+        Public ReadOnly Property Connection() As OleDbConnection
+            Get
+                Return If(Sqlite.Connection Is Nothing, Nothing, conn)
+            End Get
+        End Property
+
+        Public Sub Commit()
+            Sqlite.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Sqlite.Rollback()
         End Sub
     End Class
 

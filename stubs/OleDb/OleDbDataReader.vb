@@ -42,6 +42,12 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        Public ReadOnly Property IsClosed() As Boolean
+            Get
+                Return rd.IsClosed
+            End Get
+        End Property
+
         Public Function Read() As Boolean
             Try
                 Return rd.Read()
