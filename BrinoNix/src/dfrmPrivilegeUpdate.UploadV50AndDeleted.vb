@@ -315,6 +315,7 @@ Partial Public Class dfrmPrivilegeUpdate
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally
+            gBDealing = False
             ' The database connection and the link are both closed on every path. A close error is
             ' swallowed so it cannot replace the original outcome.
             If sncnn.State = ConnectionState.Open Then
@@ -446,6 +447,9 @@ Partial Public Class dfrmPrivilegeUpdate
                             ' times 1000, plus 400 ms. For example, 3 seconds give 3400 ms.
                             commStatus = wgCommOp.comm_get(doorComPort, ip, Msgbody, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, iCom, sLog, getValidIPPort(ipport))
                         End If
+                        If commStatus <> 0 Then
+                            Exit For
+                        End If
 
                     End If
 
@@ -563,8 +567,8 @@ Partial Public Class dfrmPrivilegeUpdate
                 rowCount = 0
                 Dim i As Long = 0
 
-                ' Each card's result overwrites iReturn, so the status reported after the loop is
-                ' that of the last card sent.
+                ' A failed send ends the loop, so the status reported after it is that of the
+                ' failing card.
                 While i <= dvSelectedUsers.Count - 1
                     If SetObjToStr(dvSelectedUsers.Item(CInt(i))("f_CardNO")) <> "" Then
                         If tmpStr = "" OrElse tmpStr.IndexOf("-" & SetObjToStr(dvSelectedUsers.Item(CInt(i))("f_CardNO")) & "-") < 0 Then
@@ -614,7 +618,11 @@ Partial Public Class dfrmPrivilegeUpdate
                                 ' The per-card timeout comes from registerCardNum, not from
                                 ' commTimeOut: the helper's result times 1000 plus 400.
                                 iReturn = wgCommOp.comm_get(strComport, strIPAddr, sendCmd, CInt(getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400), byteCount, szrBuffer, getValidIPPort(ipPort))
+                                rowCount = rowCount + 1
 
+                            End If
+                            If iReturn <> 0 Then
+                                Exit While
                             End If
                         End If
                     End If
@@ -627,9 +635,8 @@ Partial Public Class dfrmPrivilegeUpdate
                 retValue = iReturn
 
                 If iReturn = 0 Then
-                    ' Without an early exit, i equals the number of rows, including rows with a
-                    ' blank card number.
-                    gRunInfo = Now() & resStr.GetString("strDownloadSuccessfullyTotal") & i
+                    ' rowCount counts only the cards that were actually sent.
+                    gRunInfo = Now() & resStr.GetString("strDownloadSuccessfullyTotal") & rowCount
                 Else
                     gRunInfo = Now() & resStr.GetString("strDownloadFailed") & "[" & iReturn & "]......" & resStr.GetString("strDownloaded") & ":" & (totalUploaded + i)
                 End If
