@@ -72,8 +72,8 @@ Partial Public Class dfrmCardLostRegister
                 rowCount = 0
                 Dim i As Long = 0
 
-                ' Each card's result overwrites iReturn, so the status reported after the loop is
-                ' that of the last card sent.
+                ' A failed send ends the loop, so the status reported after it is that of the
+                ' failing card.
                 While i <= dvSelectedUsers.Count - 1
                     If SetObjToStr(dvSelectedUsers.Item(CInt(i))("f_CardNO")) <> "" Then
                         If tmpStr = "" OrElse tmpStr.IndexOf("-" & SetObjToStr(dvSelectedUsers.Item(CInt(i))("f_CardNO")) & "-") < 0 Then
@@ -125,6 +125,9 @@ Partial Public Class dfrmCardLostRegister
                                 iReturn = wgCommOp.comm_get(strComport, strIPAddr, sendCmd, CInt(getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400), byteCount, szrBuffer, getValidIPPort(ipPort))
                                 rowCount = rowCount + 1
 
+                            End If
+                            If iReturn <> 0 Then
+                                Exit While
                             End If
                         End If
                     End If
