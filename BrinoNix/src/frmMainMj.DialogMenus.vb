@@ -159,9 +159,8 @@ Partial Public Class frmMainMj
         Try
             Dim myProcess As Process
             Dim myProcessStartInfo As New ProcessStartInfo()
-            ' The path is built from the process working directory, which need not be the folder
-            ' of the executable.
-            myProcessStartInfo.FileName = Environment.CurrentDirectory() + "\" + "Readme.doc"
+            ' The path is built from the executable's folder, not the process working directory.
+            myProcessStartInfo.FileName = Application.StartupPath + "\" + "Readme.doc"
 
             ' Shell execution opens the document with whatever program the system has registered
             ' for it.
