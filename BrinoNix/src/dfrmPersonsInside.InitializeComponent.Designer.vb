@@ -917,7 +917,7 @@ Partial Public Class dfrmPersonsInside
         Me.C1DockingTab1.Location = CType(resources.GetObject("C1DockingTab1.Location"), System.Drawing.Point)
         Me.C1DockingTab1.Name = "C1DockingTab1"
         Me.C1DockingTab1.RightToLeft = CType(resources.GetObject("C1DockingTab1.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.C1DockingTab1.SelectedIndex = 2
+        Me.C1DockingTab1.SelectedIndex = 0
         Me.C1DockingTab1.ShowSingleTab = False
         Me.C1DockingTab1.Size = CType(resources.GetObject("C1DockingTab1.Size"), System.Drawing.Size)
         Me.C1DockingTab1.TabIndex = CType(resources.GetObject("C1DockingTab1.TabIndex"), Integer)
@@ -1139,7 +1139,7 @@ Partial Public Class dfrmPersonsInside
         Me.C1DockingTab2.Location = CType(resources.GetObject("C1DockingTab2.Location"), System.Drawing.Point)
         Me.C1DockingTab2.Name = "C1DockingTab2"
         Me.C1DockingTab2.RightToLeft = CType(resources.GetObject("C1DockingTab2.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.C1DockingTab2.SelectedIndex = 2
+        Me.C1DockingTab2.SelectedIndex = 0
         Me.C1DockingTab2.Size = CType(resources.GetObject("C1DockingTab2.Size"), System.Drawing.Size)
         Me.C1DockingTab2.TabIndex = CType(resources.GetObject("C1DockingTab2.TabIndex"), Integer)
         Me.C1DockingTab2.UIStrings.Content = CType(resources.GetObject("C1DockingTab2.UIStrings.Content"), String())
