@@ -115,7 +115,7 @@ Public Class frmServerMDBSetting
             Try
                 If txtFile.Text <> "" Then
                     ' Errors setting the start folder are ignored so the dialog still opens.
-                    OpenFileDialog1.InitialDirectory = txtFile.Text
+                    OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(txtFile.Text)
                 Else
                     OpenFileDialog1.InitialDirectory = System.Environment.CurrentDirectory
                 End If
@@ -371,7 +371,7 @@ Public Class frmServerMDBSetting
         Try
             Try
                 If txtBakFile.Text <> "" Then
-                    OpenFileDialog1.InitialDirectory = txtBakFile.Text
+                    OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(txtBakFile.Text)
                 Else
                     ' With no path entered, browsing starts in the backup subfolder of the current
                     ' directory.
