@@ -210,7 +210,11 @@ Partial Public Class dfrmOperatorDoorsConfiguration
             ' The stored set is replaced: old rows are deleted, then one row is inserted per door
             ' in the selected list. An empty list leaves the operator with no doors.
             strSql = " DELETE FROM t_d_doors4Operator Where f_OperatorId = " & operatorId
-            runSql(strSql)
+            Using cn As New OleDbConnection(g_cnStrAcc)
+                cn.Open()
+                Dim tr As OleDbTransaction = cn.BeginTransaction()
+                Dim cmd As New OleDbCommand(strSql, cn, tr)
+                cmd.ExecuteNonQuery()
 
             If dtS.Rows.Count > 0 Then
                 For i As Integer = 0 To dtS.Rows.Count - 1
@@ -220,14 +224,18 @@ Partial Public Class dfrmOperatorDoorsConfiguration
 
                     strSql &= " ," & operatorId
                     strSql &= " )"
-                    runSql(strSql)
+                    cmd.CommandText = strSql
+                    cmd.ExecuteNonQuery()
                 Next
             End If
+                tr.Commit()
+            End Using
 
             Me.Close()
         Catch ex As Exception
-            ' On any exception the error is logged and the dialog stays open.
+            ' On any exception the error is logged and shown, and the dialog stays open.
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            MessageBox.Show(ex.Message)
         End Try
 
         Me.Cursor = Cursors.Default
