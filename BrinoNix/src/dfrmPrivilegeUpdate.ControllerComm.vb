@@ -160,6 +160,7 @@ Partial Public Class dfrmPrivilegeUpdate
             ' "0".
             receiveStatus = lngCommState
         Catch ex As Exception
+            receiveStatus = ""
             iCCardGlobal.wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         Finally
             ' The port is closed even after an exception. A failure while closing is ignored so it
