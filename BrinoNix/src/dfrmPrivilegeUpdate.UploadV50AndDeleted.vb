@@ -314,6 +314,7 @@ Partial Public Class dfrmPrivilegeUpdate
 
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
+            bHaveErrorID = True
         Finally
             gBDealing = False
             ' The database connection and the link are both closed on every path. A close error is
