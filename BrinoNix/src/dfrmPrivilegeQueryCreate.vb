@@ -275,6 +275,7 @@ Public Class dfrmPrivilegeQueryCreate
             End If
 
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             For i = 0 To dvConsumers.Count - 1
