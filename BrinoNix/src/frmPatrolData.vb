@@ -314,6 +314,7 @@ Partial Public Class frmPatrolData
                 Me.dvConsumers.RowFilter = " (f_GroupName = '" & groupName & "' ) OR (f_GroupName like '" & groupName & "\%')"
             End If
             Me.cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             Me.cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             ' Rebuilt from the filtered view so that item i + 1 stays aligned with dvConsumers row
