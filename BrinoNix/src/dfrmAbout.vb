@@ -85,9 +85,8 @@ Partial Class dfrmAbout
             If Not FileIsExisted(fileToDisplay) Then
             Else
                 fs = New System.IO.FileStream(fileToDisplay, IO.FileMode.Open, IO.FileAccess.Read)
-                ' ReDim takes the upper bound, so the buffer is one byte longer than the file and
-                ' its last byte stays zero.
-                ReDim photoImageData(fs.Length)
+                ' ReDim takes the upper bound, so it is one less than the file's length.
+                ReDim photoImageData(fs.Length - 1)
                 fs.Read(photoImageData, 0, fs.Length)
                 fs.Close()
 
