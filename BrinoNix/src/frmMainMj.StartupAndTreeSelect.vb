@@ -275,7 +275,7 @@ Partial Public Class frmMainMj
                 ' not held open while it is shown.
                 Dim fs As New System.IO.FileStream(fileToDisplay, IO.FileMode.Open, IO.FileAccess.Read)
 
-                ReDim photoImageData(fs.Length)
+                ReDim photoImageData(fs.Length - 1)
 
                 fs.Read(photoImageData, 0, fs.Length())
                 fs.Close()
