@@ -70,8 +70,8 @@ Public Class frmSqlServerSetup
                 sqlDmoCnt = "data source=" & sqlSvr.Name
                 sqlDmoCnt = sqlDmoCnt & ";initial catalog=" & wgDatabaseName
                 sqlDmoCnt = sqlDmoCnt & ";integrated security=;persist security info=" & sqlSvr.LoginSecure
-                sqlDmoCnt = sqlDmoCnt & ";uid=" & txtUsername.Text
-                sqlDmoCnt = sqlDmoCnt & ";pwd=" & txtPasswd.Text
+                sqlDmoCnt = sqlDmoCnt & ";uid=" & frmSqlServersLogin.QuoteConnValue(txtUsername.Text)
+                sqlDmoCnt = sqlDmoCnt & ";pwd=" & frmSqlServersLogin.QuoteConnValue(txtPasswd.Text)
                 sqlDmoCnt = sqlDmoCnt & "; workstation id=" & sqlSvr.HostName
                 sqlDmoCnt = sqlDmoCnt & "; packet size=4096"
             End If
@@ -419,8 +419,8 @@ CheckDbExist:
                 strDbConnection = strDbConnection & ";data source=" & sqlSvr.Name
                 strDbConnection = strDbConnection & ";initial catalog=" & wgDatabaseName
                 strDbConnection = strDbConnection & ";integrated security=;persist security info=" & sqlSvr.LoginSecure
-                strDbConnection = strDbConnection & ";uid=" & txtUsername.Text
-                strDbConnection = strDbConnection & ";pwd=" & txtPasswd.Text
+                strDbConnection = strDbConnection & ";uid=" & frmSqlServersLogin.QuoteConnValue(txtUsername.Text)
+                strDbConnection = strDbConnection & ";pwd=" & frmSqlServersLogin.QuoteConnValue(txtPasswd.Text)
                 strDbConnection = strDbConnection & "; workstation id=" & sqlSvr.HostName
                 strDbConnection = strDbConnection & "; packet size=4096"
             End If
