@@ -10,7 +10,7 @@ Partial Public Class frmCardRecords
         Dim fname As String = ""
         ' Row 0 holds the captions and data starts at row 1, which keeps the sheet inside the .xls
         ' limit of 65,536 rows.
-        If C1TDBMain.Splits(0).Rows.Count >= 65535 Then
+        If C1TDBMain.Splits(0).Rows.Count > 65535 Then
             MsgBox(resStr.GetString("strExcelMaximRecord"), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, MSGTITLE)
             Exit Sub
         End If
