@@ -288,6 +288,7 @@ Partial Public Class dfrmCardLostRegister
                 End If
                 receiveStatus = CStr(iRetXX)
             Catch ex As Exception
+                receiveStatus = ""
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             Finally
                 If wgCommOp Is Nothing Then
