@@ -267,8 +267,8 @@ Partial Public Class dfrmPCCheckAccess
                 wgSerialPort.ClosePort()
                 ' "COM3" becomes port 3, and a non-numeric name becomes port 1. A value over 255
                 ' makes CByte throw, giving -53.
-                If IsNumeric(commMode.Replace("COM", "")) Then
-                    wgSerialPort.CommPort = CByte(commMode.Replace("COM", ""))
+                If IsNumeric(UCase(commMode).Replace("COM", "")) Then
+                    wgSerialPort.CommPort = CByte(UCase(commMode).Replace("COM", ""))
                 Else
                     wgSerialPort.CommPort = 1
                 End If

@@ -333,7 +333,7 @@ Public Class dfrmWatchCard
                 gRunInfo3 &= "#"
             End If
             ' Accepts both "3" and "COM3" and stores "COM3".
-            gcurComPort = "COM" & comport.Replace("COM", "")
+            gcurComPort = "COM" & UCase(comport).Replace("COM", "")
             sendCommand4Mj4SingleClient(sn, commandString, comport, retDataString, receiveStatus, gcurIPAddr, gcurPort)
             dataString = retDataString
             If gRunInfo3.Length > 6 Then
