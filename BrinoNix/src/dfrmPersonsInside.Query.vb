@@ -176,9 +176,9 @@ Partial Public Class dfrmPersonsInside
                 dtr = cmdSelect.ExecuteReader()
                 While dtr.Read()
                     sDoorName = wgTools.SetObjToStr(dtr.Item("f_DoorName"))
-                    ' FindString matches a prefix without regard to case, so a name that begins
-                    ' another name already in the list is also not added.
-                    If Me.cboReader.FindString(sDoorName) < 0 Then
+                    ' A name is added only when no existing item equals it, so repeated door names
+                    ' are listed once.
+                    If Not Me.cboReader.Items.Contains(sDoorName) Then
                         Me.cboReader.Items.Add(sDoorName)
                     End If
                 End While
@@ -214,7 +214,7 @@ Partial Public Class dfrmPersonsInside
                 dtr = cmdSelect.ExecuteReader()
                 While dtr.Read()
                     sDoorName = wgTools.SetObjToStr(dtr.Item("f_DoorName"))
-                    If Me.clbReader.FindString(sDoorName) < 0 Then
+                    If Not Me.clbReader.Items.Contains(sDoorName) Then
                         Me.clbReader.Items.Add(sDoorName)
                     End If
                 End While
