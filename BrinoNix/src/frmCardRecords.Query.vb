@@ -61,7 +61,7 @@ Partial Public Class frmCardRecords
                 If (cbof_Group.Text <> resStr.GetString("strALL")) And _
                 (cbof_Group.Text <> "") Then
                     '20060408 特殊处理一下级联的问题，除非全部组部包括。把子连群一起选择
-                    strFiterStr = strFiterStr & " AND ((f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%'))"
+                    strFiterStr = strFiterStr & " AND ((f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%'))"
                     strGroupID = cbof_Group.Text
                 End If
             End If
