@@ -175,7 +175,7 @@ Public Class dfrmDbDelCardRecord
                     ' to the outer Catch, and no records are deleted.
                     dbEngine = New JRO.JetEngine
                 Catch
-                    Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """")
+                    Shell("regsvr32 /s """ & Application.StartupPath & "\msjro.dll" & """", AppWinStyle.MinimizedFocus, True)
                     dbEngine = New JRO.JetEngine
                 End Try
 
