@@ -211,6 +211,7 @@ Public Class dfrmHolidaySet
             Dim dfrmNew As dfrmHolidayAdd = Nothing
             dfrmNew = New dfrmHolidayAdd
             dfrmNew.ShowDialog(Me)
+            dfrmNew.Dispose()
             dfrmNew = Nothing
             ' Reloads whatever the dialog result was, so an entry the dialog saved shows up.
             _dataTableLoad()
@@ -343,6 +344,7 @@ Public Class dfrmHolidaySet
             dfrmNew.holidayType = "3"
             dfrmNew.Text = resStr.GetString("strNeedToWork")
             dfrmNew.ShowDialog(Me)
+            dfrmNew.Dispose()
             dfrmNew = Nothing
             _dataTableLoad()
             With C1TDBMain
