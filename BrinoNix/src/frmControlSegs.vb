@@ -95,6 +95,7 @@ Public Class frmControlSegs
             Dim dfrm As New dfrmControlSeg
             dfrm.operateMode = "New"
             dfrm.ShowDialog(Me)
+            dfrm.Dispose()
             dfrm = Nothing
             _dataRefresh()
         Catch ex As Exception
