@@ -122,6 +122,7 @@ Public Class frmShiftSet
             Dim dfrm As New dfrmShiftSet
             dfrm.operateMode = "New"
             dfrm.ShowDialog(Me)
+            dfrm.Dispose()
             dfrm = Nothing
             ' The list is reloaded whether the dialog was saved or cancelled.
             _dataRefresh()
