@@ -45,7 +45,7 @@ Public Class dfrmLocate
 
             Else
                 If cbof_Group.Text <> resStr.GetString("strALL") And cbof_Group.Text <> "" Then
-                    strWhere += " AND ((f_GroupName = '" & cbof_Group.Text & "' ) OR (f_GroupName like '" & cbof_Group.Text & "\%'))"
+                    strWhere += " AND ((f_GroupName = '" & cbof_Group.Text.Replace("'", "''") & "' ) OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%'))"
                 End If
             End If
 
