@@ -340,9 +340,9 @@ Partial Module iCCardGlobal
             End If
             Try
                 Dim sns As String = Hex(CLng(controllerSn))
-                ' The serial check compares characters 3–6 with two hex pairs of the SN in swapped
-                ' order. For example, SN &H1A2B3C4D gives Hex "1A2B3C4D", so the expected text is
-                ' "2B" & "1A" = "2B1A".
+                ' The serial check compares characters 3–6 with the two bytes of the SN in swapped
+                ' order. For example, SN 17123 gives Hex "42E3", so the expected text is
+                ' "E3" & "42" = "E342".
                 If Mid(productVersionInfo, 3, 4) <> Mid(sns, 3, 2) & Mid(sns, 1, 2) Then
                     Return "-1"
                 End If
