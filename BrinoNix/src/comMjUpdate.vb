@@ -40,7 +40,7 @@ Public Class comMjUpdate
     End Sub
 
 
-    Private Shared downweb As String = "http://www.update-primary.example/down/"
+    Private Shared downweb As String = "https://www.update-primary.example/down/"
     Public Shared curDownloadFileName As String = ""
     Private Shared Function GetVersionFile() As String
         Dim versionDate As String = ""
@@ -86,10 +86,10 @@ Public Class comMjUpdate
         Dim lfilename As String = ""
         Try
 
-            downweb = "http://www.update-primary.example/down/"
+            downweb = "https://www.update-primary.example/down/"
             versionDate = GetVersionFile()
             If versionDate = "" Then
-                downweb = "http://www.update-backup.example/down/"
+                downweb = "https://www.update-backup.example/down/"
                 versionDate = GetVersionFile()
             End If
         Catch ex As Exception
@@ -103,10 +103,10 @@ Public Class comMjUpdate
         Dim lfilename As String = ""
         Try
 
-            downweb = "http://www.update-primary.example/down/"
+            downweb = "https://www.update-primary.example/down/"
             versionDate = GetVersionFile()
             If versionDate = "" Then
-                downweb = "http://www.update-backup.example/down/"
+                downweb = "https://www.update-backup.example/down/"
                 versionDate = GetVersionFile()
             End If
             If wgTools.cmpProductVersion(versionDate, Application.ProductVersion) <> 1 Then
