@@ -240,7 +240,7 @@ Public Class dfrmDbCompact
 
             ' Writes to .\backup relative to the current directory. The timestamp to the second
             ' keeps target names distinct. Engine Type=5 produces Jet 4.0 format.
-            jetEngine.CompactDatabase(g_cnStrAcc, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\backup\" & backupFile & ";User ID=admin;Password=;JET OLEDB:Database Password=your_db_password;Jet OLEDB:Engine Type=5")
+            jetEngine.CompactDatabase(g_cnStrAcc, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\backup\" & backupFile & ";User ID=admin;Password=;JET OLEDB:Database Password=" & dbPassword() & ";Jet OLEDB:Engine Type=5")
             bkFile = New System.IO.FileInfo(".\backup\" & backupFile)
             ' Takes the text from just after "Data Source=" up to the end of ".mdb". For "...;Data
             ' Source=iCCard.mdb;..." this yields "iCCard.mdb". If ".mdb" is absent the length goes

@@ -193,7 +193,7 @@ Public Class dfrmDbDelCardRecord
                     "Provider=Microsoft.Jet.OLEDB.4.0;" _
                     & "Data Source=.\backup\" & fnBak & ";" _
                     & "User ID=admin;" _
-                    & "Password=;JET OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;" _
+                    & "Password=;JET OLEDB:Database Password=" & dbPassword() & ";" _
                     & "Jet OLEDB:Engine Type=5")
 
                 Dim o_origFile As New System.IO.FileInfo(".\iCCard.mdb")

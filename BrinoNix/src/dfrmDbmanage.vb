@@ -66,7 +66,7 @@ Partial Public Class dfrmDbmanage
 
             oJro.CompactDatabase(g_cnStrAcc, "Provider=Microsoft.Jet.OLEDB.4.0;" & _
                     "Data Source=.\backup\" & sDateFile & ";" & _
-                    "User ID=admin;Password=;JET OLEDB:Database Password=DB_PASSWORD;" & _
+                    "User ID=admin;Password=;JET OLEDB:Database Password=" & dbPassword() & ";" & _
                     "Jet OLEDB:Engine Type=5")
             Dim fFile1, fFile2 As System.IO.FileInfo
             fFile1 = New System.IO.FileInfo(".\iCCard.mdb")
@@ -336,7 +336,7 @@ Partial Public Class dfrmDbmanage
             sDateFile = "iCCard" + Format(Now, "yyyyMMdd_HHmmss") + ".bak"
             oJro.CompactDatabase(g_cnStrAcc, "Provider=Microsoft.Jet.OLEDB.4.0;" & _
                    "Data Source=.\backup\" & sDateFile & ";" & _
-                   "User ID=admin;Password=;JET OLEDB:Database Password=DB_PASSWORD;" & _
+                   "User ID=admin;Password=;JET OLEDB:Database Password=" & dbPassword() & ";" & _
                    "Jet OLEDB:Engine Type=5")
             Dim fFile1, fFile2 As System.IO.FileInfo
             fFile1 = New System.IO.FileInfo(".\iCCard.mdb")

@@ -96,6 +96,12 @@ Partial Module iCCardGlobal
         Return writeSystemParam(paramNo, "f_Notes", wgTools.SetObjToStr(notes), "f_Value", value)
     End Function
 
+    ''' <summary>The database password of the program's connection string: what follows "Database Password=", where the server setting writes it. A compacted copy that replaces the database takes it.</summary>
+    Public Function dbPassword() As String
+        If InStr(g_cnStrAcc, "Database Password=") = 0 Then Return ""
+        Return Mid(g_cnStrAcc, InStr(g_cnStrAcc, "Database Password=") + Len("Database Password="))
+    End Function
+
     Private Function readSystemParam(ByVal paramNo As Integer, ByVal column As String, ByVal defaultVal As String) As String
         Dim cn As New OleDbConnection(g_cnStrAcc)
         Dim ret As String = defaultVal
