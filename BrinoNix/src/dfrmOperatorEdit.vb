@@ -141,6 +141,12 @@ Public Class dfrmOperatorEdit
 
     End Sub
 
+    ''' <summary>The stored code (as t_s_Operator holds it) of the privilege chosen in the list, whatever language the list shows.</summary>
+    Private Function privilegeCode() As String
+        If Me.cmbPrivilege.SelectedIndex < 0 Then Return Me.cmbPrivilege.Text
+        Return New String() {"操作员", "管理员", "高级管理员"}(Me.cmbPrivilege.SelectedIndex)
+    End Function
+
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim myCn As New OleDbConnection(g_cnStrAcc)
         Dim myCmd As OleDbCommand
@@ -150,7 +156,7 @@ Public Class dfrmOperatorEdit
             Dim rowsaffected As Integer
             myStr = " UPDATE [t_s_Operator] "
             myStr += "SET [f_OperatorName]=" & wgTools.PrepareStr(Me.txtf_OperatorName.Text, False, "")
-            myStr += " , [f_Privilege]= " & wgTools.PrepareStr(Me.cmbPrivilege.Text, False, "")
+            myStr += " , [f_Privilege]= " & wgTools.PrepareStr(privilegeCode(), False, "")
             myStr += " WHERE [f_OperatorID]=" & Me.operatorID
 
             myCmd = New OleDbCommand(myStr, myCn)

@@ -143,6 +143,18 @@ Public Class FormsJobsTests
         main.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Operator_EditedAndSaved_KeepsTheStoredPrivilegeCode()
+        ' The names of the privileges in the interface's language, as the program's start loads them.
+        GetType(iCCardGlobal).GetField("resStr", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, New Resources.ResourceManager("BrinoNix.iCCardGlobalStr", GetType(iCCardGlobal).Assembly))
+        Dim was As Object = Sql("SELECT f_Privilege FROM t_s_Operator WHERE f_OperatorName = ?", "t2")
+        Dim f As New dfrmOperatorEdit
+        f.operatorID = CInt(Sql("SELECT f_OperatorID FROM t_s_Operator WHERE f_OperatorName = ?", "t2"))
+        f.Show()
+        f.btnOK.PerformClick()
+        Assert.Equal(was, Sql("SELECT f_Privilege FROM t_s_Operator WHERE f_OperatorName = ?", "t2"))
+    End Sub
+
     ' Ticks off each right ("EName column") in the operator's Rights grid, as Tools > Operators,
     ' Rights and OK do; returns the functions that the grid lists.
     Private Function setRights(ByVal operatorName As String, ByVal ParamArray rightsOff As String()) As String()
