@@ -105,7 +105,7 @@ Public Class dfrmOperatorEdit
             myStr += "([f_OperatorName], [f_Privilege], [f_Password])"
 
             myStr += " Values(" & wgTools.PrepareStr(Me.txtf_OperatorName.Text, False, "")
-            myStr += " , " & wgTools.PrepareStr(Me.cmbPrivilege.Text, False, "")
+            myStr += " , " & wgTools.PrepareStr(privilegeCode(), False, "")
             myStr += " , " & wgTools.PrepareStr(Me.txtf_Password.Text, False, "")
             myStr += ")"
             myCmd = New OleDbCommand(myStr, myCn)

@@ -155,6 +155,18 @@ Public Class FormsJobsTests
         Assert.Equal(was, Sql("SELECT f_Privilege FROM t_s_Operator WHERE f_OperatorName = ?", "t2"))
     End Sub
 
+    <Fact>
+    Public Sub Operator_AddedAsSuperManager_IsStoredWithTheSeededSuperManagerCode()
+        GetType(iCCardGlobal).GetField("resStr", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, New Resources.ResourceManager("BrinoNix.iCCardGlobalStr", GetType(iCCardGlobal).Assembly))
+        Dim f As New dfrmOperatorEdit
+        f.Show()
+        f.txtf_OperatorName.Text = "BEN"
+        f.cmbPrivilege.SelectedIndex = 2
+        f.btnNew.PerformClick()
+        f.Close()
+        Assert.Equal(Sql("SELECT f_Privilege FROM t_s_Operator WHERE f_OperatorName = ?", "wg"), Sql("SELECT f_Privilege FROM t_s_Operator WHERE f_OperatorName = ?", "BEN"))
+    End Sub
+
     ' Ticks off each right ("EName column") in the operator's Rights grid, as Tools > Operators,
     ' Rights and OK do; returns the functions that the grid lists.
     Private Function setRights(ByVal operatorName As String, ByVal ParamArray rightsOff As String()) As String()
