@@ -324,6 +324,11 @@ Partial Public Class dfrmPrivilegeCopy
 				Next
 				str = str & 0
 			End If
+			condStr = ""
+			For i As Integer = 0 To dtSelectedDoors.Rows.Count - 1
+				condStr = condStr & CInt(dtSelectedDoors.Rows(i)("f_DoorID")) & ","
+			Next
+			condStr = condStr & 0
 			If cnAccess.State <> ConnectionState.Open Then
 				cnAccess.Open()
 			End If
