@@ -212,6 +212,7 @@ Public Class dfrmAutoShift
                 dvConsumers.RowFilter = " (f_GroupName = '" & groupName & "' ) OR (f_GroupName like '" & groupName & "\%')"
             End If
             Me.cbof_ConsumerName.Items.Clear()
+            Me.arrConsumerCMIndex.Clear()
             Me.cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             Me.arrConsumerCMIndex.Add("")
             For i = 0 To (dvConsumers.Count - 1)
