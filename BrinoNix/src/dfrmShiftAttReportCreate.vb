@@ -286,6 +286,7 @@ Public Class dfrmShiftAttReportCreate
             End If
 
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
 
             arrConsumerCMIndex.Add("")
