@@ -439,6 +439,7 @@ Public Class frmShiftData
             '3 refresh users cbo
             Dim i As Integer
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             ' Items are appended in dvConsumers order after the "all" entry, which is the mapping
