@@ -669,6 +669,7 @@ Public Class dfrmCreatePatrolData : Inherits System.Windows.Forms.Form
                 dvConsumers.RowFilter = " (f_GroupName = '" + cbof_Group.Text.Replace("'", "''") + "' ) OR (f_GroupName like '" + cbof_Group.Text.Replace("'", "''") + "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             For i As Integer = 0 To dvConsumers.Count - 1
