@@ -195,6 +195,7 @@ Public Class frmPatrolStatistic
                    " OR (f_GroupName like '" & cbof_Group.Text.Replace("'", "''") & "\%')"
             End If
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             For i = 0 To dvConsumers.Count - 1
