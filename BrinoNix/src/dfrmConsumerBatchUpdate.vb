@@ -160,6 +160,7 @@ Public Class dfrmConsumerBatchUpdate
                 dvConsumers.RowFilter = " (f_GroupName = '" & Replace(cbof_Group.Text, "'", "''") & "' ) OR (f_GroupName like '" & Replace(cbof_Group.Text, "'", "''") & "\%')"  'consumer of group
             End If
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
 
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
