@@ -366,6 +366,7 @@ Public Class frmManualCardRecords
             ' The list is rebuilt in dvConsumers order after the filter changes, which keeps the
             ' index-minus-one mapping used by the query valid.
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
             cbof_ConsumerName.Items.Add(resStr.GetString("strALL"))
             arrConsumerCMIndex.Add("")
             For i = 0 To dvConsumers.Count - 1
