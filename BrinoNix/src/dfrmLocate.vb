@@ -274,6 +274,7 @@ Public Class dfrmLocate
             End If
 
             cbof_ConsumerName.Items.Clear()
+            arrConsumerCMIndex.Clear()
 
             For I = 0 To dvConsumers.Count - 1
                 ' The list position equals the row index in dvConsumers. queryChange and startDeal
