@@ -310,7 +310,7 @@ Module mdlXmlOutput
                             If SetObjToStr(currentDt.Rows(i)("f_ReaderNO")).IndexOf("-A") > 0 Then
                                 sTemp = sTemp & "进门 "
                             Else
-                                sTemp = sTemp & " 进门 "
+                                sTemp = sTemp & " 出门 "
                             End If
 
                             ' Only "1" is written as allowed; any other value, including an empty

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' The main program's jobs that reach outside pieces: compaction, the cameras, the picture of a
-' swipe record and the deletion of old swipe records.
+' swipe record, the deletion of old swipe records and the swipes written out for the house-hire system.
 <Collection(TestDb.Collection)>
 Public Class OutsideJobsTests
     Inherits TestDb
@@ -153,5 +153,17 @@ Public Class OutsideJobsTests
         Assert.Equal("127.0.0.2", New String(net.struEtherNet.sDVRIP).TrimEnd(Chr(0)))
         Assert.Equal("255.255.255.0", New String(net.struEtherNet.sDVRIPMask).TrimEnd(Chr(0)))
         Assert.Equal(DialogResult.OK, frm.DialogResult)
+    End Sub
+
+    <Fact>
+    Public Sub HireSwipeXml_WritesASwipeAtAnExitReader_AsExit()
+        Sql("INSERT INTO t_b_Reader (f_ReaderID, f_ControllerID, f_ReaderNO, f_ReaderName) VALUES (1, 1, 'R1-B', 'Gate[出门]')")
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerName, f_CertificateID) VALUES (1, 'Ann', '11000020000101000X')")
+        Sql("INSERT INTO t_d_CardRecord (f_CardNO, f_ReadDate, f_Character, f_ReaderID, f_ConsumerID, f_Note) VALUES ('1234567', '2024-06-01 10:00:00', 1, 1, 1, '63143_08000000271499420006')")
+        mdlXmlOutput.xmlFilePath = WorkFolder
+        mdlXmlOutput.CreateNewSwipeInfo()
+        Dim doc As New Xml.XmlDocument
+        doc.Load(Assert.Single(Directory.GetFiles(WorkFolder, "02*.xml")))
+        Assert.Equal("出门  允许通过", doc.SelectSingleNode("//RECORD/SJLX").InnerText)
     End Sub
 End Class
