@@ -300,6 +300,17 @@ Public Class FormsJobsTests
         Assert.True(list.cmdImportFromExcel.Visible)
         list.Close()
     End Sub
+
+    ' Selecting a tree entry closes every window open in the main window, however many.
+    <Fact>
+    Public Sub TreeSelect_ClosesEveryOpenChildWindow()
+        Dim main As frmMainMj = mainWindowOf("wg", "1234")
+        Dim children As Form() = Enumerable.Range(0, 4).Select(Function(i) New Form With {.MdiParent = main}).ToArray
+        Array.ForEach(children, Sub(c) c.Show())
+        main.TreeView1.SelectedNode = main.TreeView1.Nodes(0).Nodes(1)
+        Assert.Equal(0, children.Count(Function(c) main.MdiChildren.Contains(c)))
+        main.Close()
+    End Sub
 End Class
 
 ' Answers on the test's thread what a job shows modally, as its user would: a message box with
