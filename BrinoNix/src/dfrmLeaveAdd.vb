@@ -36,8 +36,9 @@ Public Class dfrmLeaveAdd
     '方法：提取DataTable，开始前初始化
     Dim curControlSegID As Integer = 1
     ''' <summary>
-    ''' Builds the optional and selected user tables and binds them to the two list boxes. Both
-    ''' lists are sorted by f_ConsumerNO, and the optional table is keyed by full name.
+    ''' Builds the optional and selected user tables and their views; startSlow_Invoker binds
+    ''' them to the two list boxes. Both lists are sorted by f_ConsumerNO, and the optional table
+    ''' is keyed by full name.
     ''' </summary>
     Private Sub _dataTableLoad()
 
@@ -92,8 +93,6 @@ Public Class dfrmLeaveAdd
             dtSelectedUsers = ds.Tables("SelectedUsers")
 
             dvOptionalUsers = New DataView(dtOptionalUsers)
-            lstOptionalUsers.DisplayMember = "f_UserFullName"
-            lstOptionalUsers.DataSource = dvOptionalUsers
             dvOptionalUsers.RowFilter = ""
             dvOptionalUsers.Sort = "f_ConsumerNO ASC"
             Try
@@ -107,8 +106,6 @@ Public Class dfrmLeaveAdd
                 wgDebugWrite(ex.ToString, EventLogEntryType.Error)
             End Try
             dvSelectedUsers = New DataView(dtSelectedUsers)
-            lstSelectedUsers.DisplayMember = "f_UserFullName"
-            lstSelectedUsers.DataSource = dvSelectedUsers
             dvSelectedUsers.RowFilter = ""
             dvSelectedUsers.Sort = "f_ConsumerNO ASC"
             dtSelectedUsers.AcceptChanges()
@@ -202,6 +199,10 @@ Public Class dfrmLeaveAdd
 
         Try
             Cursor.Current = Cursors.WaitCursor
+            lstOptionalUsers.DisplayMember = "f_UserFullName"
+            lstOptionalUsers.DataSource = dvOptionalUsers
+            lstSelectedUsers.DisplayMember = "f_UserFullName"
+            lstSelectedUsers.DataSource = dvSelectedUsers
             bFirstGroupChanged = True
             _dataTableGroupLoad()
             cbof_Group.SelectedIndex = 0
