@@ -24,29 +24,34 @@ Public Class dfrmUpdateOnline
             Dim newVersion As String
             newVersion = comMjUpdate.checkNewMjSoftwareVer
             ' Any result other than 1 means there is nothing newer to fetch; an empty version
-            ' string is reported as an unreachable server.
+            ' string is reported as an unreachable server. This runs on a worker thread, so the
+            ' controls are changed through Invoke on the form's thread.
             If wgTools.cmpProductVersion(newVersion, Application.ProductVersion) <> 1 Then
                 If comMjUpdate.checkNewMjSoftwareVer = "" Then
-                    txtInfo.Text = resStr.GetString("strServerNotConnected")
+                    Me.Invoke(New MethodInvoker(Sub() txtInfo.Text = resStr.GetString("strServerNotConnected")))
                 Else
-                    txtInfo.Text = resStr.GetString("strCurrentSoftwareNew")
+                    Me.Invoke(New MethodInvoker(Sub() txtInfo.Text = resStr.GetString("strCurrentSoftwareNew")))
                 End If
-                btnExit.Text = resStr.GetString("strExit")
-                PictureBox1.Visible = False
+                Me.Invoke(New MethodInvoker(Sub()
+                                                btnExit.Text = resStr.GetString("strExit")
+                                                PictureBox1.Visible = False
+                                            End Sub))
                 Exit Sub
             End If
 
-            txtInfo.Text = resStr.GetString("strDownloadingSoftware") & newVersion
+            Me.Invoke(New MethodInvoker(Sub() txtInfo.Text = resStr.GetString("strDownloadingSoftware") & newVersion))
             If comMjUpdate.updateMjSoftware() = True Then
-                txtInfo.Text = resStr.GetString("strDownloadSuccessAndRestart")
-                ' OK is enabled only after a successful download.
-                btnOK.Enabled = True
-                btnOK.Select()
-                btnExit.Text = resStr.GetString("strExit")
+                Me.Invoke(New MethodInvoker(Sub()
+                                                txtInfo.Text = resStr.GetString("strDownloadSuccessAndRestart")
+                                                ' OK is enabled only after a successful download.
+                                                btnOK.Enabled = True
+                                                btnOK.Select()
+                                                btnExit.Text = resStr.GetString("strExit")
+                                            End Sub))
             Else
-                txtInfo.Text = resStr.GetString("strFailedDownload")
+                Me.Invoke(New MethodInvoker(Sub() txtInfo.Text = resStr.GetString("strFailedDownload")))
             End If
-            PictureBox1.Visible = False
+            Me.Invoke(New MethodInvoker(Sub() PictureBox1.Visible = False))
         Catch ex As Exception
             wgDebugWrite(ex.ToString, EventLogEntryType.Error)
         End Try
