@@ -68,13 +68,14 @@ Public Class dfrmUpdateOnline
             Dim downloadFile As System.IO.FileInfo = New System.IO.FileInfo(comMjUpdate.curDownloadFileName)
             Dim tmpTxt As String
             ' Keeps the "downloading" text so each pass replaces only the size line instead of
-            ' appending to it.
-            tmpTxt = txtInfo.Text
+            ' appending to it. The text box is read and changed through Invoke on the form's
+            ' thread.
+            tmpTxt = Me.Invoke(New Func(Of String)(Function() txtInfo.Text))
             Do While downloadFile.Exists
                 Threading.Thread.Sleep(500)
                 If comMjUpdate.curDownloadFileName = "" Then Exit Do
                 ' Integer division by 1000, so 2,345,678 bytes shows as 2345KB.
-                txtInfo.Text = tmpTxt & vbCrLf & resStr.GetString("strDownloaded") & downloadFile.Length \ 1000 & "KB"
+                Me.Invoke(New MethodInvoker(Sub() txtInfo.Text = tmpTxt & vbCrLf & resStr.GetString("strDownloaded") & downloadFile.Length \ 1000 & "KB"))
                 Application.DoEvents()
                 ' FileInfo caches Exists and Length, so a new instance is made on each pass to
                 ' read the current size.
