@@ -317,7 +317,7 @@ Partial Public Class dfrmCardLostRegister
                                 ' photo is moved.
                                 If photoFileInfo.Exists Then
 
-                                    photoFileInfo.CopyTo(gPath4Photo & txtNewCardNo.Text & ".jpg")
+                                    photoFileInfo.CopyTo(newphotoFileInfo.FullName)
                                     photoFileInfo.Delete()
                                     Exit For
                                 End If

@@ -141,6 +141,29 @@ Public Class ControllerJobsTests
     End Sub
 
     <Fact>
+    Public Sub CardLostRegister_Next_MovesABitmapPhotoToTheNewCardAsABitmap()
+        ' A folder named in lower case, since the screen lower-cases the path when it looks for a .bmp.
+        Dim photos As String = Path.Combine(Path.GetTempPath(), "brinonix-photo-" & Guid.NewGuid.ToString("N"))
+        gPath4Photo = photos & Path.DirectorySeparatorChar
+        Try
+            Directory.CreateDirectory(photos)
+            Using bmp As New Drawing.Bitmap(64, 48)
+                bmp.Save(Path.Combine(photos, "1234567.bmp"), Drawing.Imaging.ImageFormat.Bmp)
+            End Using
+            Dim frm As New dfrmCardLostRegister
+            frm.Show()
+            Assert.True(waitFor(Function() frm.lstOptionalUsers.Items.Count = 2), "the lost-card screen did not load")
+            frm.lstOptionalUsers.SelectedIndex = frm.lstOptionalUsers.FindString("1")
+            frm.txtNewCardNo.Text = "2345678"
+            frm.btnNext.PerformClick()
+            Assert.Equal({"2345678.bmp"}, Array.ConvertAll(Directory.GetFiles(photos), Function(f) Path.GetFileName(f)))
+        Finally
+            gPath4Photo = ".\Photo\"
+            Directory.Delete(photos, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Consumers_AddByReader_RegistersTheSwipedCard()
         startController("0", "")
         Dim shown As Boolean = False
