@@ -680,6 +680,8 @@ finally_line:
 
         Catch exp As Exception
             iCCardGlobal.wgDebugWrite(exp.ToString, EventLogEntryType.Error)
+            ' An error after the link opened is a failure too, so retVal is not left at 0.
+            currentCtrlSn = -1
 
         Finally
             If uploadIn.State = ConnectionState.Open Then

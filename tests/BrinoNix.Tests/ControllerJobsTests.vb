@@ -24,6 +24,8 @@ Public Class ControllerJobsTests
     Private WithEvents answer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
     Private answerWith As Action(Of Form) = Sub(f As Form)
                                             End Sub
+    ' The firmware (hex) that startController gives the stand-in; below 50 the older layout.
+    Private firmware As String = "50"
 
     Public Sub New()
         Sql("INSERT INTO t_b_Consumer (f_ConsumerNO, f_ConsumerName, f_EndYMD) VALUES (1, 'Alice Smith', '2029-12-31 00:00:00')")
@@ -62,14 +64,15 @@ Public Class ControllerJobsTests
     End Sub
 
     ''' <summary>
-    ''' Starts the stand-in for controller SN (firmware 50, the given password and state lines) and
-    ''' enters it in the database with its door, on which the given consumers have privileges.
+    ''' Starts the stand-in for controller SN (the firmware above, the given password and state
+    ''' lines) and enters it in the database with its door, on which the given consumers have
+    ''' privileges.
     ''' </summary>
     Private Sub startController(ByVal password As String, ByVal state As String, ParamArray privileged() As Integer)
         Dim port As Integer = FreePort()
         Directory.CreateDirectory(stateFolder)
         File.WriteAllText(Path.Combine(stateFolder, SN & ".state"), state)
-        controller = StartStandIn(port, String.Format("{0} 50 {1} ""{2}""", SN, password, stateFolder))
+        controller = StartStandIn(port, String.Format("{0} {3} {1} ""{2}""", SN, password, stateFolder, firmware))
         Sql("INSERT INTO t_b_Controller (f_ControllerNO, f_ControllerSN, f_Enabled, f_ControllerName, f_ComPort, f_IP, f_PORT) VALUES ('1', ?, 1, 'Gate', 'IP', '127.0.0.1', ?)", SN, port.ToString)
         Sql("INSERT INTO t_b_Door (f_ControllerID, f_DoorNO, f_DoorName, f_DoorEnabled) VALUES (1, '1', 'Gate door', 1)")
         For Each consumer As Integer In privileged
@@ -138,6 +141,22 @@ Public Class ControllerJobsTests
         Assert.Equal({"2345678 1", "7654321 1"}, cards())
         Assert.Contains("card 2345678 door 1 begin - end 2029-12-31 seg 1 pin 123456 first 1 ", File.ReadAllText(Path.Combine(stateFolder, SN & ".state")))
         Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM v_d_Privilege WHERE f_CardNO = '2345678'")))
+    End Sub
+
+    <Fact>
+    Public Sub CardLostRegister_Upload_AnAddThatFailsOnAnOlderControllerIsReportedAsFailed()
+        firmware = "40"
+        startController("0", cardLine("1234567"), 1)
+        ' Without a begin date the new card's record cannot be built, so it is not sent.
+        Sql("UPDATE t_b_Consumer SET f_BeginYMD = NULL WHERE f_ConsumerNO = 1")
+        Dim frm As New dfrmCardLostRegister
+        frm.Show()
+        Assert.True(waitFor(Function() frm.lstOptionalUsers.Items.Count = 2), "the lost-card screen did not load")
+        frm.lstOptionalUsers.SelectedIndex = frm.lstOptionalUsers.FindString("1")
+        frm.txtNewCardNo.Text = "2345678"
+        frm.btnUpload.PerformClick()
+        Dim resStr As New Resources.ResourceManager("BrinoNix.dfrmCardLostRegisterStr", GetType(dfrmCardLostRegister).Assembly)
+        Assert.Contains(resStr.GetString("strUploadFail"), messages)
     End Sub
 
     <Fact>
