@@ -366,8 +366,8 @@ Partial Public Class dfrmPrivilegeCopy
                 lngValidUsers = 0
 
                 Dim startRec As Long
-                ' Every row is sent with no stop check, and only the last send's result decides
-                ' which message is shown.
+                ' Rows are sent with no stop check. A failed send ends the loop, so the message
+                ' shown is that of the failing card.
                 For startRec = 0 To dvSelectedUsers.Count - 1
 
                     If SetObjToStr(dvSelectedUsers(startRec)("f_CardNO")) <> "" Then
@@ -406,6 +406,9 @@ Partial Public Class dfrmPrivilegeCopy
                             Dim tNow1 As DateTime = Now
                             outval = wgCommOp.comm_get(comm, ipaddress, strSend, getTimeout4UploadUpdateOneRegister(registerCardNum) * 1000 + 400, regnum, strRet, getValidIPPort(ipport))
 
+                        End If
+                        If outval <> 0 Then
+                            Exit For
                         End If
                     End If
                 Next startRec
