@@ -302,6 +302,8 @@ Partial Public Class dfrmPrivilegeUpdate
                 End If
 
             End If
+            ' A link that did not open, or a card the controller did not take, is an error too.
+            If commOpenStatus <> 0 Then Me.bHaveErrorID = True
 
 
 
