@@ -309,6 +309,8 @@ Partial Public Class dfrmPrivilegeUpdate
                 End If
 
             End If
+            ' A link that did not open, or a card the controller did not take, is an error too.
+            If commStatus <> 0 Then bHaveErrorID = True
 
             gBDealing = False
 
