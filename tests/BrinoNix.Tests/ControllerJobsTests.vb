@@ -128,15 +128,21 @@ Public Class ControllerJobsTests
         Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM t_d_Privilege")))
     End Sub
 
-    <Fact>
-    Public Sub CardLostRegister_Upload_MovesThePrivilegesToTheNewCard()
-        startController("0", cardLine("1234567") & cardLine("7654321"), 1, 2)
-        Sql("INSERT INTO t_d_doorFirstCardUsers (f_DoorID, f_ConsumerID) VALUES (1, 1)")
+    ' Opens the lost-card screen with consumer 1 chosen and 2345678 typed as the new card.
+    Private Function showCardLostRegister() As dfrmCardLostRegister
         Dim frm As New dfrmCardLostRegister
         frm.Show()
         Assert.True(waitFor(Function() frm.lstOptionalUsers.Items.Count = 2), "the lost-card screen did not load")
         frm.lstOptionalUsers.SelectedIndex = frm.lstOptionalUsers.FindString("1")
         frm.txtNewCardNo.Text = "2345678"
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub CardLostRegister_Upload_MovesThePrivilegesToTheNewCard()
+        startController("0", cardLine("1234567") & cardLine("7654321"), 1, 2)
+        Sql("INSERT INTO t_d_doorFirstCardUsers (f_DoorID, f_ConsumerID) VALUES (1, 1)")
+        Dim frm As dfrmCardLostRegister = showCardLostRegister()
         frm.btnUpload.PerformClick()
         Assert.Equal({"2345678 1", "7654321 1"}, cards())
         Assert.Contains("card 2345678 door 1 begin - end 2029-12-31 seg 1 pin 123456 first 1 ", File.ReadAllText(Path.Combine(stateFolder, SN & ".state")))
@@ -149,11 +155,7 @@ Public Class ControllerJobsTests
         startController("0", cardLine("1234567"), 1)
         ' Without a begin date the new card's record cannot be built, so it is not sent.
         Sql("UPDATE t_b_Consumer SET f_BeginYMD = NULL WHERE f_ConsumerNO = 1")
-        Dim frm As New dfrmCardLostRegister
-        frm.Show()
-        Assert.True(waitFor(Function() frm.lstOptionalUsers.Items.Count = 2), "the lost-card screen did not load")
-        frm.lstOptionalUsers.SelectedIndex = frm.lstOptionalUsers.FindString("1")
-        frm.txtNewCardNo.Text = "2345678"
+        Dim frm As dfrmCardLostRegister = showCardLostRegister()
         frm.btnUpload.PerformClick()
         Dim resStr As New Resources.ResourceManager("BrinoNix.dfrmCardLostRegisterStr", GetType(dfrmCardLostRegister).Assembly)
         Assert.Contains(resStr.GetString("strUploadFail"), messages)
@@ -169,11 +171,7 @@ Public Class ControllerJobsTests
             Using bmp As New Drawing.Bitmap(64, 48)
                 bmp.Save(Path.Combine(photos, "1234567.bmp"), Drawing.Imaging.ImageFormat.Bmp)
             End Using
-            Dim frm As New dfrmCardLostRegister
-            frm.Show()
-            Assert.True(waitFor(Function() frm.lstOptionalUsers.Items.Count = 2), "the lost-card screen did not load")
-            frm.lstOptionalUsers.SelectedIndex = frm.lstOptionalUsers.FindString("1")
-            frm.txtNewCardNo.Text = "2345678"
+            Dim frm As dfrmCardLostRegister = showCardLostRegister()
             frm.btnNext.PerformClick()
             Assert.Equal({"2345678.bmp"}, Array.ConvertAll(Directory.GetFiles(photos), Function(f) Path.GetFileName(f)))
         Finally
