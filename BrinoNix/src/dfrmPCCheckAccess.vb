@@ -329,9 +329,9 @@ Partial Public Class dfrmPCCheckAccess
                         Application.DoEvents()
                     End If
                     If nStart > 0 Then
-                        ' Ticks are 100 ns, so dividing by 10000 gives milliseconds. For example,
-                        ' 20000 ticks is 2 ms, which is over 0.5, so a partial frame is dropped.
-                        If (Now.Ticks - lastTime) / 10000 > 0.5 Then
+                        ' Ticks are 100 ns, so dividing by 10000 gives milliseconds. A partial frame
+                        ' is dropped once no byte has come for 500 ms; at 9600 baud a byte takes about 1 ms.
+                        If (Now.Ticks - lastTime) / 10000 > 500 Then
                             nStart = 0
                             lastTime = Now.Ticks
                         End If
