@@ -488,7 +488,14 @@ waitNext:
                         End If
 
                         If tcpStream.DataAvailable Then
-                            readLen = tcpStream.Read(tcpReadBuf, 0, tcpReadBuf.Length)
+                            ' The next frame is read on until its 524 bytes are in, so a frame that
+                            ' arrives in parts is taken whole and one that follows it is left for
+                            ' the next pass.
+                            readLen = 0
+                            Do
+                                i = tcpStream.Read(tcpReadBuf, readLen, 524 - readLen)
+                                readLen += i
+                            Loop While i > 0 AndAlso readLen < 524
                             If readLen = 524 Then
                                 For i = 0 To readLen - 1
                                     ReadBuf(i) = tcpReadBuf(i)
