@@ -115,7 +115,9 @@ Module mdlXmlOutput
             myDACmd.Fill(ds, "DeletedUser")
 
             ' These inner joins need an active card in both the live and snapshot tables. A person
-            ' with several active cards can give several rows.
+            ' with several active cards can give several rows. A card counts as changed when it is
+            ' not among the person's active cards in the other table, so an unchanged person with
+            ' two cards gives no row.
             Dim sqlSelect As String = "SELECT a.*, c.f_CardNO from t_b_Consumer a,t_b_Consumer_Upload b, t_b_IDCard c, t_b_IDCard_Upload d "
             sqlSelect += " WHERE  "
             sqlSelect += " (c.f_CardStatusDesc='0') AND (d.f_CardStatusDesc='0') "
@@ -130,7 +132,8 @@ Module mdlXmlOutput
             sqlSelect += " OR ((a.f_CertificateID is not null ) AND (b.f_CertificateID is  null) ) "
             sqlSelect += " OR ((a.f_CertificateID IS NOT null ) AND (b.f_CertificateID is NOT null) AND (a.f_CertificateID<>b.f_CertificateID )) "
             sqlSelect += " ) "
-            sqlSelect += " OR (c.f_CardNO<> d.f_CardNO) "
+            sqlSelect += " OR (c.f_CardNO NOT IN (SELECT f_CardNO FROM t_b_IDCard_Upload WHERE f_ConsumerID = a.f_ConsumerID AND f_CardStatusDesc='0')) "
+            sqlSelect += " OR (d.f_CardNO NOT IN (SELECT f_CardNO FROM t_b_IDCard WHERE f_ConsumerID = a.f_ConsumerID AND f_CardStatusDesc='0')) "
             sqlSelect += " ) "
 
             myAccCmd = New OleDbCommand(sqlSelect, g_cnAccess)

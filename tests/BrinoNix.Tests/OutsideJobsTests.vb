@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 Imports BrinoNix
 
 ' The main program's jobs that reach outside pieces: compaction, the cameras, the picture of a
-' swipe record, the deletion of old swipe records and the swipes written out for the house-hire system.
+' swipe record, the deletion of old swipe records and the people and swipes written out for the
+' house-hire system.
 <Collection(TestDb.Collection)>
 Public Class OutsideJobsTests
     Inherits TestDb
@@ -165,5 +166,21 @@ Public Class OutsideJobsTests
         Dim doc As New Xml.XmlDocument
         doc.Load(Assert.Single(Directory.GetFiles(WorkFolder, "02*.xml")))
         Assert.Equal("出门  允许通过", doc.SelectSingleNode("//RECORD/SJLX").InnerText)
+    End Sub
+
+    <Fact>
+    Public Sub HireUserXml_WritesANewPersonOnce_AndNotAgainWhileTheirTwoCardsStayTheSame()
+        Sql("INSERT INTO t_b_Consumer (f_ConsumerID, f_ConsumerName, f_CertificateID, f_EndYMD) VALUES (1, 'Ann', '11000020000101000X', '2030-12-31 00:00:00')")
+        Sql("INSERT INTO t_b_IDCard (f_CardNO, f_ConsumerID) VALUES ('1234567', 1)")
+        Sql("INSERT INTO t_b_IDCard (f_CardNO, f_ConsumerID) VALUES ('7654321', 1)")
+        mdlXmlOutput.xmlFilePath = WorkFolder
+        mdlXmlOutput.CreateUserInfo()
+        Dim written As String = Assert.Single(Directory.GetFiles(WorkFolder, "01*.xml"))
+        Dim doc As New Xml.XmlDocument
+        doc.Load(written)
+        Assert.Equal(2, doc.SelectNodes("//RECORD[CZLX='I']").Count)
+        File.Delete(written)
+        mdlXmlOutput.CreateUserInfo()
+        Assert.Empty(Directory.GetFiles(WorkFolder, "01*.xml"))
     End Sub
 End Class
