@@ -258,15 +258,11 @@ Module mdlXmlOutput
             End If
 
             Dim ds As New DataSet("SwipeInfo")
-            ' The value uses >= because the stored number is the highest exported ID plus one.
-            Dim myAccCmd As New OleDbCommand(" SELECT a.*, b.f_CertificateID from v_d_CardRecord a, t_b_Consumer b WHERE  a.f_ConsumerID = b.f_ConsumerID AND  f_CardRecordID  >=" & iLastMaxRecID, g_cnAccess)
-            Dim myDACmd As New OleDbDataAdapter(myAccCmd)
-            myDACmd.Fill(ds, "NewSwipe")
-
             ' The maximum is read over all of t_d_CardRecord, not only the exported rows. Swipes
             ' dropped by the filters below are therefore skipped for good once the parameter
-            ' advances.
-            myAccCmd.CommandText = "SELECT  f_CardRecordID from t_d_CardRecord ORDER BY f_CardRecordID DESC "
+            ' advances. It is read before the rows, which are fetched up to it, so a swipe stored
+            ' in between is left for the next cycle.
+            Dim myAccCmd As New OleDbCommand("SELECT  f_CardRecordID from t_d_CardRecord ORDER BY f_CardRecordID DESC ", g_cnAccess)
             ' ExecuteScalar needs an open connection, while Fill opens and closes it by itself.
             If g_cnAccess.State <> ConnectionState.Open Then
                 g_cnAccess.Open()
@@ -276,6 +272,12 @@ Module mdlXmlOutput
             ' "01234", which becomes 1234.
             Dim iMaxRecID As Integer = CInt("0" & SetObjToStr(myAccCmd.ExecuteScalar))
             g_cnAccess.Close()
+
+            ' The value uses >= because the stored number is the highest exported ID plus one.
+            myAccCmd = New OleDbCommand(" SELECT a.*, b.f_CertificateID from v_d_CardRecord a, t_b_Consumer b WHERE  a.f_ConsumerID = b.f_ConsumerID AND  f_CardRecordID  >=" & iLastMaxRecID & " AND f_CardRecordID <= ?", g_cnAccess)
+            myAccCmd.Parameters.AddWithValue("@MaxRecID", iMaxRecID)
+            Dim myDACmd As New OleDbDataAdapter(myAccCmd)
+            myDACmd.Fill(ds, "NewSwipe")
             
 
             ' With no rows, the parameter is not advanced.
